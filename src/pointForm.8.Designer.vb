@@ -1,0 +1,4 @@
+Partial Class pointForm
+    Inherits System.Windows.Forms.Form
+
+End Class
