@@ -71,7 +71,7 @@ Public Class EmailForm
     Private Function GetLetterHeadPath() As String
         Dim HeadPath As String
         If NetPath = "" Then
-            HeadPath = CurDir() & "\"
+            HeadPath = CurDir() & IO.Path.DirectorySeparatorChar
         Else
             HeadPath = NetPath
         End If
@@ -648,7 +648,7 @@ Public Class EmailForm
             HEAD0(0).height0 = "10"
         End If
         If NetPath = "" Then
-            HtmlDoc.TableHeaderCaptions(New String() {HtmlDoc.HTMLImageLink(CurDir() & "\" & Trim(HEAD0(0).textdata0)), ""})
+            HtmlDoc.TableHeaderCaptions(New String() {HtmlDoc.HTMLImageLink(CurDir() & IO.Path.DirectorySeparatorChar & Trim(HEAD0(0).textdata0)), ""})
         Else
             HtmlDoc.TableHeaderCaptions(New String() {HtmlDoc.HTMLImageLink(NetPath & Trim(HEAD0(0).textdata0)), ""})
         End If

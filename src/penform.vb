@@ -46,7 +46,7 @@ Partial Public Class penform
 
             ' Year folder from the first four characters of crdate0. InvNumber 42 gives Pre &
             ' "0042.gif", and 12345 gives Pre & "12345.gif".
-            topath = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\"
+            topath = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & IO.Path.DirectorySeparatorChar
             If File.Exists(topath & Pre & Format(InvNumber, "0000") & ".gif") = True Then
                 HPPanel.BackgroundImage = Nothing
                 saveBut.Text = "Keep Last Done"
@@ -158,7 +158,7 @@ errforce:
             BitBlt(CInt(surfaceHDC), 0, 0, signPanel.ClientSize.Width, signPanel.ClientSize.Height, CInt(sceneHDC), 0, 0, SRCCOPY)
             scene.ReleaseHdc(sceneHDC)
             flatSurface.ReleaseHdc(surfaceHDC)
-            topath = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\"
+            topath = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & IO.Path.DirectorySeparatorChar
             If Not Directory.Exists(topath) Then
                 Directory.CreateDirectory(topath)
             End If

@@ -227,7 +227,7 @@ Partial Public Class pointForm
             ' extension gives 1 and shows the stock picture.
             If InStr("-GIF-JPG-JPEG-BMP-WMF-PNG-ICO", partppp) > 1 Then
                 PictureBox2.Visible = True
-                PictureBox2.ImageLocation = NetPath & "Pictures\" & Trim(parttemp0(plistnum).partpict0)
+                PictureBox2.ImageLocation = NetPath & "Pictures" & IO.Path.DirectorySeparatorChar & Trim(parttemp0(plistnum).partpict0)
                 PictureBox2.Load()
             Else
                 PictureBox2.Visible = True

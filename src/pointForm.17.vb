@@ -246,6 +246,26 @@ Partial Public Class pointForm
             sender.text = Trim(hotkey0(CNT).caption0)
         End If
 	End Sub
+    ' The menu keys m1 to m4 show hot key pages 1 to 4: the captions of that page's 40 keys, and
+    ' hotmenu, the page offset b1_MouseDown adds to a key's tag.
+    Private Sub m1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles m1.Click
+        showHotPage(0)
+    End Sub
+    Private Sub m2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles m2.Click
+        showHotPage(40)
+    End Sub
+    Private Sub m3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles m3.Click
+        showHotPage(80)
+    End Sub
+    Private Sub m4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles m4.Click
+        showHotPage(120)
+    End Sub
+    Private Sub showHotPage(ByVal offset As Integer)
+        hotmenu = offset
+        For key As Integer = 1 To 40
+            hotbut(key).Text = Trim(hotkey0(offset + key).caption0)
+        Next
+    End Sub
 	Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
 		' Only a press below 112 pixels in the picture calls setupform.draw.
 		If e.Y > 112 Then

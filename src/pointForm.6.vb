@@ -18,7 +18,7 @@ Partial Public Class pointForm
 	''' Runs once per load. The order matters: till number, then company path, then the per-till
 	''' files named from both, then the current invoice, then the screen built from that invoice.
 	''' </summary>
-	Sub pointForm_Load(sender As Object, e As EventArgs)
+	Sub pointForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
 		Cursor = Cursors.WaitCursor
@@ -433,7 +433,7 @@ Partial Public Class pointForm
 	''' <summary>
 	''' Customers and parts are loaded here, after the form is visible, rather than in Load.
 	''' </summary>
-	Private Sub pointForm_Shown(sender As Object, e As EventArgs)
+	Private Sub pointForm_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
 
 		Cursor = Cursors.WaitCursor
 

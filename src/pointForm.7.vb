@@ -117,7 +117,7 @@ Partial Public Class pointForm
     ''' Function keys run the toolbar actions. F7 opens the customer view only while that view is
     ''' hidden, and in that case none of the keys in the Else part are checked.
     ''' </summary>
-    Private Sub pointForm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub pointForm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.F1 Then
             e.SuppressKeyPress = True

@@ -317,18 +317,18 @@ Partial Public Class pointForm
     Friend WithEvents UserInputCk As System.Windows.Forms.CheckBox
 #End Region
 
-    Public colorbut() As Color
+    Public colorbut(8) As Color
     Private hotkeyShowoff As Integer
     Private note As Integer
     Private tpaid() As Decimal
 
     'hot key lines
-    Private partbox() As TextBox
-    Private desbox() As TextBox
-    Private taxbox() As TextBox
-    Private sellbox() As TextBox
-    Private Qtybox() As TextBox
-    Private hotbut() As Button
+    Private partbox(7) As TextBox
+    Private desbox(7) As TextBox
+    Private taxbox(7) As TextBox
+    Private sellbox(7) As TextBox
+    Private Qtybox(7) As TextBox
+    Private hotbut(44) As Button
 
     Public row As Integer
     Public rowstart As Integer

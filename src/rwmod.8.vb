@@ -228,8 +228,8 @@ errorHandler:
 
         On Error GoTo errorHandler
         pathnew = Trim(pathnew)
-        ' Add a trailing backslash so file names can be appended; "S:\Data" becomes "S:\Data\".
-        If Right(pathnew, 1) <> "\" Then pathnew = pathnew + "\"
+        ' Add a trailing separator so file names can be appended; "S:\Data" becomes "S:\Data\".
+        If Right(pathnew, 1) <> IO.Path.DirectorySeparatorChar Then pathnew = pathnew + IO.Path.DirectorySeparatorChar
         FINDFIL = New System.IO.FileInfo(pathnew & "catnames.fil")
         If Not FINDFIL.Exists = True Then
             ' No Exit Sub here, so a missing catnames.fil falls through into errorHandler and is
@@ -237,7 +237,7 @@ errorHandler:
             NetPath = ""
         Else
             NetPath = pathnew
-            If Trim(NetPath) = "" Then NetPath = CurDir() & "\"
+            If Trim(NetPath) = "" Then NetPath = CurDir() & IO.Path.DirectorySeparatorChar
             Exit Sub
         End If
 errorHandler:
@@ -246,7 +246,7 @@ errorHandler:
         ' Any answer but Yes ends the program at once.
         If MsgBox(NetPath & Chr(13) & "Files were not found or Network not found. " & Chr(13) & "Press YES to fix or change" & Chr(13) & "Press NO to exit", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
         MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & Chr(13) & CurDir() & Chr(13) & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
-        NetPath = CurDir() & "\"
+        NetPath = CurDir() & IO.Path.DirectorySeparatorChar
         Exit Sub
     End Sub
 

@@ -1,0 +1,4 @@
+Public Class HotKeyEditForm
+    Inherits System.Windows.Forms.Form
+    Public hotindex As Integer
+End Class

@@ -1,0 +1,3 @@
+Public Class custForm
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,5 @@
+Public Class listForm
+    Inherits System.Windows.Forms.Form
+    Public Sub printtype(ByVal n As Integer)
+    End Sub
+End Class

@@ -1,0 +1,40 @@
+''' <summary>
+''' Starts the till as its users do: a copy of the sample company in a folder of its own, that
+''' folder as the current one, and pointForm shown. Tests that share the till's globals run one
+''' at a time (one collection).
+''' </summary>
+Public Module Till
+    Public ReadOnly Property SampleData As String
+        Get
+            Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+            Do Until Directory.Exists(Path.Combine(dir, "data", "company"))
+                dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
+            Loop
+            Return Path.Combine(dir, "data")
+        End Get
+    End Property
+
+    ' A fresh copy of the sample company, made the current folder.
+    Public Function NewCompany() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "till-" & Guid.NewGuid().ToString("N"))
+        For Each f As String In Directory.GetFiles(SampleData, "*", SearchOption.AllDirectories)
+            Dim dest As String = Path.Combine(dir, f.Substring(SampleData.Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(dest))
+            File.Copy(f, dest)
+        Next
+        Directory.SetCurrentDirectory(dir)
+        PosGlobals.tagCompany = 0
+        PosGlobals.restart = 0
+        PosGlobals.loadtest = 0
+        Return dir
+    End Function
+
+    ' Starts the till on a new copy of the sample company and shows its main form.
+    Public Function Start() As pointForm
+        NewCompany()
+        Dim f As New pointForm()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+End Module
