@@ -21,4 +21,37 @@ Public Class StartTests
             f.Close()
         End Try
     End Sub
+
+    ' J1: a sale left unfinished is reloaded at the next start, with its notice.
+    <Fact>
+    Public Sub StartReloadsAnUnfinishedSale()
+        Till.NewCompany()
+        Dim notice As String = ""
+        loaddate()
+        cleanpostop()
+        ReDim posBot0.posItem0(79)
+        For n As Integer = 0 To 79
+            cleanposbot(posBot0.posItem0(n))
+        Next
+        posBot0.posItem0(0).partnum0 = "NAIL50"
+        posBot0.posItem0(0).partname0 = "Nails 50mm 1kg box"
+        posBot0.posItem0(0).Qty0 = "1"
+        posBot0.posItem0(0).Sell0 = "12.50"
+        NetPath = "company" & Path.DirectorySeparatorChar
+        saveone("Curbot1.pos", 0, 1, 27, posbotln)
+        saveone("Curtop1.pos", 0, 1, 28, postopln)
+        Till.WhenDialog(Sub(box)
+                            notice = Till.MessageText(box)
+                            box.Close()
+                        End Sub)
+        Dim f As New pointForm()
+        f.Show()
+        Application.DoEvents()
+        Try
+            Assert.Contains("already started invoice", notice)
+            Assert.Equal("NAIL50", Trim(f.partBox1.Text))
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class

@@ -29,6 +29,29 @@ Public Module Till
         Return dir
     End Function
 
+    ' Answers the next modal dialog the till opens (a form shown with ShowDialog, or a message
+    ' box) by calling answer with it from inside the dialog's own loop; answer closes it.
+    Public Sub WhenDialog(ByVal answer As Action(Of Form))
+        Dim handler As EventHandler = Nothing
+        handler = Sub(s, e)
+                      For Each f As Form In Application.OpenForms
+                          If f.Modal AndAlso f.Visible Then
+                              RemoveHandler Application.Idle, handler
+                              answer(f)
+                              Exit Sub
+                          End If
+                      Next
+                  End Sub
+        AddHandler Application.Idle, handler
+    End Sub
+
+    ' The caption and text of a message box (Mono's message box draws its text itself).
+    Public Function MessageText(ByVal box As Form) As String
+        Dim field = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If field Is Nothing Then Return box.Text
+        Return box.Text & ": " & CStr(field.GetValue(box))
+    End Function
+
     ' Starts the till on a new copy of the sample company and shows its main form.
     Public Function Start() As pointForm
         NewCompany()
