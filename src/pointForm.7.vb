@@ -477,8 +477,9 @@ Partial Public Class pointForm
 
         posmode = 8
         ' Setup is modal, so posmode 8 lasts only while the dialog is open. Afterwards the screen
-        ' always returns to the scan view.
+        ' always returns to the scan view, with the settings setup stored applied.
         setupform.ShowDialog()
+        loadsetings()
         scanBut_Click(sender, e)
         Activate()
         BringToFront()

@@ -10,16 +10,57 @@ Public Class setupform
     Friend WithEvents cashoutCk As New CheckBox
     Friend WithEvents laybyCk As New CheckBox
     Friend WithEvents TextBox15 As New TextBox
+    Friend WithEvents cashLabel As New Label
+    Friend WithEvents portLabel As New Label
+    Friend WithEvents drawBut As New Button
+    Friend WithEvents doneBut As New Button
+    ' The serial port of the pole display and the cash drawer.
+    Friend SerialPort1 As New IO.Ports.SerialPort("COM1", 9600)
 
     Public Sub New()
         Text = "POS Setup"
+        FormBorderStyle = FormBorderStyle.FixedDialog
+        StartPosition = FormStartPosition.CenterScreen
         ClientSize = New Size(400, 240)
         qcashCk.SetBounds(10, 10, 300, 24) : qcashCk.Text = "Quick cash"
         chkbutOptCk.SetBounds(10, 40, 300, 24) : chkbutOptCk.Text = "Check button option"
         cashoutCk.SetBounds(10, 70, 300, 24) : cashoutCk.Text = "Cash out"
         laybyCk.SetBounds(10, 100, 300, 24) : laybyCk.Text = "Hide lay-by"
-        TextBox15.SetBounds(10, 140, 200, 24)
-        Controls.AddRange(New Control() {qcashCk, chkbutOptCk, cashoutCk, laybyCk, TextBox15})
+        cashLabel.SetBounds(10, 140, 180, 24) : cashLabel.Text = "Cash taken today"
+        TextBox15.SetBounds(190, 140, 120, 24) : TextBox15.ReadOnly = True
+        portLabel.SetBounds(10, 170, 380, 24)
+        portLabel.Text = "Pole display and cash drawer on " & SerialPort1.PortName
+        drawBut.SetBounds(10, 200, 180, 30) : drawBut.Text = "F2 Open drawer"
+        doneBut.SetBounds(210, 200, 180, 30) : doneBut.Text = "Done"
+        Controls.AddRange(New Control() {qcashCk, chkbutOptCk, cashoutCk, laybyCk, cashLabel, TextBox15, portLabel, drawBut, doneBut})
+        CancelButton = doneBut
+    End Sub
+
+    ' Each showing brings the stored settings and the day's cash from DayTake<till>.pos.
+    Private Sub setupform_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then
+            loadsetups()
+            TextBox15.Text = Format(0, "0.00")
+            Loaddaytake("DayTake" & computer & ".pos", 0, DayTakeLn)
+        End If
+    End Sub
+
+    ' A setting is stored in this till's POS setup file as soon as its box is clicked; the till
+    ' applies it (loadsetings) when setup closes and at every start.
+    Private Sub qcashCk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles qcashCk.Click, chkbutOptCk.Click, cashoutCk.Click, laybyCk.Click
+        If qcashCk.Checked Then posCompSetup0.QCashCk0 = "1" Else posCompSetup0.QCashCk0 = "0"
+        If chkbutOptCk.Checked Then posCompSetup0.chkbutOpt0 = "1" Else posCompSetup0.chkbutOpt0 = "0"
+        If cashoutCk.Checked Then posCompSetup0.CashOutCk0 = "1" Else posCompSetup0.CashOutCk0 = "0"
+        If laybyCk.Checked Then posCompSetup0.hidelayby0 = "1" Else posCompSetup0.hidelayby0 = "0"
+        saveone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
+    End Sub
+
+    Private Sub drawBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles drawBut.Click
+        draw()
+    End Sub
+
+    Private Sub doneBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles doneBut.Click
+        Close()
     End Sub
 
     ' Shows the stored settings on the form's boxes.
@@ -30,10 +71,30 @@ Public Class setupform
         laybyCk.Checked = (posCompSetup0.hidelayby0 = "1")
     End Sub
 
+    ' Opens the cash drawer: the drawer kick code (ESC p 0) to the drawer's port.
     Public Sub draw()
+        Try
+            SerialPort1.Open()
+            SerialPort1.Write(New Byte() {27, 112, 0, 25, 250}, 0, 5)
+            SerialPort1.Close()
+        Catch ex As Exception
+            If SerialPort1.IsOpen Then SerialPort1.Close()
+            MsgBox("Cash drawer on " & SerialPort1.PortName & " could not be opened " & ex.Message)
+        End Try
     End Sub
 
+    ' Writes two lines to the pole display, 20 characters each, line 2 following line 1; flag
+    ' clears the display first (form feed).
     Public Sub displaypole(ByVal line1 As String, ByVal line2 As String, ByVal flag As Boolean)
+        Try
+            SerialPort1.Open()
+            If flag Then SerialPort1.Write(Chr(12))
+            SerialPort1.Write(Mid(line1 & Space(20), 1, 20) & Mid(line2 & Space(20), 1, 20))
+            SerialPort1.Close()
+        Catch ex As Exception
+            If SerialPort1.IsOpen Then SerialPort1.Close()
+            MsgBox("Pole display on " & SerialPort1.PortName & " could not be written " & ex.Message)
+        End Try
     End Sub
 
     Public Sub PrintPosType()

@@ -1,0 +1,76 @@
+<Collection("till")>
+Public Class SetupTests
+    ' A mouse click on a control (a tick box ticks, then its Click runs) or a key on the till.
+    Private Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+    Private Sub Press(ByVal f As Form, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    ' J19: setup (F8) shows the day's cash less cash out; hide lay-by and quick cash ticked there
+    ' are stored, hide the payment form's lay-by button and are there again after a restart.
+    <Fact>
+    Public Sub SetupShowsTheDaysCashAndKeepsAndAppliesItsSettings()
+        Dim f As pointForm = Till.Start()
+        Dim forms = Global.Point.My.MyProject.Forms
+        Dim cash As String = ""
+        Try
+            PosTop0.cash0 = "30" : PosTop0.cashout0 = "10" : saveDayTake("T")
+            PosTop0.cash0 = "25" : PosTop0.cashout0 = "0" : saveDayTake("T")
+            cleanpostop()
+            Till.WhenDialog(Sub(d)
+                                Dim s As setupform = CType(d, setupform)
+                                cash = s.TextBox15.Text
+                                Click(s.laybyCk)
+                                Click(s.qcashCk)
+                                s.doneBut.PerformClick()
+                            End Sub)
+            Press(f, Keys.F8)
+            Assert.Equal("45.00", cash)
+            Assert.False(forms.utilform.layByBut.Visible)
+            Assert.Equal(forms.utilform.layByBut.Location, forms.utilform.exitPay.Location)
+        Finally
+            f.Close()
+        End Try
+        posCompSetup0 = New PosCompSetupRec
+        forms.setupform.laybyCk.Checked = False
+        forms.setupform.qcashCk.Checked = False
+        Dim g As New pointForm()
+        g.Show()
+        Application.DoEvents()
+        Try
+            Assert.Equal("1", posCompSetup0.hidelayby0)
+            Assert.True(forms.setupform.laybyCk.Checked)
+            Assert.True(forms.setupform.qcashCk.Checked)
+        Finally
+            g.Close()
+        End Try
+    End Sub
+
+    ' J19, J20: the drawer (F2) and the pole display (the total after a change) go to the port
+    ' the setup names; with no serial device here each says that it failed.
+    <Fact>
+    Public Sub DrawerAndPoleSayWhenTheirPortFails()
+        Dim f As pointForm = Till.Start()
+        Dim drawer As String = "", pole As String = ""
+        Try
+            Till.WhenDialog(Sub(box)
+                                drawer = Till.MessageText(box)
+                                box.Close()
+                            End Sub)
+            Press(f, Keys.F2)
+            Assert.Contains("Cash drawer on COM1 could not be opened", drawer)
+            posCompSetup0.poleOn0 = "1"
+            Till.WhenDialog(Sub(box)
+                                pole = Till.MessageText(box)
+                                box.Close()
+                            End Sub)
+            ' The pole timer's tick, as after a change to the sale.
+            f.GetType().GetMethod("TimerPole_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.TimerPole, EventArgs.Empty})
+            Assert.Contains("Pole display on COM1 could not be written", pole)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+End Class
