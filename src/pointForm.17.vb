@@ -265,6 +265,14 @@ Partial Public Class pointForm
         For key As Integer = 1 To 40
             hotbut(key).Text = Trim(hotkey0(offset + key).caption0)
         Next
+        ' A menu key set to a stock file (right click, m1_MouseDown) finds and scans on that file:
+        ' the page's menu record 161 to 164 names it, or holds a space for the selected file.
+        Dim menufile As String = Trim(hotkey0(161 + offset \ 40).finddata0)
+        If menufile <> "" And UCase(menufile) <> UCase(Trim(filebox.Text)) Then
+            filebox.Text = menufile
+            loadparts()
+            resetStocklist()
+        End If
     End Sub
 	Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
 		' Only a press below 112 pixels in the picture calls setupform.draw.
