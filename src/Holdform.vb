@@ -86,7 +86,9 @@ Public Class Holdform
         FileCopy(NetPath & Rub, NetPath & "Curbot" & computer & ".pos")
         Kill(NetPath & Rub)
         pointForm.pointForm_Load(Nothing, Nothing)
-        Hide()
+        ' Close, not Hide: under Mono a modal form that is only hidden returns from ShowDialog but
+        ' leaves the till disabled. A closed modal form is kept, as a hidden one is.
+        Close()
         Exit Sub
 SkipCommand:
         MsgBox("An error loading the Held Invoice! " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical, "ERROR")
@@ -105,7 +107,7 @@ SkipCommand:
         Else
             pointForm.onholdbut.BackgroundImage = Nothing
         End If
-        Hide()
+        Close()
     End Sub
 
     Private Sub FileListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileListBox1.DoubleClick
