@@ -809,43 +809,45 @@ Public Module PosGlobals
 
     ''' <summary>Blanks a sale line.</summary>
     Public Sub cleanposbot(ByRef line As PosLine)
-        line.recordNum0 = ""
-        line.FileName0 = ""
-        line.Qty0 = ""
-        line.partnum0 = ""
-        line.partname0 = ""
-        line.Points0 = ""
-        line.cost0 = ""
-        line.tax0 = ""
-        line.Sell0 = ""
-        line.Retail0 = ""
-        line.Bulk0 = ""
-        line.Trade0 = ""
-        line.Wholesale0 = ""
-        line.TaxBeforMarkup0 = ""
-        line.linkQty0 = ""
-        line.posInvRecnum0 = ""
-        line.spare0 = ""
+        ' Blank fields are a space, not "": FilePut writes an empty fixed-length string as NUL
+        ' characters, which Trim keeps, so a cleared line read back from file would not be blank.
+        line.recordNum0 = " "
+        line.FileName0 = " "
+        line.Qty0 = " "
+        line.partnum0 = " "
+        line.partname0 = " "
+        line.Points0 = " "
+        line.cost0 = " "
+        line.tax0 = " "
+        line.Sell0 = " "
+        line.Retail0 = " "
+        line.Bulk0 = " "
+        line.Trade0 = " "
+        line.Wholesale0 = " "
+        line.TaxBeforMarkup0 = " "
+        line.linkQty0 = " "
+        line.posInvRecnum0 = " "
+        line.spare0 = " "
     End Sub
 
     ''' <summary>Starts a new sale header: the cash sale customer at retail rate, nothing paid.</summary>
     Public Sub cleanpostop()
         PosTop0 = New PosTopRec
         With PosTop0
-            .recordnum0 = ""
-            .invoiceNo0 = ""
+            .recordnum0 = " "
+            .invoiceNo0 = " "
             .Name0 = "** Cash Sale **"
-            .add0 = ""
-            .city0 = ""
-            .post0 = ""
-            .ph0 = ""
+            .add0 = " "
+            .city0 = " "
+            .post0 = " "
+            .ph0 = " "
             .actnum0 = "    1"
             .Staff0 = pinSetup0.user0
             .taxempt0 = "0"
-            .Stat0 = ""
+            .Stat0 = " "
             .rate0 = "R"
-            .orderNo0 = ""
-            .chequeNo0 = ""
+            .orderNo0 = " "
+            .chequeNo0 = " "
             .loadedInv0 = "0"
             .day0 = dateday0
             .month0 = datemonth0
@@ -865,7 +867,7 @@ Public Module PosGlobals
             .eftpos0 = "0"
             .tended0 = "0"
             .points0 = "0"
-            .spare0 = ""
+            .spare0 = " "
         End With
     End Sub
 
