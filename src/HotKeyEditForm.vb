@@ -97,11 +97,12 @@ Public Class HotKeyEditForm
 
     Private Sub saveBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles saveBut.Click
         With hotkey0(hotindex)
-            .caption0 = captionBox.Text
+            ' Padded, as FilePut writes an empty fixed-length string as NUL characters.
+            .caption0 = captionBox.Text.PadRight(20)
             If scanRb.Checked Then .hotmode0 = "1"
             If findRb.Checked Then .hotmode0 = "2"
             If refineRb.Checked Then .hotmode0 = "3"
-            .finddata0 = findDataBox.Text
+            .finddata0 = findDataBox.Text.PadRight(30)
             .exstend0 = IIf(extendCk.Checked, "1", "0")
             .discount0 = IIf(discountCk.Checked, "1", "0")
             .Precode0 = IIf(precodeCk.Checked, "1", "0")

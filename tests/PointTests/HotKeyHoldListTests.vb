@@ -69,8 +69,8 @@ Public Class HotKeyHoldListTests
         End Try
     End Sub
 
-    ' J8: right click edits a key in the hot key form; its new caption, mode and text are saved
-    ' to hotkeys.fil and show again after a restart.
+    ' J8: right click edits a key in the hot key form; its new caption and mode (its find text
+    ' left empty) are saved to hotkeys.fil and show again after a restart.
     <Fact>
     Public Sub RightClickEditsAKeyThatKeepsItsCaptionAfterRestart()
         Dim f As pointForm = Till.Start()
@@ -81,7 +81,6 @@ Public Class HotKeyHoldListTests
                                 shown = edit.captionBox.Text & "|" & edit.scanRb.Checked
                                 edit.captionBox.Text = "Glue"
                                 edit.findRb.Checked = True
-                                edit.findDataBox.Text = "glue"
                                 edit.saveBut.PerformClick()
                             End Sub)
             Press(f.b5, MouseButtons.Right)
@@ -93,7 +92,7 @@ Public Class HotKeyHoldListTests
             Application.DoEvents()
             Assert.Equal("Glue", f.b5.Text)
             Assert.Equal("2", hotkey0(5).hotmode0)
-            Assert.Equal("glue", Trim(hotkey0(5).finddata0))
+            Assert.Equal("", Trim(hotkey0(5).finddata0))
         Finally
             f.Close()
         End Try
