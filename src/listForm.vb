@@ -1,5 +1,7 @@
 Public Class listForm
     Inherits System.Windows.Forms.Form
+    Public Sub printtype(ByVal n As Integer)
+    End Sub
 
     ''' <summary>
     ''' Lists the invoices of the till's book (posCompSetup0.ivprefix0) with number, date, name,
@@ -88,8 +90,5 @@ Public Class listForm
 
     Private Sub exitBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles exitBut.Click
         Close()
-    End Sub
-
-    Public Sub printtype(ByVal n As Integer)
     End Sub
 End Class
