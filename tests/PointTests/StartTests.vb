@@ -8,6 +8,7 @@ Public Class StartTests
         Try
             Assert.Contains("Sample Hardware", f.Text)
             Assert.Equal("Till 1", f.TillNumlabel.Text)
+            Assert.Equal("** Cash Sale **", f.CustNameLabel.Text)
             Assert.Equal("01 - Anne Archer", Trim(f.salesCombo.Items(0)))
             Assert.Equal("Anne Archer", f.StaffLabel.Text)
             Assert.Equal("Nails", f.b1.Text)
