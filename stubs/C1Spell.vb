@@ -76,19 +76,19 @@ Namespace Global.C1.Win.C1Spell
         End Sub
 
         ' True when word is not in the dictionary (False when there is no dictionary).
-        Public Shared Function IsMisspelled(ByVal word As String) As Boolean
+        Private Shared Function IsMisspelled(ByVal word As String) As Boolean
             Dim words As WordList = Loaded.Value
             Return words IsNot Nothing AndAlso Not words.Check(word)
         End Function
 
-        Public Shared Function Suggest(ByVal word As String) As String()
+        Private Shared Function Suggest(ByVal word As String) As String()
             Dim words As WordList = Loaded.Value
             If words Is Nothing Then Return New String() {}
             Return words.Suggest(word).ToArray()
         End Function
 
         ' The distinct misspelled words of text, in order.
-        Public Shared Function MisspelledWords(ByVal text As String) As List(Of String)
+        Private Shared Function MisspelledWords(ByVal text As String) As List(Of String)
             Dim found As New List(Of String)
             If String.IsNullOrEmpty(text) Then Return found
             For Each m As Match In WordPattern.Matches(text)
@@ -98,7 +98,7 @@ Namespace Global.C1.Win.C1Spell
         End Function
 
         ' The replacement for word, or Nothing when the user cancels.
-        Protected Overridable Function AskReplacement(ByVal word As String, ByVal suggestions As String()) As String
+        Private Function AskReplacement(ByVal word As String, ByVal suggestions As String()) As String
             Using dlg As New Form(), list As New ListBox(), box As New TextBox(), lbl As New Label(),
                   change As New Button(), ignore As New Button(), cancel As New Button()
                 dlg.Text = "Spelling"
