@@ -21,20 +21,6 @@ Public Module PendingSelling
     End Sub
 End Module
 
-' ---- payment issue
-Public Module PendingPayment
-    Public Sub saveInvoice(ByVal prefix As String, ByVal num As Integer)
-    End Sub
-    Public Sub cleanInvTop(ByRef top As InvTop)
-    End Sub
-    Public Sub loadPosToInvoicingREC(ByRef top As PosTopRec, ByRef bot As PosBot)
-    End Sub
-    Public Sub loadPosInvNo(ByVal name As String, ByRef n As Integer, ByVal ln As Integer)
-    End Sub
-    Public Sub loadInvoice(ByVal prefix As String, ByVal num As Integer)
-    End Sub
-End Module
-
 ' ---- archives, setup, devices and other programs issue
 Public Module PendingDevices
     Public Sub loadprogram(ByVal name As String)

@@ -40,7 +40,8 @@ Partial Public Class pointForm
         Me.changeLabel.ForeColor = System.Drawing.Color.RoyalBlue
         Me.changeLabel.Location = New System.Drawing.Point(109, 360)
         Me.changeLabel.Name = "changeLabel"
-        Me.changeLabel.Size = New System.Drawing.Size(189, 28)
+        ' 34 high: Mono draws no text where the line is taller than the label.
+        Me.changeLabel.Size = New System.Drawing.Size(189, 34)
         Me.changeLabel.TabIndex = 49
         Me.changeLabel.Tag = "Change to be given."
         Me.changeLabel.Text = "$0.00"

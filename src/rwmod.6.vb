@@ -368,4 +368,154 @@ opentoperror:
 
     End Sub
 
+    ''' <summary>
+    ''' Blanks an invoice header: no number, status or customer, nothing totalled or paid, unlocked.
+    ''' </summary>
+    Public Sub cleanInvTop(ByRef top As InvTop)
+        top = New InvTop
+        With top
+            .recordnum0 = "" : .IPre0 = "" : .Stat0 = "" : .printStat0 = "0" : .PageLen0 = "" : .Page2recnum0 = ""
+            .Actnum0 = "" : .LinkedActnum0 = "" : .name0 = "" : .first0 = "" : .contact0 = "" : .add0 = ""
+            .city0 = "" : .post0 = "" : .Dadd0 = "" : .Dcity0 = "" : .Dpost0 = "" : .add2tag0 = "0"
+            .sentEmail0 = "0" : .ph0 = "" : .fax0 = "" : .MOB0 = "" : .term0 = "" : .rate0 = "" : .md0 = ""
+            .IDay0 = "" : .IMonth0 = "" : .IYear0 = "" : .order0 = "" : .spare10 = "" : .code0 = "" : .job0 = ""
+            .taxnum0 = "" : .crdate0 = "" : .invTotal0 = "0" : .PartPaid0 = "0" : .LabourTot0 = "0"
+            .invtaxtot0 = "0" : .ProfitXTaxTot0 = "0" : .pointBAL0 = "0" : .Staff0 = "" : .PaymentType0 = ""
+            .locktag0 = "0" : .doctag0 = "0" : .hiretag0 = "" : .spare20 = "" : .time0 = "" : .pda0 = ""
+            .notUsed0 = ""
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Fills the invoice records from a sale: the header IvTopRec0 from top (a loaded invoice keeps
+    ''' what its book header IvToptemp0 holds beyond the sale), lines 1 to 20 of bot into IvBot10,
+    ''' lines 21 to 80 into IvBot20, and all 80 into ivlist0(1 to 80). A book number "A12" gives
+    ''' IPre0 "A" and recordnum0 "0012"; a number from PosInvNo.fil has no prefix.
+    ''' </summary>
+    Public Sub loadPosToInvoicingREC(ByRef top As PosTopRec, ByRef bot As PosBot)
+        Dim n, c As Integer
+        Dim invno As String = Trim(top.invoiceNo0)
+        If top.loadedInv0 = "1" Then IvTopRec0 = IvToptemp0 Else cleanInvTop(IvTopRec0)
+        c = Val(top.actnum0)
+        With IvTopRec0
+            If invno <> "" AndAlso Asc(invno) > 64 AndAlso Asc(invno) < 91 Then
+                .IPre0 = Mid(invno, 1, 1)
+                .recordnum0 = Format(Val(Mid(invno, 2)), "0000")
+            Else
+                .IPre0 = ""
+                .recordnum0 = invno
+            End If
+            .Stat0 = top.Stat0
+            .Actnum0 = Format(c, "00000")
+            .name0 = top.Name0
+            .add0 = top.add0
+            .city0 = top.city0
+            .post0 = top.post0
+            .ph0 = top.ph0
+            .rate0 = top.rate0
+            ' The account's terms decide when the book shows the invoice overdue.
+            If top.loadedInv0 <> "1" And c > 1 And c <= custendi Then
+                .term0 = custaray0(c).term0
+                .md0 = custaray0(c).md0
+            End If
+            .IDay0 = top.day0
+            .IMonth0 = top.month0
+            .IYear0 = top.year0
+            .crdate0 = top.year0 & top.month0 & top.day0
+            .time0 = Format(Now, "HH:mm")
+            .order0 = top.orderNo0
+            .invTotal0 = top.total0
+            .PartPaid0 = top.partpaid0
+            .invtaxtot0 = top.tottax0
+            .ProfitXTaxTot0 = Format(Val(top.total0) - Val(top.tottax0) - Val(top.cost0), "0.00")
+            .pointBAL0 = top.points0
+            .Staff0 = top.Staff0
+            .PaymentType0 = top.chequeNo0
+            .locktag0 = "0"
+        End With
+        For n = 0 To 79
+            ivlist0(n + 1) = bot.posItem0(n)
+            If n < 20 Then IvBot10.line0(n) = bot.posItem0(n) Else IvBot20.line0(n - 20) = bot.posItem0(n)
+            If Trim(bot.posItem0(n).partnum0) <> "" Or Trim(bot.posItem0(n).partname0) <> "" Then IvTopRec0.PageLen0 = Format(n + 1, "00")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes the invoice records as invoice num of book prefix: IvTopRec0 to prefix invtop.iv4 and
+    ''' IvBot10 (its first 20 lines) to invbot.iv4, both at record num; the next 60 lines (IvBot20)
+    ''' go to invbot2.iv4 at the record Page2recnum0 names, a new one the first time it has lines.
+    ''' </summary>
+    Public Sub saveInvoice(ByVal prefix As String, ByVal num As Integer)
+        Dim endi, rc, n As Integer
+        IvTopRec0 = Blanked(IvTopRec0)
+        For n = 0 To 19
+            IvBot10.line0(n) = Blanked(IvBot10.line0(n))
+        Next
+        For n = 0 To 59
+            IvBot20.line0(n) = Blanked(IvBot20.line0(n))
+        Next
+        rc = Val(IvTopRec0.Page2recnum0)
+        If rc = 0 Then
+            For n = 0 To 59
+                If Trim(IvBot20.line0(n).partnum0) <> "" Or Trim(IvBot20.line0(n).partname0) <> "" Or Val(IvBot20.line0(n).Sell0) <> 0 Then
+                    saveone(prefix & "invbot2.iv4", endi, rc, 23, Ivbot2Ln)
+                    Exit For
+                End If
+            Next
+        Else
+            saveone(prefix & "invbot2.iv4", endi, rc, 22, Ivbot2Ln)
+        End If
+        IvTopRec0.Page2recnum0 = rc.ToString
+        IvTopRec0.IPre0 = prefix
+        saveone(prefix & "invtop.iv4", endi, num, 20, IvTopLn)
+        saveone(prefix & "invbot.iv4", endi, num, 21, IvbotLn)
+    End Sub
+
+    ' Mono's FilePut writes an empty fixed-length string as zero bytes, which Trim keeps when the
+    ' record is read back; a field of one space is written as spaces, as the readers expect.
+    Private Function Blanked(Of T As Structure)(ByVal rec As T) As T
+        Dim box As ValueType = rec
+        For Each fld As Reflection.FieldInfo In GetType(T).GetFields()
+            If fld.FieldType Is GetType(String) AndAlso CStr(fld.GetValue(box)) = "" Then fld.SetValue(box, " ")
+        Next
+        Return DirectCast(box, T)
+    End Function
+
+    ''' <summary>
+    ''' Reads invoice num of book prefix into IvTopRec0, IvBot10 and IvBot20 (its second page, when
+    ''' Page2recnum0 names one) and its 80 lines into ivlist0(1 to 80).
+    ''' </summary>
+    Public Sub loadInvoice(ByVal prefix As String, ByVal num As Integer)
+        Dim endi, rc, n As Integer
+        cleanInvTop(IvTopRec0)
+        For n = 0 To 19
+            cleanposbot(IvBot10.line0(n))
+        Next
+        For n = 0 To 59
+            cleanposbot(IvBot20.line0(n))
+        Next
+        loadone(prefix & "invtop.iv4", endi, num, 20, IvTopLn)
+        loadone(prefix & "invbot.iv4", endi, num, 21, IvbotLn)
+        rc = Val(IvTopRec0.Page2recnum0)
+        If rc > 0 Then loadone(prefix & "invbot2.iv4", endi, rc, 22, Ivbot2Ln)
+        cleanposbot(ivlist0(0))
+        For n = 0 To 79
+            If n < 20 Then ivlist0(n + 1) = IvBot10.line0(n) Else ivlist0(n + 1) = IvBot20.line0(n - 20)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The next till invoice number when sales are not numbered from the book: the number kept in
+    ''' record 1 of openname (PosInvNo.fil, records ln long) plus one, stored back and handed out
+    ''' in invno; a missing file starts at 1.
+    ''' </summary>
+    Public Sub loadPosInvNo(ByVal openname As String, ByRef invno As Integer, ByVal ln As Integer)
+        Dim endi As Integer
+        lastinvNo0.Number0 = 0
+        loadone(openname, endi, 1, 29, ln)
+        lastinvNo0.Number0 = lastinvNo0.Number0 + 1
+        saveone(openname, endi, 1, 29, ln)
+        invno = lastinvNo0.Number0
+    End Sub
+
 End Module

@@ -36,6 +36,56 @@ Public Class setupform
     Public Sub displaypole(ByVal line1 As String, ByVal line2 As String, ByVal flag As Boolean)
     End Sub
 
+    ' Prints the docket of the invoice in IvTopRec0 and ivlist0 on the default printer, copys
+    ' times: the letterhead, invoice number, date and customer, each line with its quantity,
+    ' price and amount, then the total, its tax and what was paid.
     Public Sub PrintPosType()
+        Dim docket As New List(Of String)
+        Dim num As String = Trim(IvTopRec0.IPre0) & Val(IvTopRec0.recordnum0).ToString
+        Dim n, printed As Integer
+        For n = 1 To 10
+            If Trim(HEAD0(n).textdata0) <> "" Then docket.Add(Trim(HEAD0(n).textdata0))
+        Next
+        docket.Add("")
+        docket.Add("Invoice " & num & "   " & IvTopRec0.IDay0 & "/" & IvTopRec0.IMonth0 & "/" & IvTopRec0.IYear0)
+        docket.Add(Trim(IvTopRec0.name0))
+        docket.Add(New String("-"c, 40))
+        For n = 1 To 80
+            If Trim(ivlist0(n).partnum0) <> "" Or Trim(ivlist0(n).partname0) <> "" Then
+                docket.Add(Trim(ivlist0(n).partnum0) & " " & Trim(ivlist0(n).partname0))
+                If Val(ivlist0(n).Sell0) <> 0 Then
+                    docket.Add(("  " & Trim(ivlist0(n).Qty0) & " @ " & Format(Val(ivlist0(n).Sell0), "0.00")).PadRight(28) & Format(Val(ivlist0(n).Sell0) * Val(ivlist0(n).Qty0), "0.00").PadLeft(12))
+                End If
+            End If
+        Next
+        docket.Add(New String("-"c, 40))
+        docket.Add("TOTAL".PadRight(28) & Format(Val(IvTopRec0.invTotal0), "0.00").PadLeft(12))
+        docket.Add((taxL & " included").PadRight(28) & Format(Val(IvTopRec0.invtaxtot0), "0.00").PadLeft(12))
+        If IvTopRec0.Stat0 = "P" Then
+            docket.Add("Paid by " & Trim(IvTopRec0.PaymentType0))
+        Else
+            docket.Add("Paid".PadRight(28) & Format(Val(IvTopRec0.PartPaid0), "0.00").PadLeft(12))
+            docket.Add("Balance due".PadRight(28) & Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "0.00").PadLeft(12))
+        End If
+        Dim doc As New Printing.PrintDocument
+        doc.DocumentName = "Docket " & num
+        doc.PrinterSettings.Copies = CShort(copys)
+        AddHandler doc.PrintPage, Sub(sender As Object, e As Printing.PrintPageEventArgs)
+                                      Dim f As New Font(FontFamily.GenericMonospace, 9)
+                                      Dim y As Single = 15
+                                      ' Drawn in points: Mono's printer places text in points whatever the page unit.
+                                      e.Graphics.PageUnit = GraphicsUnit.Point
+                                      Do While printed < docket.Count And y < e.PageBounds.Height * 0.72F - 30
+                                          e.Graphics.DrawString(docket(printed), f, Brushes.Black, 15, y)
+                                          y += f.GetHeight(e.Graphics)
+                                          printed += 1
+                                      Loop
+                                      e.HasMorePages = printed < docket.Count
+                                  End Sub
+        Try
+            doc.Print()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, " Print")
+        End Try
     End Sub
 End Class

@@ -50,6 +50,23 @@ Public Class utilform
         inputPanel.Controls.AddRange(New Control() {InputLabel, TextBox, okBut, canBut, ExTaxKey, discountBut, dollarPanel, costLabel})
         payPanel.SetBounds(0, 0, 520, 330)
         payPanel.Visible = False
+        payLabel.SetBounds(10, 10, 500, 24)
+        Dim payCks() As CheckBox = {cashCk, EftposCk, ChequeCk, card1ck, card2Ck, Card3Ck, card4Ck, Card5Ck}
+        Dim payTexts() As String = {"&Cash", "&Eftpos", "C&heque", "&1 Card 1", "&2 Card 2", "&3 Card 3", "&4 Card 4", "&5 Card 5"}
+        For n As Integer = 0 To 7
+            payCks(n).Appearance = Appearance.Button
+            payCks(n).TextAlign = ContentAlignment.MiddleCenter
+            payCks(n).Text = payTexts(n)
+            If n < 3 Then payCks(n).SetBounds(10, 40 + n * 52, 140, 46) Else payCks(n).SetBounds(155, 40 + (n - 3) * 52, 140, 46)
+        Next
+        paidSaleBut.SetBounds(310, 40, 130, 46) : paidSaleBut.Text = "&Paid"
+        onActBut.SetBounds(310, 92, 130, 46) : onActBut.Text = "On &Account"
+        layByBut.SetBounds(310, 148, 130, 46) : layByBut.Text = "&Lay-by"
+        cashoutBut.SetBounds(450, 40, 60, 98) : cashoutBut.Text = "Cash &Out"
+        exitPay.SetBounds(450, 148, 60, 46) : exitPay.Text = "E&xit"
+        payPanel.Controls.Add(payLabel)
+        payPanel.Controls.AddRange(payCks)
+        payPanel.Controls.AddRange(New Control() {paidSaleBut, onActBut, layByBut, cashoutBut, exitPay})
         Controls.Add(inputPanel)
         Controls.Add(payPanel)
         AcceptButton = okBut
@@ -65,8 +82,76 @@ Public Class utilform
         Close()
     End Sub
 
+    ' The payment part: payPanel over the input panel, the cards the setup names and nothing
+    ' else; each button hides it again, hands back its choice in P and closes.
+    Private Sub utilform_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+        If Not (Visible And payPanel.Visible) Then Exit Sub
+        inputPanel.Visible = False
+        card1ck.Visible = Trim(AllSetup0.card1name0) <> ""
+        card2Ck.Visible = Trim(AllSetup0.card2name0) <> ""
+        Card3Ck.Visible = Trim(AllSetup0.card3name0) <> ""
+        card4Ck.Visible = Trim(AllSetup0.card4name0) <> ""
+        Card5Ck.Visible = Trim(AllSetup0.card5name0) <> ""
+    End Sub
+
+    ' A chosen payment type shows the highlight image (and colour) and allows the paid and lay-by buttons
+    ' (a lay-by takes a part payment); cash out goes with EFTPOS.
+    Private Sub payType_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles card1ck.CheckedChanged, card2Ck.CheckedChanged, Card3Ck.CheckedChanged, card4Ck.CheckedChanged, Card5Ck.CheckedChanged, ChequeCk.CheckedChanged, EftposCk.CheckedChanged, cashCk.CheckedChanged
+        Dim ck As CheckBox = CType(sender, CheckBox)
+        If ck.Checked Then
+            ck.BackgroundImage = My.Resources.butinorg
+            ck.BackColor = Color.Orange
+            paidSaleBut.Enabled = True
+            layByBut.Enabled = True
+            If ck Is EftposCk Then cashoutBut.Enabled = True
+        Else
+            ck.BackgroundImage = Nothing
+            ck.BackColor = SystemColors.Control
+        End If
+    End Sub
+
+    Private Sub payDone(ByVal choice As Integer)
+        P = choice
+        payPanel.Visible = False
+        ' The account button is also pressed from the till without the form shown.
+        If Modal Then Close()
+    End Sub
+
+    ' Closing the form while it offers payment is the exit.
+    Private Sub utilform_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If payPanel.Visible Then
+            P = 0
+            payPanel.Visible = False
+        End If
+    End Sub
+
+    Private Sub paidSaleBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles paidSaleBut.Click
+        payDone(1)
+    End Sub
+
+    ' An account sale needs an account: on the cash sale customer the till asks for one first
+    ' (P = 4), and the customer's done button comes back to payment.
     Public Sub onActBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles onActBut.Click
-        P = 2
+        If Val(PosTop0.actnum0) <= 1 Then
+            holdgetnameTag = 2
+            payDone(4)
+        Else
+            payDone(2)
+        End If
+    End Sub
+
+    Private Sub layByBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles layByBut.Click
+        payDone(3)
+    End Sub
+
+    Private Sub exitPay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles exitPay.Click
+        payDone(0)
+    End Sub
+
+    ' Cash out: the till asks its amount, adds its line and shows the payment form again.
+    Private Sub cashoutBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cashoutBut.Click
+        cashoutTag = 1
+        payPanel.Visible = False
         Close()
     End Sub
 End Class
