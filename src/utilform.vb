@@ -94,8 +94,8 @@ Public Class utilform
         Card5Ck.Visible = Trim(AllSetup0.card5name0) <> ""
     End Sub
 
-    ' A chosen payment type shows the highlight image (and colour) and allows the paid and lay-by buttons
-    ' (a lay-by takes a part payment); cash out goes with EFTPOS.
+    ' A chosen payment type shows the highlight image (and colour) and allows the paid and lay-by
+    ' buttons (a lay-by takes a part payment); cash out goes with EFTPOS.
     Private Sub payType_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles card1ck.CheckedChanged, card2Ck.CheckedChanged, Card3Ck.CheckedChanged, card4Ck.CheckedChanged, Card5Ck.CheckedChanged, ChequeCk.CheckedChanged, EftposCk.CheckedChanged, cashCk.CheckedChanged
         Dim ck As CheckBox = CType(sender, CheckBox)
         If ck.Checked Then
