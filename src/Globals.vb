@@ -807,45 +807,45 @@ Public Module PosGlobals
         saveNoPath("pup.fil", endi, prog, 30, pupln)
     End Sub
 
-    ''' <summary>Blanks a sale line.</summary>
+    ''' <summary>Blanks a sale line (blanks are written as a space, as the till's other records are).</summary>
     Public Sub cleanposbot(ByRef line As PosLine)
-        line.recordNum0 = ""
-        line.FileName0 = ""
-        line.Qty0 = ""
-        line.partnum0 = ""
-        line.partname0 = ""
-        line.Points0 = ""
-        line.cost0 = ""
-        line.tax0 = ""
-        line.Sell0 = ""
-        line.Retail0 = ""
-        line.Bulk0 = ""
-        line.Trade0 = ""
-        line.Wholesale0 = ""
-        line.TaxBeforMarkup0 = ""
-        line.linkQty0 = ""
-        line.posInvRecnum0 = ""
-        line.spare0 = ""
+        line.recordNum0 = " "
+        line.FileName0 = " "
+        line.Qty0 = " "
+        line.partnum0 = " "
+        line.partname0 = " "
+        line.Points0 = " "
+        line.cost0 = " "
+        line.tax0 = " "
+        line.Sell0 = " "
+        line.Retail0 = " "
+        line.Bulk0 = " "
+        line.Trade0 = " "
+        line.Wholesale0 = " "
+        line.TaxBeforMarkup0 = " "
+        line.linkQty0 = " "
+        line.posInvRecnum0 = " "
+        line.spare0 = " "
     End Sub
 
     ''' <summary>Starts a new sale header: the cash sale customer at retail rate, nothing paid.</summary>
     Public Sub cleanpostop()
         PosTop0 = New PosTopRec
         With PosTop0
-            .recordnum0 = ""
-            .invoiceNo0 = ""
+            .recordnum0 = " "
+            .invoiceNo0 = " "
             .Name0 = "** Cash Sale **"
-            .add0 = ""
-            .city0 = ""
-            .post0 = ""
-            .ph0 = ""
+            .add0 = " "
+            .city0 = " "
+            .post0 = " "
+            .ph0 = " "
             .actnum0 = "    1"
             .Staff0 = pinSetup0.user0
             .taxempt0 = "0"
-            .Stat0 = ""
+            .Stat0 = " "
             .rate0 = "R"
-            .orderNo0 = ""
-            .chequeNo0 = ""
+            .orderNo0 = " "
+            .chequeNo0 = " "
             .loadedInv0 = "0"
             .day0 = dateday0
             .month0 = datemonth0
@@ -865,7 +865,7 @@ Public Module PosGlobals
             .eftpos0 = "0"
             .tended0 = "0"
             .points0 = "0"
-            .spare0 = ""
+            .spare0 = " "
         End With
     End Sub
 
@@ -873,12 +873,12 @@ Public Module PosGlobals
     Public Sub ClearcustRecord()
         custrec0 = New CustRec
         With custrec0
-            .custnum0 = "" : .name0 = "" : .first0 = "" : .contact0 = "" : .add0 = "" : .city0 = ""
-            .post0 = "" : .ph0 = "" : .fax0 = "" : .MOB0 = "" : .term0 = "" : .spare10 = "" : .code0 = ""
-            .pointYN0 = "0" : .pointBAL0 = "0" : .lastinv0 = "" : .lastdate0 = "" : .rate0 = "R" : .md0 = ""
-            .credact0 = "" : .taxnum0 = "" : .serday0 = "" : .email0 = "" : .LINK0 = "" : .add2Tag0 = "0"
-            .Dadd0 = "" : .Dcity0 = "" : .Dpost0 = "" : .locktag0 = "0" : .doc0 = "" : .ccat0 = ""
-            .ActToPay0 = "" : .ActType0 = "" : .spare0 = "" : .chTag0 = " "
+            .custnum0 = " " : .name0 = " " : .first0 = " " : .contact0 = " " : .add0 = " " : .city0 = " "
+            .post0 = " " : .ph0 = " " : .fax0 = " " : .MOB0 = " " : .term0 = " " : .spare10 = " " : .code0 = " "
+            .pointYN0 = "0" : .pointBAL0 = "0" : .lastinv0 = " " : .lastdate0 = " " : .rate0 = "R" : .md0 = " "
+            .credact0 = " " : .taxnum0 = " " : .serday0 = " " : .email0 = " " : .LINK0 = " " : .add2Tag0 = "0"
+            .Dadd0 = " " : .Dcity0 = " " : .Dpost0 = " " : .locktag0 = "0" : .doc0 = " " : .ccat0 = " "
+            .ActToPay0 = " " : .ActType0 = " " : .spare0 = " " : .chTag0 = " "
         End With
     End Sub
 
