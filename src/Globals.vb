@@ -60,6 +60,16 @@ Public Module PosGlobals
         <VBFixedString(6)> Public backord0 As String
         <VBFixedString(6)> Public oldStock0 As String
         <VBFixedString(50)> Public partnote0 As String
+
+        ' The key ArraySort sorts the stock lists by: the list's column rwmod.SortIndex (0 record
+        ' number, 1 part number, 2 description, 3 catalogue, 4 retail price).
+        Public Overrides Function ToString() As String
+            If SortIndex = 1 Then Return partnum0
+            If SortIndex = 2 Then Return partname0
+            If SortIndex = 3 Then Return catalogNum0
+            If SortIndex = 4 Then Return Format(Val(Retail0), "0000000000.0000")
+            Return Format(Val(recordNum0), "0000000000")
+        End Function
     End Structure
 
     ' 463 characters

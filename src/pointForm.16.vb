@@ -571,4 +571,28 @@ FILL_RESET:
         End If
     End Sub
 
+    ''' <summary>
+    ''' The text typed after a quantity's number, which the line keeps after its quantity: "10MM"
+    ''' leaves "MM", a plain number leaves "". The number is what Val reads: a sign, digits, a point
+    ''' and spaces.
+    ''' </summary>
+    Private Sub getstring(ByRef text As String)
+        Dim n As Integer = 1
+        Do While n <= Len(text)
+            If InStr("0123456789. ", Mid(text, n, 1)) = 0 And Not (n = 1 And InStr("-+", Mid(text, n, 1)) > 0) Then Exit Do
+            n = n + 1
+        Loop
+        text = Trim(Mid(text, n))
+    End Sub
+
+    ''' <summary>
+    ''' The tax part of the price sell at taxRate %. With tax in the price (taxBeforeMarkup 0, GST)
+    ''' it is the share of the price: 11.00 at 10 % gives 1.00. With the tax put on before the
+    ''' markup (1) it is the tax on the cost: cost 6.00 at 10 % gives 0.60, whatever the price.
+    ''' </summary>
+    Private Function GetTaxF(ByVal cost As Decimal, ByVal sell As Decimal, ByVal taxRate As Decimal, ByVal taxBeforeMarkup As Integer) As Decimal
+        If taxBeforeMarkup = 1 Then Return cost * taxRate / 100
+        Return sell * taxRate / (100 + taxRate)
+    End Function
+
 End Class

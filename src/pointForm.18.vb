@@ -379,6 +379,114 @@ Partial Public Class pointForm
         ' Clicking the scan box shows or hides the hot key panel.
         If HotKeyPanel.Visible = True Then HotKeyPanel.Visible = False Else HotKeyPanel.Visible = True
     End Sub
+
+    Private Sub scanBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles scanBox.Enter, scanBox.Click
+        ' The on-screen keys type into the scan box (keyenter 1): each key runs the live lookup and
+        ' their enter key confirms the scan.
+        Eboxtext = scanBox
+        keyenter = 1
+        keyPanel.Visible = True
+    End Sub
+
+    Private Sub scanBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles scanBox.KeyDown
+        ' Enter, typed or sent by the scanner after a barcode, confirms the scan. The key is
+        ' suppressed so the box does not act on it as well.
+        If e.KeyCode = Keys.Return Then
+            e.SuppressKeyPress = True
+            ScanOkSame()
+        End If
+    End Sub
+
+    Private Sub scanBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles scanBox.KeyPress
+        ' Part numbers are kept in capitals, so a letter typed shows as its capital.
+        e.KeyChar = UCase(e.KeyChar)
+    End Sub
+
+    Private Sub scanBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles scanBox.KeyUp
+        ' Each key typed looks the box's text up again. The Enter that closes a quantity or price
+        ' dialog comes back here on its release, and is left alone.
+        If e.KeyCode <> Keys.Return Then scanBoxpartfind()
+    End Sub
+
+    Private Sub ScanOkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScanOkBut.Click
+        ScanOkSame()
+    End Sub
+
+    ''' <summary>
+    ''' The live lookup of the scan box's text in the stock list parttemp0. The first part whose
+    ''' number starts with the text shows in partnumLabel and partDesLabel, unless a part has that
+    ''' very number, which then wins; plistnum is its place in the list, 0 when none matches.
+    ''' </summary>
+    Sub scanBoxpartfind()
+        keysfind = UCase(Trim(scanBox.Text))
+        plistnum = 0
+        partnumLabel.Text = ""
+        partDesLabel.Text = ""
+        If keysfind = "" Then Exit Sub
+        For I = 1 To temparayENDI
+            If Mid(UCase(parttemp0(I).partnum0), 1, Len(keysfind)) = keysfind Then
+                If plistnum = 0 Or UCase(Trim(parttemp0(I).partnum0)) = keysfind Then
+                    plistnum = I
+                    partnumLabel.Text = Trim(parttemp0(I).partnum0)
+                    partDesLabel.Text = Trim(parttemp0(I).partname0)
+                End If
+                If UCase(Trim(parttemp0(I).partnum0)) = keysfind Then Exit For
+            End If
+        Next I
+    End Sub
+
+    ''' <summary>
+    ''' Confirms the scan box (Enter, the OK button, the on-screen enter key, a scan hot key): the
+    ''' part it finds is added to the sale through AddPartToInv. A number with no part says NUMBER
+    ''' NOT FOUND and adds nothing. An empty box does nothing. The box is cleared for the next scan.
+    ''' </summary>
+    Sub ScanOkSame()
+        scanBoxpartfind()
+        If keysfind = "" Then
+            scanBox.Select()
+            Exit Sub
+        End If
+        If plistnum = 0 Then
+            Beep()
+            MsgBox("NUMBER NOT FOUND")
+            partnumLabel.Text = keysfind
+            partDesLabel.Text = "** NOT FOUND **"
+        Else
+            partrecnum = Val(parttemp0(plistnum).recordNum0)
+            ' A "%" entry stands for the part number after its "%", as in the stock list.
+            If Mid(parttemp0(plistnum).partname0, 1, 1) = "%" Then
+                scanBox.Text = Trim(Mid(parttemp0(plistnum).partname0, 2, 29))
+                reScan()
+            End If
+            AddPartToInv()
+        End If
+        keysfind = ""
+        scanBox.Text = ""
+        If posmode = 1 Then scanBox.Select()
+        If posmode = 3 Then findbox.Select()
+    End Sub
+
+    ''' <summary>
+    ''' Scans the scan box's text again for a "%" entry of the list: the part of the stock file
+    ''' (part0) whose number the text is, or else the first that starts with it, becomes partrecnum,
+    ''' the part AddPartToInv adds. With none, partrecnum stays the "%" entry.
+    ''' </summary>
+    Sub reScan()
+        Dim found As Integer = 0
+        keysfind = UCase(Trim(scanBox.Text))
+        If keysfind = "" Then Exit Sub
+        For I = 1 To partarayENDI
+            If Mid(UCase(part0(I).partnum0), 1, Len(keysfind)) = keysfind Then
+                If found = 0 Or UCase(Trim(part0(I).partnum0)) = keysfind Then found = I
+                If UCase(Trim(part0(I).partnum0)) = keysfind Then Exit For
+            End If
+        Next I
+        If found > 0 Then
+            partrecnum = Val(part0(found).recordNum0)
+            partnumLabel.Text = Trim(part0(found).partnum0)
+            partDesLabel.Text = Trim(part0(found).partname0)
+        End If
+    End Sub
     Private Sub memobut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memobut.Click
         loadprogram("memoMail.exe")
     End Sub

@@ -36,7 +36,8 @@ Partial Public Class pointForm
         Me.changeLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.changeLabel.BackColor = System.Drawing.Color.Honeydew
         Me.changeLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.changeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CByte(0))
+        ' 16 pt, not 18: Mono draws no text at all where an 18 pt line is taller than this box.
+        Me.changeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 16F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CByte(0))
         Me.changeLabel.ForeColor = System.Drawing.Color.RoyalBlue
         Me.changeLabel.Location = New System.Drawing.Point(109, 360)
         Me.changeLabel.Name = "changeLabel"
@@ -51,7 +52,8 @@ Partial Public Class pointForm
         Me.GtotLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.GtotLabel.BackColor = System.Drawing.Color.Honeydew
         Me.GtotLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.GtotLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CByte(0))
+        ' 16 pt, not 18: Mono draws no text at all where an 18 pt line is taller than this box.
+        Me.GtotLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 16F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CByte(0))
         Me.GtotLabel.ForeColor = System.Drawing.Color.FromArgb((CByte(64)), (CByte(64)), (CByte(64)))
         Me.GtotLabel.Location = New System.Drawing.Point(587, 360)
         Me.GtotLabel.Name = "GtotLabel"

@@ -147,6 +147,53 @@ hell:
     End Sub
 
     ''' <summary>
+    ''' Moves a sale line's stock and sales: the part's stock in its stock file (FileName0 plus
+    ''' ".Pbf", record recordNum0) drops by the line's quantity, times linkQty0 for a linked part, and
+    ''' the quantity and value (Sell0 times quantity) go on month mon of the part's record in that
+    ''' year's sales file (FileName0, the year, ".sal"). back = 1 puts the line back, as abort and the
+    ''' edits do with a line's old state. A line with no file or record (typed in, an adjustment)
+    ''' moves nothing. The till passes 0 and "N" as doc and hire at every call. partrec0 is kept.
+    ''' </summary>
+    Public Sub AdjustStockAndSales(ByVal doc As Integer, ByVal line As PosLine, ByVal hire As String, ByVal mon As Integer, ByVal year As Integer, ByVal back As Integer)
+        Dim keep As PartRec = partrec0
+        Dim rec As Integer = Val(line.recordNum0)
+        Dim endi As Integer
+        Dim stockQty As Decimal
+        Dim saleQty As Decimal
+        Dim m As Integer
+
+        If Trim(line.FileName0) = "" Or rec < 1 Then Exit Sub
+        saleQty = Val(line.Qty0)
+        stockQty = saleQty
+        If Val(line.linkQty0) <> 0 Then stockQty = saleQty * Val(line.linkQty0)
+        If back = 1 Then
+            saleQty = -saleQty
+            stockQty = -stockQty
+        End If
+
+        loadone(Trim(line.FileName0) & ".Pbf", endi, rec, 1, 416)
+        If endi >= rec Then
+            partrec0.Stock0 = (Val(partrec0.Stock0) - stockQty).ToString
+            saveone(Trim(line.FileName0) & ".Pbf", endi, rec, 1, 416)
+        End If
+
+        Dim saleFile As String = Trim(line.FileName0) & year & ".sal"
+        ReDim salefileRec0.salesmonth0(11)
+        loadone(saleFile, endi, rec, 24, 264)
+        ' A part's first sale of the year starts its record at nothing sold.
+        If endi < rec Then
+            For m = 0 To 11
+                salefileRec0.salesmonth0(m).qty0 = "0"
+                salefileRec0.salesmonth0(m).value0 = "0"
+            Next m
+        End If
+        salefileRec0.salesmonth0(mon - 1).qty0 = (Val(salefileRec0.salesmonth0(mon - 1).qty0) + stockQty).ToString
+        salefileRec0.salesmonth0(mon - 1).value0 = Format(Val(salefileRec0.salesmonth0(mon - 1).value0) + saleQty * Val(line.Sell0), "0.00")
+        saveone(saleFile, endi, rec, 24, 264)
+        partrec0 = keep
+    End Sub
+
+    ''' <summary>
     ''' typ selects the file. 2 is categories, 4 is users, 7 is deposits and 8 is banks. For typ 4,
     ''' openname is a full path, not relative to NetPath.
     ''' </summary>

@@ -221,6 +221,38 @@ errorHandler:
 
     End Sub
 
+    ''' <summary>
+    ''' Builds q more of the kit in partrec0, as its build list says (Loadbuild reads the list from
+    ''' the stock file's name, the kit's record number and ".bld", "Stock5.bld" for record 5 of
+    ''' Stock.Pbf): each build item's stock in the stock file drops by q times its quantity in the
+    ''' list, and the kit's stock rises by q. An item Loadbuild marked with "*" no longer matches its
+    ''' record and is left alone. partrec0 is the kit again afterwards.
+    ''' </summary>
+    Public Sub Buildmore(ByVal q As Decimal)
+        Dim kit As PartRec = partrec0
+        Dim kitrec As Integer = Val(kit.recordNum0)
+        Dim endi As Integer
+        Dim ret As Integer
+        Dim rec As Integer
+        Dim b As Integer
+
+        Loadbuild(FILENAME & kitrec & ".bld", endi, buildln)
+        For b = 1 To endi
+            If Mid(PartBuild0(b).partname0, 1, 1) <> "*" Then
+                rec = Val(PartBuild0(b).Partfilenum0)
+                loadone(FILENAME & ".Pbf", ret, rec, 1, 416)
+                partrec0.Stock0 = (Val(partrec0.Stock0) - q * Val(PartBuild0(b).PartQty0)).ToString
+                saveone(FILENAME & ".Pbf", ret, rec, 1, 416)
+                part0(rec) = partrec0
+            End If
+        Next b
+        loadone(FILENAME & ".Pbf", ret, kitrec, 1, 416)
+        partrec0.Stock0 = (Val(partrec0.Stock0) + q).ToString
+        saveone(FILENAME & ".Pbf", ret, kitrec, 1, 416)
+        kit.Stock0 = partrec0.Stock0
+        partrec0 = kit
+    End Sub
+
     Sub LoadNetPath(ByVal pathnew As String)
 
 

@@ -16,6 +16,7 @@ Public Class utilform
     Friend WithEvents discountBut As New Button
     Friend WithEvents dollarPanel As New Panel
     Friend WithEvents costLabel As New Label
+    Friend WithEvents dollarLabel As New Label
     Friend WithEvents payPanel As New Panel
     Friend WithEvents payLabel As New Label
     Friend WithEvents card1ck As New CheckBox
@@ -47,6 +48,10 @@ Public Class utilform
         discountBut.SetBounds(130, 120, 110, 30) : discountBut.Text = "% Discount"
         dollarPanel.SetBounds(250, 120, 30, 30)
         costLabel.SetBounds(10, 160, 380, 24)
+        dollarPanel.Controls.Add(dollarLabel)
+        dollarLabel.Dock = DockStyle.Fill : dollarLabel.Text = "$"
+        dollarLabel.Font = New Font(dollarLabel.Font.FontFamily, 14, FontStyle.Bold)
+        dollarPanel.Visible = False : costLabel.Visible = False : discountBut.Visible = False
         inputPanel.Controls.AddRange(New Control() {InputLabel, TextBox, okBut, canBut, ExTaxKey, discountBut, dollarPanel, costLabel})
         payPanel.SetBounds(0, 0, 520, 330)
         payPanel.Visible = False
@@ -63,6 +68,45 @@ Public Class utilform
     Private Sub canBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles canBut.Click
         Rub = ""
         Close()
+    End Sub
+
+    ' The text box has the focus and its text is selected each time the input shows, so what is
+    ' typed replaces the value offered.
+    Private Sub input_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
+        If inputPanel.Visible Then
+            TextBox.Select()
+            TextBox.SelectAll()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The price typed is without tax: the default tax rate is added to it, as X does in the sale's
+    ''' price boxes. 10 at 10 % gives 11.
+    ''' </summary>
+    Private Sub ExTaxKey_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExTaxKey.Click
+        Dim amount As Decimal = Val(TextBox.Text)
+        amount = amount + amount * Val(AllSetup0.taxdefault0) / 100
+        TextBox.Text = Format(amount, "0.00##")
+        TextBox.Select()
+        TextBox.SelectionStart = TextBox.Text.Length
+    End Sub
+
+    ''' <summary>
+    ''' The number typed is a percent off the price offered (subtot): 10 on 45.00 gives 40.50, which
+    ''' the sale then notes as a discount.
+    ''' </summary>
+    Private Sub discountBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles discountBut.Click
+        TextBox.Text = Format(subtot - subtot * Val(TextBox.Text) / 100, "0.00")
+        TextBox.Select()
+        TextBox.SelectionStart = TextBox.Text.Length
+    End Sub
+
+    ' X typed after a price works the ex tax key while it is shown.
+    Private Sub TextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox.KeyDown
+        If e.KeyCode = Keys.X And ExTaxKey.Visible Then
+            e.SuppressKeyPress = True
+            ExTaxKey.PerformClick()
+        End If
     End Sub
 
     Public Sub onActBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles onActBut.Click
