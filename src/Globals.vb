@@ -912,12 +912,15 @@ Public Module PosGlobals
     End Function
 
     ''' <summary>
-    ''' The on-screen keys' insert: text with ins put in at position pos (0 based) of a text ln long.
+    ''' The on-screen keys' insert: text with ins put in at position pos (0 based) of a text ln long;
+    ''' pos moves on past ins, where the keys put the caret back.
     ''' </summary>
-    Public Function edittext(ByVal text As String, ByVal ins As String, ByVal pos As Integer, ByVal ln As Integer) As String
+    Public Function edittext(ByVal text As String, ByVal ins As String, ByRef pos As Integer, ByVal ln As Integer) As String
         If pos < 0 Then pos = 0
         If pos > ln Then pos = ln
-        Return text.Substring(0, pos) & ins & text.Substring(pos)
+        Dim at As Integer = pos
+        pos = pos + Len(ins)
+        Return text.Substring(0, at) & ins & text.Substring(at)
     End Function
 
     ''' <summary>

@@ -122,9 +122,10 @@ FindNext:
         ' Rounds to cents before tax and the stored prices are derived from it.
         sell = Format(sell, "0.00")
         tax = GettaxonsubF(sell, ivTotAmt - ivcashout, ivTotTax)
-        ' Skipped when zero so the division cannot fail. The result goes into the 4-character tax
+        ' Skipped when zero so the division cannot fail. The result, the rate that gives the line
+        ' its tax share (tax over the amount without it, in percent), goes into the 4-character tax
         ' field.
-        If tax <> 0 Then tax = (sell - tax) / tax
+        If tax <> 0 Then tax = tax * 100 / (sell - tax)
         cleanposbot(posBot0.posItem0(botrecnum))
         ' Fields are fixed width, so each gets padded blanks or text of its set length.
         posBot0.posItem0(botrecnum).recordNum0 = Space(5)
