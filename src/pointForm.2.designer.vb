@@ -612,7 +612,8 @@ Partial Class pointForm
         Me.filebox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.filebox.Location = New System.Drawing.Point(621, 25)
         Me.filebox.Name = "filebox"
-        Me.filebox.Size = New System.Drawing.Size(80, 15)
+        ' 19 pixels high, not 15: Mono draws no text where the line is taller than the box.
+        Me.filebox.Size = New System.Drawing.Size(80, 19)
         Me.filebox.TabIndex = 149
         Me.filebox.Text = "00000000"
         Me.filebox.TextAlign = System.Drawing.ContentAlignment.BottomCenter

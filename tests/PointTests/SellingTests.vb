@@ -202,6 +202,24 @@ Public Class SellingTests
             f.Close()
         End Try
     End Sub
+    ' J2: a "%" entry of the stock list stands for another part number: scanning it rescans that
+    ' number and adds that part.
+    <Fact>
+    Public Sub PercentEntryAddsThePartItNames()
+        Till.NewCompany()
+        File.AppendAllText(Path.Combine("company", "Stock.Pbf"), (Space(20) & "NAILBOX".PadRight(15) & "%NAIL50").PadRight(416))
+        Dim f As New pointForm()
+        f.Show()
+        Application.DoEvents()
+        Try
+            Scan(f, "NAILBOX")
+            Assert.Equal("NAIL50 1 12.5", Line(0))
+            Assert.Equal("99", Stock(1))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     ' J3: F3 opens the stock list; a find by description lists the matching parts, refine narrows
     ' them, the chosen part's details and picture show, and selecting it adds it to the sale.
     <Fact>
