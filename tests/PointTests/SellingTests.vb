@@ -8,7 +8,7 @@ Public Class SellingTests
 
     ' Raises a control's own event (key, mouse) as Windows Forms does, so its joined handlers run.
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
         Application.DoEvents()
     End Sub
 
@@ -25,12 +25,22 @@ Public Class SellingTests
         Next
     End Sub
 
+    ' Starts the till on a new copy of the sample company changed by change first.
+    Private Shared Function StartWith(ByVal change As Action) As pointForm
+        Till.NewCompany()
+        change()
+        Dim f As New pointForm()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
     Private Shared Sub Scan(ByVal f As pointForm, ByVal number As String)
         f.scanBox.Text = number
         Raise(f.scanBox, "OnKeyDown", New KeyEventArgs(Keys.Return))
     End Sub
 
-    ' Answers the next input dialog (utilform) with text, or the next message box with result.
+    ' Answers the next input dialog (utilform) with text.
     Private Shared Sub Answer(ByVal text As String)
         Till.WhenDialog(Sub(d)
                             CType(d, utilform).TextBox.Text = text
@@ -38,6 +48,7 @@ Public Class SellingTests
                         End Sub)
     End Sub
 
+    ' Answers the next message box with result, handing its text to said.
     Private Shared Sub Reply(ByVal result As DialogResult, Optional ByVal said As Action(Of String) = Nothing)
         Till.WhenDialog(Sub(box)
                             If said IsNot Nothing Then said(Till.MessageText(box))
@@ -135,20 +146,27 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J2: the price follows the rate (trade 38.00 for the paint) and tax exemption takes the tax
-    ' out of it; a part with no price asks it, and the ex tax key adds the tax to what is typed.
+    ' J2: the price follows the rate (trade 38.00 for the paint); tax exemption takes the tax out
+    ' of it, the tax in the price (GST) or, for a part taxed before its markup, the tax on its
+    ' cost; a part with no price asks it, and the ex tax key adds the tax to what is typed.
     <Fact>
     Public Sub PriceFollowsRateExemptionAndAskedPrice()
-        Dim f As pointForm = Till.Start()
+        Dim f As pointForm = StartWith(Sub()
+                                           ' PAINT4L (record 4, cost 25.00) taxed before its markup.
+                                           Dim stock As String = File.ReadAllText(Path.Combine("company", "Stock.Pbf"))
+                                           File.WriteAllText(Path.Combine("company", "Stock.Pbf"), stock.Remove(3 * 416 + 305, 1).Insert(3 * 416 + 305, "1"))
+                                       End Sub)
         Try
             f.TradeCk.Checked = True
             Scan(f, "PAINT4L")
             Assert.Equal("PAINT4L 1 38", Line(0))
             f.RetailCk.Checked = True
             f.taxexempCk.Checked = True
-            Scan(f, "PAINT4L")
-            Assert.Equal("PAINT4L 1 40.9091", Line(1))
+            Scan(f, "NAIL50")
+            Assert.Equal("NAIL50 1 11.3636", Line(1))
             Assert.Equal("0", Trim(posBot0.posItem0(1).tax0))
+            Scan(f, "PAINT4L")
+            Assert.Equal("PAINT4L 1 42.5", Line(2))
             f.taxexempCk.Checked = False
             Till.WhenDialog(Sub(d)
                                 Dim u As utilform = CType(d, utilform)
@@ -157,7 +175,7 @@ Public Class SellingTests
                                 u.okBut.PerformClick()
                             End Sub)
             Scan(f, "CUT")
-            Assert.Equal("CUT 1 22", Line(2))
+            Assert.Equal("CUT 1 22", Line(3))
         Finally
             f.Close()
         End Try
@@ -206,11 +224,7 @@ Public Class SellingTests
     ' number and adds that part.
     <Fact>
     Public Sub PercentEntryAddsThePartItNames()
-        Till.NewCompany()
-        File.AppendAllText(Path.Combine("company", "Stock.Pbf"), (Space(20) & "NAILBOX".PadRight(15) & "%NAIL50").PadRight(416))
-        Dim f As New pointForm()
-        f.Show()
-        Application.DoEvents()
+        Dim f As pointForm = StartWith(Sub() File.AppendAllText(Path.Combine("company", "Stock.Pbf"), (Space(20) & "NAILBOX".PadRight(15) & "%NAIL50").PadRight(416)))
         Try
             Scan(f, "NAILBOX")
             Assert.Equal("NAIL50 1 12.5", Line(0))
@@ -220,8 +234,9 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J3: F3 opens the stock list; a find by description lists the matching parts, refine narrows
-    ' them, the chosen part's details and picture show, and selecting it adds it to the sale.
+    ' J3: F3 opens the stock list; a column header sorts it; a find by description lists the
+    ' matching parts, refine narrows them, the chosen part's details and picture show, and
+    ' selecting it adds it to the sale.
     <Fact>
     Public Sub FindRefineAndSelectAddsThePart()
         Dim f As pointForm = Till.Start()
@@ -229,6 +244,9 @@ Public Class SellingTests
             Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F3))
             Assert.True(f.stockpanel.Visible)
             Assert.Equal(8, f.PartsList.VirtualListSize)
+            Raise(f.PartsList, "OnColumnClick", New ColumnClickEventArgs(2))
+            Assert.Equal("Claw hammer", Trim(f.PartsList.Items(0).SubItems(2).Text))
+            Assert.Equal("Shelf kit", Trim(f.PartsList.Items(7).SubItems(2).Text))
             f.findbox.Text = "hammer"
             Raise(f.findbox, "OnKeyDown", New KeyEventArgs(Keys.Return))
             Assert.Equal(2, f.PartsList.VirtualListSize)
