@@ -149,12 +149,13 @@ hell:
     ''' <summary>
     ''' Moves a sale line's stock and sales: the part's stock in its stock file (FileName0 plus
     ''' ".Pbf", record recordNum0) drops by the line's quantity, times linkQty0 for a linked part, and
-    ''' the quantity and value (Sell0 times quantity) go on month mon of the part's record in that
-    ''' year's sales file (FileName0, the year, ".sal"). back = 1 puts the line back, as abort and the
-    ''' edits do with a line's old state. A line with no file or record (typed in, an adjustment)
-    ''' moves nothing. The till passes 0 and "N" as doc and hire at every call. partrec0 is kept.
+    ''' that quantity and the line's value (Sell0 times its quantity) go on month mon of the part's
+    ''' record in that year's sales file (FileName0, the year, ".sal"). back = 1 puts the line
+    ''' back, as abort and the edits do with a line's old state. A line with no file or record
+    ''' (typed in, an adjustment) moves nothing. mode and code are 0 and "N" at every call in the
+    ''' till, which asks for no other move than this. partrec0 is kept.
     ''' </summary>
-    Public Sub AdjustStockAndSales(ByVal doc As Integer, ByVal line As PosLine, ByVal hire As String, ByVal mon As Integer, ByVal year As Integer, ByVal back As Integer)
+    Public Sub AdjustStockAndSales(ByVal mode As Integer, ByVal line As PosLine, ByVal code As String, ByVal mon As Integer, ByVal year As Integer, ByVal back As Integer)
         Dim keep As PartRec = partrec0
         Dim rec As Integer = Val(line.recordNum0)
         Dim endi As Integer
