@@ -908,7 +908,7 @@ Public Module PosGlobals
     ''' </summary>
     Public Function GettaxonsubF(ByVal amount As Decimal, ByVal total As Decimal, ByVal totaltax As Decimal) As Decimal
         If total = 0 Then Return 0
-        Return Decimal.Round(amount * totaltax / total, 2)
+        Return amount * totaltax / total
     End Function
 
     ''' <summary>
