@@ -186,15 +186,15 @@ Public Class HotKeyHoldListTests
     End Sub
 
     ' J17: with the till empty the list button lists the book's invoices; choosing an account
-    ' invoice loads it into the till (its number and customer) and goes on to payment.
+    ' invoice loads it into the till (number, customer, lines, total) and payment takes its
+    ' balance: the same book invoice is then paid.
     <Fact>
-    Public Sub InvoiceListShowsAnAccountInvoiceAndLoadsIt()
+    Public Sub InvoiceListLoadsAnAccountInvoiceAndPaymentTakesItsBalance()
         Till.NewCompany()
         Dim f As pointForm = Global.Point.My.MyProject.Forms.pointForm
         f.Show()
         Application.DoEvents()
-        Dim row As String = ""
-        Dim paying As Boolean = False
+        Dim row As String = "", loaded As String = ""
         Try
             IvTopRec0 = New InvTop With {.IPre0 = "A", .Stat0 = "N", .Actnum0 = "00002", .name0 = "Smith Builders",
                 .rate0 = "T", .IDay0 = "03", .IMonth0 = "01", .IYear0 = "2026", .invTotal0 = "63.00", .PartPaid0 = "0", .Staff0 = "01"}
@@ -202,28 +202,34 @@ Public Class HotKeyHoldListTests
             For n As Integer = 0 To 19
                 cleanposbot(IvBot10.line0(n))
             Next
-            IvBot10.line0(0).partnum0 = "NAIL50" : IvBot10.line0(0).Qty0 = "2" : IvBot10.line0(0).Sell0 = "12.50"
-            IvBot10.line0(1).partnum0 = "PAINT4L" : IvBot10.line0(1).Qty0 = "1" : IvBot10.line0(1).Sell0 = "38.00"
+            IvBot10.line0(0).partnum0 = "NAIL50" : IvBot10.line0(0).Qty0 = "2" : IvBot10.line0(0).Sell0 = "12.50" : IvBot10.line0(0).tax0 = "10"
+            IvBot10.line0(1).partnum0 = "PAINT4L" : IvBot10.line0(1).Qty0 = "1" : IvBot10.line0(1).Sell0 = "38.00" : IvBot10.line0(1).tax0 = "10"
             saveone("Ainvtop.iv4", 0, 1, 20, IvTopLn)
             saveone("Ainvbot.iv4", 0, 1, 21, IvbotLn)
             Till.WhenDialog(Sub(d)
                                 Dim l As listForm = CType(d, listForm)
                                 row = String.Join("|", l.invList.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))
                                 Till.WhenDialog(Sub(pay)
-                                                    paying = True
-                                                    P = 0
-                                                    pay.DialogResult = DialogResult.Yes
+                                                    Dim u As utilform = CType(pay, utilform)
+                                                    loaded = Trim(PosTop0.invoiceNo0) & "|" & f.nameBox.Text & "|" & f.partBox1.Text & "|" & f.partBox2.Text & "|" & Trim(PosTop0.total0)
+                                                    Till.WhenDialog(Sub(amount)
+                                                                        u.TextBox.Text = "63"
+                                                                        u.okBut.PerformClick()
+                                                                    End Sub)
+                                                    u.cashCk.Checked = True
+                                                    u.paidSaleBut.PerformClick()
                                                 End Sub)
                                 l.invList.Items(0).Selected = True
                                 l.loadBut.PerformClick()
                             End Sub)
             f.listInvBut.PerformClick()
             Assert.Equal("A1|03-01-2026|Smith Builders|63.00|Account", row)
-            Assert.Equal("A1", Trim(PosTop0.invoiceNo0))
-            Assert.Equal("1", PosTop0.loadedInv0)
-            Assert.Equal("Smith Builders", f.nameBox.Text)
-            Assert.Equal(2, custrecnum)
-            Assert.True(paying)
+            Assert.Equal("A1|Smith Builders|NAIL50|PAINT4L|63.00", loaded)
+            Assert.Equal(IvTopLn, New FileInfo(Path.Combine("company", "Ainvtop.iv4")).Length)
+            loadInvoice("A", 1)
+            Assert.Equal("P", IvTopRec0.Stat0)
+            Assert.Equal("Cash", Trim(IvTopRec0.PaymentType0))
+            Assert.Equal("", f.partBox1.Text)
             Assert.Equal(0, listreturn)
         Finally
             f.Close()
