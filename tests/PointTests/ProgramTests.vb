@@ -33,8 +33,8 @@ Public Class ProgramTests
     End Sub
 
     ' J22: exit offers to abort the open sale (No keeps the till), then saves the emptied sale and
-    ' ends the program. Exit ends the process, so the till runs as its own program here, on a
-    ' display of its own the size of a till's screen, clicked with xdotool.
+    ' ends the program. Exit ends the process, so the till runs as its own program here, started
+    ' as README starts it, on a display of its own, clicked with xdotool.
     <Fact>
     Public Sub ExitOffersToAbortThenSavesTheSaleAndEnds()
         Dim dir As String = Till.NewCompany()
@@ -51,6 +51,7 @@ Public Class ProgramTests
         saveone("Curbot1.pos", 0, 1, 27, posbotln)
         saveone("Curtop1.pos", 0, 1, 28, postopln)
         Dim script As String = String.Join(vbLf, New String() {
+            "export FONTCONFIG_FILE='" & Path.Combine(Path.GetDirectoryName(Till.SampleData), "mono-fonts.conf") & "'",
             "timeout 40 mono '" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Point.exe") & "' & point=$!",
             "find() { timeout 20 xdotool search --sync --onlyvisible --name ""$1"" | head -1; }",
             "click() { xdotool mousemove --window $(find ""$1"") 5 5 click 1; sleep 1; }",
