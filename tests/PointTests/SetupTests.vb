@@ -9,7 +9,7 @@ Public Class SetupTests
     End Sub
 
     ' J19: setup (F8) shows the day's cash less cash out; hide lay-by and quick cash ticked there
-    ' are stored, hide the payment form's lay-by button and are there again after a restart.
+    ' are stored, hide the payment form's lay-by button (F9) and are there again after a restart.
     <Fact>
     Public Sub SetupShowsTheDaysCashAndKeepsAndAppliesItsSettings()
         Dim f As pointForm = Till.Start()
@@ -28,8 +28,17 @@ Public Class SetupTests
                             End Sub)
             Press(f, Keys.F8)
             Assert.Equal("45.00", cash)
-            Assert.False(forms.utilform.layByBut.Visible)
-            Assert.Equal(forms.utilform.layByBut.Location, forms.utilform.exitPay.Location)
+            f.scanBox.Text = "NAIL50"
+            f.ScanOkBut.PerformClick()
+            Dim layby As Boolean = True
+            Till.WhenDialog(Sub(d)
+                                Dim u As utilform = CType(d, utilform)
+                                layby = u.layByBut.Visible
+                                Assert.Equal(u.layByBut.Location, u.exitPay.Location)
+                                u.exitPay.PerformClick()
+                            End Sub)
+            Press(f, Keys.F9)
+            Assert.False(layby)
         Finally
             f.Close()
         End Try
