@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Asks for a PIN. password names the PIN asked (9 POS, 14 POS change, 17 archives, 18 POS
-''' setup); it stays as it is when the typed PIN matches and is set to 0 otherwise.
+''' setup); it stays as it is when the typed PIN matches and is set to 0 otherwise, also when the
+''' dialog is closed any other way than by its OK button.
 ''' </summary>
 Public Class PasswordForm
     Inherits System.Windows.Forms.Form
@@ -23,6 +24,7 @@ Public Class PasswordForm
         Controls.AddRange(New Control() {Label2, pinBox, okBut, canBut})
         AcceptButton = okBut
         CancelButton = canBut
+        ActiveControl = pinBox
     End Sub
 
     Private Sub okBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles okBut.Click
@@ -32,13 +34,17 @@ Public Class PasswordForm
         If password = 17 Then pin = pinSetup0.pinArchive0
         If password = 18 Then pin = pinSetup0.pinPosSetup0
         If Trim(pinBox.Text) = "" Or Trim(pinBox.Text) <> Trim(pin) Then password = 0
-        pinBox.Text = ""
-        Close()
+        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub canBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles canBut.Click
-        password = 0
+        DialogResult = DialogResult.Cancel
+    End Sub
+
+    ' Cancel, Escape, the title bar's close box and Alt+F4 all refuse: only OK keeps password.
+    Private Sub PasswordForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If DialogResult <> DialogResult.OK Then password = 0
         pinBox.Text = ""
-        Close()
+        ActiveControl = pinBox
     End Sub
 End Class

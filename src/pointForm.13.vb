@@ -57,6 +57,9 @@ Partial Public Class pointForm
             TradeCk.BackgroundImage = My.Resources.butinorg
         Else : TradeCk.BackgroundImage = Nothing
         End If
+        ' The picked account's due, overdue and total show by the book box unless "don't show
+        ' outstanding" is ticked.
+        odueCk_Click(Nothing, Nothing)
 
         Dim filen As String = "ANameMemo" + ".bw1"
         loadone(filen, 0, custrecnum, 11, 256)
