@@ -1,0 +1,257 @@
+Imports System.Reflection
+
+<Collection("till")>
+Public Class CustomerTests
+    ' A check box clicked as a user clicks it: it toggles, then its Click handler runs.
+    Private Shared Sub ClickBox(ByVal box As CheckBox)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
+    End Sub
+
+    ' The till adds stock part n to the sale as a scan does (AddPartToInv).
+    Private Shared Sub AddPart(ByVal f As pointForm, ByVal n As Integer)
+        GetType(pointForm).GetField("partrecnum", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, n)
+        GetType(pointForm).GetMethod("AddPartToInv", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+    End Sub
+
+    ' Answers the customer list: types text in its find box and presses OK (or Cancel).
+    Private Shared Sub AnswerList(ByVal typed As String, Optional ByVal ok As Boolean = True, Optional ByVal seen As List(Of String) = Nothing)
+        Till.WhenDialog(Sub(d)
+                            Dim c = DirectCast(d, custForm)
+                            If seen IsNot Nothing Then
+                                For Each item In c.custList.Items
+                                    seen.Add(CStr(item))
+                                Next
+                            End If
+                            c.findbox.Text = typed
+                            If ok Then c.okBut.PerformClick() Else c.canBut.PerformClick()
+                        End Sub)
+    End Sub
+
+    Private Shared Function Restart(ByVal f As pointForm) As pointForm
+        f.Close()
+        Dim g As New pointForm()
+        g.Show()
+        Application.DoEvents()
+        Return g
+    End Function
+
+    ' J10: the list picks the trade account by typed name; its details and rate show, the sale
+    ' carries them when done, and a part added after is priced at trade.
+    <Fact>
+    Public Sub CustomerListPicksTheTradeAccount()
+        Dim f As pointForm = Till.Start()
+        Try
+            f.custBut.PerformClick()
+            AnswerList("smi")
+            f.CustListBut.PerformClick()
+            Assert.Equal("Smith Builders", f.nameBox.Text)
+            Assert.Equal("12 Trade Street", f.addBox.Text)
+            Assert.Equal("07 5550 1234", f.phBox.Text)
+            Assert.Equal("Account No.2 Customer Details", f.customerLabel.Text)
+            Assert.True(f.TradeCk.Checked)
+            f.custdoneBut.PerformClick()
+            Assert.Equal("T", PosTop0.rate0)
+            Assert.Equal(2, CInt(Val(PosTop0.actnum0)))
+            Assert.Equal("Smith Builders", f.CustNameLabel.Text)
+            AddPart(f, 4)
+            Assert.Equal("PAINT4L", Trim(posBot0.posItem0(0).partnum0))
+            Assert.Equal(38D, CDec(Val(posBot0.posItem0(0).Sell0)))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' J10: tax exemption is kept with the sale and a part added after it carries no tax.
+    <Fact>
+    Public Sub TaxExemptSaleAddsPartsWithoutTax()
+        Dim f As pointForm = Till.Start()
+        Try
+            f.custBut.PerformClick()
+            ClickBox(f.taxexempCk)
+            f.custdoneBut.PerformClick()
+            Assert.Equal("1", PosTop0.taxempt0)
+            AddPart(f, 1)
+            Assert.Equal(0, Val(posBot0.posItem0(0).tax0))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' J10: add customer makes a named account that the list still shows after a restart; a
+    ' cancelled list leaves the sale's customer as it was.
+    <Fact>
+    Public Sub AddedCustomerStaysAfterRestart()
+        Dim f As pointForm = Till.Start()
+        Try
+            f.custBut.PerformClick()
+            AnswerList("brown plumbing")
+            f.addCustBut.PerformClick()
+            Assert.Equal("Brown Plumbing", f.nameBox.Text)
+            Assert.Equal("Account No.5 Customer Details", f.customerLabel.Text)
+            Assert.Equal(0, custeditTag)
+            f.custdoneBut.PerformClick()
+
+            f = Restart(f)
+            Dim seen As New List(Of String)
+            f.custBut.PerformClick()
+            AnswerList("jones", False, seen)
+            f.CustListBut.PerformClick()
+            Assert.Contains(seen, Function(s) s.StartsWith("00005  Brown Plumbing"))
+            Assert.Equal(5, custrecnum)
+            Assert.Equal("Brown Plumbing", f.nameBox.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' J10: picking an account shows its memo (starting with "*") and the due, overdue and total
+    ' of its unpaid invoices in the books listed in the book box.
+    <Fact>
+    Public Sub PickedAccountShowsMemoAndOutstanding()
+        Dim f As pointForm = Till.Start()
+        Try
+            ' Two unpaid account invoices of Green Wholesale (4) in book A: one due in 14 days,
+            ' one long overdue, written by the till's own writer.
+            IvTopRec0 = New InvTop With {.IPre0 = "A", .Stat0 = "N", .Actnum0 = "    4", .term0 = "14", .md0 = "D",
+                .IDay0 = dateday0, .IMonth0 = datemonth0, .IYear0 = dateyear0, .invTotal0 = "110.00", .PartPaid0 = "10.00"}
+            saveone("Ainvtop.iv4", 0, 1, 20, IvTopLn)
+            IvTopRec0 = New InvTop With {.IPre0 = "A", .Stat0 = "N", .Actnum0 = "    4", .term0 = "14", .md0 = "D",
+                .IDay0 = "01", .IMonth0 = "01", .IYear0 = "2020", .invTotal0 = "50.00", .PartPaid0 = "0"}
+            saveone("Ainvtop.iv4", 0, 2, 20, IvTopLn)
+            Dim memo As String = ""
+            f.custBut.PerformClick()
+            Till.WhenDialog(Sub(d)
+                                Till.WhenDialog(Sub(box)
+                                                    memo = Till.MessageText(box)
+                                                    box.Close()
+                                                End Sub)
+                                DirectCast(d, custForm).findbox.Text = "green"
+                                DirectCast(d, custForm).okBut.PerformClick()
+                            End Sub)
+            f.CustListBut.PerformClick()
+            Assert.Contains("*Pays by the 20th", memo)
+            Assert.Equal("A", f.bookBox.Text)
+            Assert.Equal(Format(100D, "c"), f.duebox.Text)
+            Assert.Equal(Format(50D, "c"), f.oduebox.Text)
+            Assert.Equal(Format(150D, "c"), f.totbox.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' J11: the staff view picks another salesperson, who shows and is saved with the sale; a
+    ' renamed salesperson and the till's default user are kept after a restart.
+    <Fact>
+    Public Sub StaffViewPicksRenamesAndSetsDefault()
+        Dim f As pointForm = Till.Start()
+        Try
+            f.staffBut.PerformClick()
+            f.salesCombo.SelectedIndex = 1
+            Till.WhenDialog(Sub(name)
+                                Till.WhenDialog(Sub(mail)
+                                                    mail.AcceptButton.PerformClick()
+                                                End Sub)
+                                name.Controls.OfType(Of TextBox)().First().Text = "bob builder"
+                                name.AcceptButton.PerformClick()
+                            End Sub)
+            f.UserChangeBut.PerformClick()
+            f.saveUserBut.PerformClick()
+            f.staffOKBut.PerformClick()
+            Assert.Equal("Bob Builder", f.StaffLabel.Text)
+            loadone("Curtop1.pos", 0, 1, 28, postopln)
+            Assert.Equal("02", PosTop0.Staff0)
+
+            f = Restart(f)
+            Assert.Equal("02 - Bob Builder", Trim(f.salesCombo.Items(1)))
+            Assert.Equal("Bob Builder", f.StaffLabel.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' J12: every setting on the main screen is stored and comes back after a restart.
+    <Fact>
+    Public Sub MainScreenSettingsSurviveRestart()
+        Dim boxes = Function(g As pointForm) New CheckBox() {g.AskQutCk, g.AskPriceCk, g.AskDisCk, g.DCollateCk, g.partnumCk,
+            g.descripCk, g.catalogCk, g.groupCk, g.noteCk, g.FindRetCk, g.AskcustCk, g.ShowCustListCk, g.odueCk, g.UserInputCk, g.LockStaffCk}
+        Dim f As pointForm = Till.Start()
+        Try
+            Dim before = boxes(f).Select(Function(b) b.Checked).ToArray()
+            ' Each view's boxes are clicked with that view shown: scan, find, customer, staff.
+            Dim views = {Sub() f.scanBut.PerformClick(), Sub() f.findBut.PerformClick(), Sub() f.custBut.PerformClick(), Sub() f.staffBut.PerformClick()}
+            Dim firsts = {0, 4, 10, 13, 15}
+            For v As Integer = 0 To 3
+                views(v)()
+                For n As Integer = firsts(v) To firsts(v + 1) - 1
+                    ClickBox(boxes(f)(n))
+                Next
+                If v = 1 Then f.savefindsetBut.PerformClick()
+            Next
+            ' With ask customer and show the list on, the next start opens the customer list.
+            Dim lists As Integer = 0
+            Till.WhenDialog(Sub(d)
+                                lists += 1
+                                DirectCast(d, custForm).canBut.PerformClick()
+                            End Sub)
+            f = Restart(f)
+            Assert.Equal(1, lists)
+            Assert.Equal(before.Select(Function(c) Not c), boxes(f).Select(Function(b) b.Checked))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' J12 and the PIN rule: with a POS change PIN and the price lock set, the ask price setting
+    ' asks for the PIN; a wrong PIN leaves it as stored, the right one changes it.
+    <Fact>
+    Public Sub LockedSettingNeedsTheChangePin()
+        Dim f As pointForm = Till.Start()
+        Try
+            pinSetup0.pinChangePos0 = "5678"
+            posCompSetup0.pricePinLock0 = "1"
+            Dim label As String = ""
+            For Each pin In {"1111", "5678"}
+                Till.WhenDialog(Sub(d)
+                                    Dim p = DirectCast(d, PasswordForm)
+                                    label = p.Label2.Text
+                                    p.pinBox.Text = pin
+                                    p.okBut.PerformClick()
+                                End Sub)
+                ClickBox(f.AskPriceCk)
+                Assert.Equal("Pos Change Pin", label)
+                loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+                Assert.Equal(pin = "5678", f.AskPriceCk.Checked)
+                Assert.Equal(If(pin = "5678", "1", "0"), posCompSetup0.IAskPrice0)
+                posCompSetup0.pricePinLock0 = "1"
+            Next
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' The PIN rule: password keeps the PIN's code only when the PIN it names is typed; a wrong
+    ' or blank PIN, Cancel or closing the dialog sets it to 0.
+    <Fact>
+    Public Sub PinDialogKeepsPasswordOnlyForTheRightPin()
+        pinSetup0 = New PinSetupRec With {.pinPoint0 = "1234", .pinChangePos0 = "5678", .pinArchive0 = "2468", .pinPosSetup0 = "1357"}
+        Dim cases = {(9, "1234", 9), (14, "5678", 14), (17, "2468", 17), (18, "1357", 18), (18, "1234", 0), (9, "", 0), (14, "cancel", 0), (17, "close", 0)}
+        Dim p As New PasswordForm()
+        For Each c In cases
+            password = c.Item1
+            Till.WhenDialog(Sub(d)
+                                p.pinBox.Text = c.Item2
+                                If c.Item2 = "cancel" Then
+                                    p.canBut.PerformClick()
+                                ElseIf c.Item2 = "close" Then
+                                    p.Close()
+                                Else
+                                    p.okBut.PerformClick()
+                                End If
+                            End Sub)
+            p.ShowDialog()
+            Assert.Equal(c.Item3, password)
+            Assert.Equal("", p.pinBox.Text)
+        Next
+        p.Dispose()
+    End Sub
+End Class
