@@ -7,12 +7,6 @@ Public Class CustomerTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
     End Sub
 
-    ' The till adds stock part n to the sale as a scan does (AddPartToInv).
-    Private Shared Sub AddPart(ByVal f As pointForm, ByVal n As Integer)
-        GetType(pointForm).GetField("partrecnum", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, n)
-        GetType(pointForm).GetMethod("AddPartToInv", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
-    End Sub
-
     ' Answers the customer list: types text in its find box and presses OK (or Cancel).
     Private Shared Sub AnswerList(ByVal typed As String, Optional ByVal ok As Boolean = True, Optional ByVal seen As List(Of String) = Nothing)
         Till.WhenDialog(Sub(d)
@@ -36,7 +30,8 @@ Public Class CustomerTests
     End Function
 
     ' J10: the list picks the trade account by typed name; its details and rate show, the sale
-    ' carries them when done, and a part added after is priced at trade.
+    ' carries them when done, and a part scanned after is priced at trade; tax exemption ticked
+    ' in the customer view is kept with the sale and takes the tax out of later parts.
     <Fact>
     Public Sub CustomerListPicksTheTradeAccount()
         Dim f As pointForm = Till.Start()
@@ -53,25 +48,20 @@ Public Class CustomerTests
             Assert.Equal("T", PosTop0.rate0)
             Assert.Equal(2, CInt(Val(PosTop0.actnum0)))
             Assert.Equal("Smith Builders", f.CustNameLabel.Text)
-            AddPart(f, 4)
-            Assert.Equal("PAINT4L", Trim(posBot0.posItem0(0).partnum0))
+            f.scanBox.Text = "PAINT4L"
+            f.ScanOkBut.PerformClick()
             Assert.Equal(38D, CDec(Val(posBot0.posItem0(0).Sell0)))
-        Finally
-            f.Close()
-        End Try
-    End Sub
 
-    ' J10: tax exemption is kept with the sale and a part added after it carries no tax.
-    <Fact>
-    Public Sub TaxExemptSaleAddsPartsWithoutTax()
-        Dim f As pointForm = Till.Start()
-        Try
             f.custBut.PerformClick()
             ClickBox(f.taxexempCk)
             f.custdoneBut.PerformClick()
+            loadone("Curtop1.pos", 0, 1, 28, postopln)
             Assert.Equal("1", PosTop0.taxempt0)
-            AddPart(f, 1)
-            Assert.Equal(0, Val(posBot0.posItem0(0).tax0))
+            f.scanBox.Text = "NAIL50"
+            f.ScanOkBut.PerformClick()
+            Assert.Equal("NAIL50", Trim(posBot0.posItem0(1).partnum0))
+            Assert.Equal(11.3636D, CDec(Val(posBot0.posItem0(1).Sell0)))
+            Assert.Equal(0, Val(posBot0.posItem0(1).tax0))
         Finally
             f.Close()
         End Try
@@ -104,36 +94,43 @@ Public Class CustomerTests
         End Try
     End Sub
 
-    ' J10: picking an account shows its memo (starting with "*") and the due, overdue and total
-    ' of its unpaid invoices in the books listed in the book box.
+    ' J10: picking an account shows its memo (starting with "*") and, after an account sale, the
+    ' due, overdue and total of its unpaid invoices in the books named in the book box.
     <Fact>
     Public Sub PickedAccountShowsMemoAndOutstanding()
         Dim f As pointForm = Till.Start()
         Try
-            ' Two unpaid account invoices of Green Wholesale (4) in book A: one due in 14 days,
-            ' one long overdue, written by the till's own writer.
-            IvTopRec0 = New InvTop With {.IPre0 = "A", .Stat0 = "N", .Actnum0 = "    4", .term0 = "14", .md0 = "D",
-                .IDay0 = dateday0, .IMonth0 = datemonth0, .IYear0 = dateyear0, .invTotal0 = "110.00", .PartPaid0 = "10.00"}
-            saveone("Ainvtop.iv4", 0, 1, 20, IvTopLn)
+            Dim memo As String = ""
+            Dim pickGreen = Sub()
+                                f.custBut.PerformClick()
+                                Till.WhenDialog(Sub(d)
+                                                    Till.WhenDialog(Sub(box)
+                                                                        memo = Till.MessageText(box)
+                                                                        box.Close()
+                                                                    End Sub)
+                                                    DirectCast(d, custForm).findbox.Text = "green"
+                                                    DirectCast(d, custForm).okBut.PerformClick()
+                                                End Sub)
+                                f.CustListBut.PerformClick()
+                            End Sub
+            pickGreen()
+            Assert.Contains("*Pays by the 20th", memo)
+            f.custdoneBut.PerformClick()
+            f.scanBox.Text = "NAIL50"
+            f.ScanOkBut.PerformClick()
+            f.actBut.PerformClick()
+            ' An older unpaid invoice of the same account, long overdue, after it in book A.
             IvTopRec0 = New InvTop With {.IPre0 = "A", .Stat0 = "N", .Actnum0 = "    4", .term0 = "14", .md0 = "D",
                 .IDay0 = "01", .IMonth0 = "01", .IYear0 = "2020", .invTotal0 = "50.00", .PartPaid0 = "0"}
-            saveone("Ainvtop.iv4", 0, 2, 20, IvTopLn)
-            Dim memo As String = ""
-            f.custBut.PerformClick()
-            Till.WhenDialog(Sub(d)
-                                Till.WhenDialog(Sub(box)
-                                                    memo = Till.MessageText(box)
-                                                    box.Close()
-                                                End Sub)
-                                DirectCast(d, custForm).findbox.Text = "green"
-                                DirectCast(d, custForm).okBut.PerformClick()
-                            End Sub)
-            f.CustListBut.PerformClick()
+            saveone("Ainvtop.iv4", 0, CInt(FileLen(Path.Combine("company", "Ainvtop.iv4")) / IvTopLn) + 1, 20, IvTopLn)
+
+            memo = ""
+            pickGreen()
             Assert.Contains("*Pays by the 20th", memo)
             Assert.Equal("A", f.bookBox.Text)
-            Assert.Equal(Format(100D, "c"), f.duebox.Text)
+            Assert.Equal(Format(12.5D, "c"), f.duebox.Text)
             Assert.Equal(Format(50D, "c"), f.oduebox.Text)
-            Assert.Equal(Format(150D, "c"), f.totbox.Text)
+            Assert.Equal(Format(62.5D, "c"), f.totbox.Text)
         Finally
             f.Close()
         End Try
