@@ -370,10 +370,10 @@ Public Class EmailForm
 
     Private Sub SaveSettingsbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveSettingsbut.Click
         'Save the SMTP host and From addresses    
-        loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         pinSetup0.EmailSMTP0 = Trim(HostnameTxt.Text) & " "
         pinSetup0.EmailAdd0 = Trim(FromTxt.Text) & " "
-        saveone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         UserNameBox.Text = Trim(pinSetup0.smtpUser0)
         PassWordBox.Text = Trim(pinSetup0.smtpPassword0)
         portBox.Text = Trim(pinSetup0.port0)
@@ -822,13 +822,13 @@ Public Class EmailForm
             contact = Val(Strings.Right(toBoxcombo.SelectedItem.ToString, 4))
             If contact = 2 Then
 
-                loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+                loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
                 If pinSetup0.GetContacts0 = "1" Then
                     pinSetup0.GetContacts0 = "0"
                 Else
                     pinSetup0.GetContacts0 = "1"
                 End If
-                saveone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+                saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
                 getcontacts()
                 toBoxcombo.Refresh()
                 toBoxcombo.DroppedDown = True

@@ -13,7 +13,7 @@ Public Class MemoNewForm
             FromCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
             toCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
         Next
-        Dim FNAME2 As String = "PinSetup" & computer & ".fil"
+        Dim FNAME2 As String = "pinSetup" & computer & ".fil"
         reccount = 0
         Dim IX As Integer = 1
         loadone(FNAME2, reccount, IX, 26, pinsetupln)
