@@ -70,13 +70,27 @@ Public Class SetupTests
                             End Sub)
             Press(f, Keys.F2)
             Assert.Contains("Cash drawer on COM1 could not be opened", drawer)
+            ' While the pole is on, every till's pole timer writes to it (earlier tests' tills
+            ' too), so each message it gives is answered until the pole is off again.
+            Dim answer As EventHandler = Sub(s, e)
+                                             For n As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+                                                 Dim box As Form = Application.OpenForms(n)
+                                                 If box.Modal AndAlso box.Visible Then
+                                                     pole = Till.MessageText(box)
+                                                     box.Close()
+                                                     Exit Sub
+                                                 End If
+                                             Next
+                                         End Sub
+            AddHandler Application.Idle, answer
             posCompSetup0.poleOn0 = "1"
-            Till.WhenDialog(Sub(box)
-                                pole = Till.MessageText(box)
-                                box.Close()
-                            End Sub)
-            ' The pole timer's tick, as after a change to the sale.
-            f.GetType().GetMethod("TimerPole_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.TimerPole, EventArgs.Empty})
+            Try
+                ' The pole timer's tick, as after a change to the sale.
+                f.GetType().GetMethod("TimerPole_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.TimerPole, EventArgs.Empty})
+            Finally
+                posCompSetup0.poleOn0 = "0"
+                RemoveHandler Application.Idle, answer
+            End Try
             Assert.Contains("Pole display on COM1 could not be written", pole)
         Finally
             f.Close()

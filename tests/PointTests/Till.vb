@@ -34,7 +34,9 @@ Public Module Till
     Public Sub WhenDialog(ByVal answer As Action(Of Form))
         Dim handler As EventHandler = Nothing
         handler = Sub(s, e)
-                      For Each f As Form In Application.OpenForms
+                      ' The newest modal form is the dialog just opened.
+                      For n As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+                          Dim f As Form = Application.OpenForms(n)
                           If f.Modal AndAlso f.Visible Then
                               RemoveHandler Application.Idle, handler
                               answer(f)
