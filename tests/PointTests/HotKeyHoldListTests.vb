@@ -7,29 +7,12 @@ Public Class HotKeyHoldListTests
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {New MouseEventArgs(button, 1, 5, 5, 0)})
     End Sub
 
-    ' An unfinished sale of two NAIL50 at 12.50 left in the till's current-sale files.
-    Private Shared Sub SaleOnFile()
-        loaddate()
-        cleanpostop()
-        ReDim posBot0.posItem0(79)
-        For n As Integer = 0 To 79
-            cleanposbot(posBot0.posItem0(n))
-        Next
-        posBot0.posItem0(0).partnum0 = "NAIL50"
-        posBot0.posItem0(0).partname0 = "Nails 50mm 1kg box"
-        posBot0.posItem0(0).Qty0 = "2"
-        posBot0.posItem0(0).tax0 = "10"
-        posBot0.posItem0(0).Sell0 = "12.50"
-        NetPath = "company" & Path.DirectorySeparatorChar
-        saveone("Curbot1.pos", 0, 1, 27, posbotln)
-        saveone("Curtop1.pos", 0, 1, 28, postopln)
-    End Sub
 
     ' The till the program shows (its default form), on a new company with the sale above; the
     ' notice of the unfinished sale is answered.
     Private Shared Function StartWithSale() As pointForm
         Till.NewCompany()
-        SaleOnFile()
+        Till.SaleOnFile(2)
         Till.WhenDialog(Sub(box) box.Close())
         Dim f As pointForm = Global.Point.My.MyProject.Forms.pointForm
         f.Show()

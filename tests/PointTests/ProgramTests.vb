@@ -38,18 +38,7 @@ Public Class ProgramTests
     <Fact>
     Public Sub ExitOffersToAbortThenSavesTheSaleAndEnds()
         Dim dir As String = Till.NewCompany()
-        loaddate()
-        cleanpostop()
-        ReDim posBot0.posItem0(79)
-        For n As Integer = 0 To 79
-            cleanposbot(posBot0.posItem0(n))
-        Next
-        posBot0.posItem0(0).partnum0 = "NAIL50"
-        posBot0.posItem0(0).Sell0 = "12.50"
-        NetPath = "company" & Path.DirectorySeparatorChar
-        PosTop0.total0 = "12.50"
-        saveone("Curbot1.pos", 0, 1, 27, posbotln)
-        saveone("Curtop1.pos", 0, 1, 28, postopln)
+        Till.SaleOnFile(1)
         Dim script As String = String.Join(vbLf, New String() {
             "export FONTCONFIG_FILE='" & Path.Combine(Path.GetDirectoryName(Till.SampleData), "mono-fonts.conf") & "'",
             "timeout 40 mono '" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Point.exe") & "' & point=$!",

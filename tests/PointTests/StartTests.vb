@@ -28,19 +28,7 @@ Public Class StartTests
     Public Sub StartReloadsAnUnfinishedSale()
         Till.NewCompany()
         Dim notice As String = ""
-        loaddate()
-        cleanpostop()
-        ReDim posBot0.posItem0(79)
-        For n As Integer = 0 To 79
-            cleanposbot(posBot0.posItem0(n))
-        Next
-        posBot0.posItem0(0).partnum0 = "NAIL50"
-        posBot0.posItem0(0).partname0 = "Nails 50mm 1kg box"
-        posBot0.posItem0(0).Qty0 = "1"
-        posBot0.posItem0(0).Sell0 = "12.50"
-        NetPath = "company" & Path.DirectorySeparatorChar
-        saveone("Curbot1.pos", 0, 1, 27, posbotln)
-        saveone("Curtop1.pos", 0, 1, 28, postopln)
+        Till.SaleOnFile(1)
         Till.WhenDialog(Sub(box)
                             notice = Till.MessageText(box)
                             box.Close()

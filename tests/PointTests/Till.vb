@@ -54,6 +54,26 @@ Public Module Till
         Return box.Text & ": " & CStr(field.GetValue(box))
     End Function
 
+    ' An unfinished sale of qty NAIL50 at 12.50 left in the till's current-sale files, as a
+    ' till that was stopped leaves it.
+    Public Sub SaleOnFile(ByVal qty As Integer)
+        loaddate()
+        cleanpostop()
+        ReDim posBot0.posItem0(79)
+        For n As Integer = 0 To 79
+            cleanposbot(posBot0.posItem0(n))
+        Next
+        posBot0.posItem0(0).partnum0 = "NAIL50"
+        posBot0.posItem0(0).partname0 = "Nails 50mm 1kg box"
+        posBot0.posItem0(0).Qty0 = qty.ToString
+        posBot0.posItem0(0).tax0 = "10"
+        posBot0.posItem0(0).Sell0 = "12.50"
+        PosTop0.total0 = (12.5 * qty).ToString("0.00")
+        NetPath = "company" & Path.DirectorySeparatorChar
+        saveone("Curbot1.pos", 0, 1, 27, posbotln)
+        saveone("Curtop1.pos", 0, 1, 28, postopln)
+    End Sub
+
     ' Starts the till on a new copy of the sample company and shows its main form.
     Public Function Start() As pointForm
         NewCompany()
