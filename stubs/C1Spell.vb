@@ -1,12 +1,9 @@
-' Stand-in for C1.Win.C1Spell.C1Spell, ComponentOne's commercial spell checker (not to be
+' Stand-in for C1.Win.C1Spell.C1Spell, a commercial spell checker (not to be
 ' had here). It really checks, with the WeCantSpell.Hunspell package and Debian's
 ' hunspell-en-us dictionary (/usr/share/hunspell/en_US.dic and .aff; an en_US.dic/.aff
 ' beside the program is used first). Only the members the program calls: CheckString,
 ' CancelSpelling and CheckTyping.
-Imports System.Collections.Generic
 Imports System.ComponentModel
-Imports System.Diagnostics
-Imports System.Drawing
 Imports System.Text
 Imports System.Text.RegularExpressions
 Imports WeCantSpell.Hunspell

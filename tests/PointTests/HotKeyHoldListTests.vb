@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 <Collection("till")>
 Public Class HotKeyHoldListTests

@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ' Selling (J2 to J7, J9) on the sample company: scanning, finding, the stock file, editing lines,
 ' adjusting the total, the on-screen keys and abort, through the till's own controls, read back
