@@ -25,7 +25,8 @@ Partial Public Class pointForm
         Me.taxtotLabel.ForeColor = System.Drawing.Color.Green
         Me.taxtotLabel.Location = New System.Drawing.Point(390, 365)
         Me.taxtotLabel.Name = "taxtotLabel"
-        Me.taxtotLabel.Size = New System.Drawing.Size(114, 20)
+        ' 23 high, not 20: Mono draws no text where the line is taller than the label.
+        Me.taxtotLabel.Size = New System.Drawing.Size(114, 23)
         Me.taxtotLabel.TabIndex = 50
         Me.taxtotLabel.Tag = "Tax on Invoice."
         Me.taxtotLabel.Text = "$0.00"

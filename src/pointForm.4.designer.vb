@@ -249,7 +249,8 @@ Partial Class pointForm
         Me.CustNameLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.CustNameLabel.Location = New System.Drawing.Point(11, 3)
         Me.CustNameLabel.Name = "CustNameLabel"
-        Me.CustNameLabel.Size = New System.Drawing.Size(425, 24)
+        ' 28 high, not 24: Mono draws no text where the line is taller than the label.
+        Me.CustNameLabel.Size = New System.Drawing.Size(425, 28)
         Me.CustNameLabel.TabIndex = 220
         Me.CustNameLabel.Tag = "Customer Name on Invoice. F7 or click to change."
         Me.CustNameLabel.Text = "CASH SALE"
