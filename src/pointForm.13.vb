@@ -304,9 +304,9 @@ Partial Public Class pointForm
                 If Strings.Left(Trim(salesCombo.Items(I)) + Space(30), Len(keysfind)) = keysfind Then H = I : j = I : Exit For
                 If Mid(UCase(Trim(salesCombo.Items(I))) + Space(30), 6, Len(keysfind)) = keysfind Then H = I : j = I : Exit For
             Next
-            salesCombo.SelectedIndex = H
+            If H > -1 Then salesCombo.SelectedIndex = H
             ' The first miss restarts the search with only the last key and beeps once; a second
-            ' miss leaves nothing selected.
+            ' miss leaves the salesperson as it was.
             If H = -1 And beeper = 0 Then keysfind = Chr(j) : beeper = 1 : Beep() Else Exit Do
         Loop
     End Sub

@@ -285,7 +285,10 @@ Partial Public Class pointForm
     Private Sub PartsList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartsList.DoubleClick
 
         Timer1.Enabled = False
-
+        If PartsList.Items.Count = 0 Then
+            findbox.Select()
+            Exit Sub
+        End If
 
         plistindex = PartsList.FocusedItem.Index
         plistnum = plistindex + 1

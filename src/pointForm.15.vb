@@ -203,6 +203,10 @@ Partial Public Class pointForm
 
 	Private Sub selectBut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles selectBut.Click
 		Timer1.Enabled = False
+		If PartsList.Items.Count = 0 Then
+			findbox.Select()
+			Exit Sub
+		End If
 		PartsList.Select()
 		plistindex = PartsList.FocusedItem.Index
 		' parttemp0 starts at 1, so list row 0 is parttemp0(1).

@@ -59,7 +59,7 @@ Partial Public Class pointForm
 
         If Val(posCompSetup0.QCashCk0) > 0 Then setupform.qcashCk.Checked = True Else setupform.qcashCk.Checked = False
 
-        If Val(posCompSetup0.chkbutOpt0) > 0 Then setupform.chkbutOptCk.Checked = True Else setupform.chkbutOptCk.Checked = False
+        If Val(posCompSetup0.chkbutOpt0) > 0 Then setupform.chkbutOptCk.Checked = True : butHidePanel.Visible = False Else setupform.chkbutOptCk.Checked = False
 
         If Val(posCompSetup0.CashOutCk0) > 0 Then setupform.cashoutCk.Checked = True Else setupform.cashoutCk.Checked = False
 

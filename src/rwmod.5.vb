@@ -247,6 +247,7 @@ On_Error_GoTo1:
         Dim holdReadStreamReader As System.IO.StreamReader
         Dim buffer() As Char
         Dim holdErl As Integer
+        Dim lastrec As Integer
 
         holdArchiveFileName = NameDate & "-bot" & Till & ".arc"
         holdErl = 0
@@ -282,11 +283,11 @@ On_Error_GoTo1:
         For i = 1 To endi
             holdReadStreamReader.ReadBlock(buffer, 0, ln)
 
-            If UCase(Trim(Mid(New String(buffer), 20, 15))) = UCase(Trim(findtext)) Then
+            ' A sale's lines lie together, so a sale with the part on two lines is added once.
+            If UCase(Trim(Mid(New String(buffer), 20, 15))) = UCase(Trim(findtext)) And Val(Mid(New String(buffer), 152, 7)) <> lastrec Then
                 iseq = iseq + 1
-                ' Each matching line adds its sale again, so a sale with the part on two lines is
-                ' counted twice.
-                FileGet(1, toparay0(iseq), Val(Mid(New String(buffer), 152, 7)))
+                lastrec = Val(Mid(New String(buffer), 152, 7))
+                FileGet(1, toparay0(iseq), lastrec)
                 arctot = arctot + CDec(Val(toparay0(iseq).total0))
                 archcost = archcost + CDec(Val(toparay0(iseq).cost0))
 

@@ -16,6 +16,8 @@ Public Class setupform
     Friend WithEvents doneBut As New Button
     ' The serial port of the pole display and the cash drawer.
     Friend SerialPort1 As New IO.Ports.SerialPort("COM1", 9600)
+    ' Set once a pole write has failed and been reported.
+    Private poleFailed As Boolean
 
     Public Sub New()
         Text = "POS Setup"
@@ -84,7 +86,7 @@ Public Class setupform
     End Sub
 
     ' Writes two lines to the pole display, 20 characters each, line 2 following line 1; flag
-    ' clears the display first (form feed).
+    ' clears the display first (form feed). A pole that can't be written is reported once.
     Public Sub displaypole(ByVal line1 As String, ByVal line2 As String, ByVal flag As Boolean)
         Try
             SerialPort1.Open()
@@ -93,7 +95,7 @@ Public Class setupform
             SerialPort1.Close()
         Catch ex As Exception
             If SerialPort1.IsOpen Then SerialPort1.Close()
-            MsgBox("Pole display on " & SerialPort1.PortName & " could not be written " & ex.Message)
+            If Not poleFailed Then poleFailed = True : MsgBox("Pole display on " & SerialPort1.PortName & " could not be written " & ex.Message)
         End Try
     End Sub
 

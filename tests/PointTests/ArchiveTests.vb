@@ -1,8 +1,8 @@
 <Collection("till")>
 Public Class ArchiveTests
     ' A paid sale archived as payment archives it: PosTop0 and posBot0 filled, saveArchive, then
-    ' the till's sale emptied again.
-    Private Sub PaidSale(ByVal f As pointForm, ByVal inv As String, ByVal staff As Integer, ByVal part As String, ByVal qty As Integer, ByVal sell As Decimal, ByVal cash As Decimal, ByVal eftpos As Decimal)
+    ' the till's sale emptied again. Twice puts the part on a third line too (Don't Collate).
+    Private Sub PaidSale(ByVal f As pointForm, ByVal inv As String, ByVal staff As Integer, ByVal part As String, ByVal qty As Integer, ByVal sell As Decimal, ByVal cash As Decimal, ByVal eftpos As Decimal, Optional ByVal twice As Boolean = False)
         cleanpostop()
         For n As Integer = 0 To 79
             cleanposbot(posBot0.posItem0(n))
@@ -11,6 +11,7 @@ Public Class ArchiveTests
         posBot0.posItem0(0).partname0 = part & " item"
         posBot0.posItem0(0).Qty0 = qty.ToString
         posBot0.posItem0(0).Sell0 = sell.ToString
+        If twice Then posBot0.posItem0(2) = posBot0.posItem0(0)
         temptot = qty * sell : tendedtot = temptot : paidamt = temptot
         PosTop0.invoiceNo0 = inv
         PosTop0.Stat0 = "P"
@@ -49,10 +50,12 @@ Public Class ArchiveTests
             a.salesList.SelectedIndex = 1
             Assert.Equal(1, a.linesList.Items.Count)
             Assert.Contains("PAINT4L item", a.linesList.Items(0))
+            ' A sale with the part on two lines is one sale with it.
+            PaidSale(f, "3", 0, "NAIL50", 1, 12.5D, 12.5D, 0D, True)
             a.partBox.Text = "nail50"
             a.partBut.PerformClick()
-            Assert.Equal(1, a.salesList.Items.Count)
-            Assert.Contains("Total 25.00", a.totalsLabel.Text)
+            Assert.Equal(2, a.salesList.Items.Count)
+            Assert.Contains("Total 37.50", a.totalsLabel.Text)
             a.salesList.SelectedIndex = 0
             Assert.Contains("NAIL50 item", a.linesList.Items(0))
             a.closeBut.PerformClick()

@@ -57,12 +57,14 @@ Public Class SetupTests
         End Try
     End Sub
 
-    ' J19, J20: the drawer (F2) and the pole display (the total after a change) go to the port
-    ' the setup names; with no serial device here each says that it failed.
+    ' J19, J20: the drawer (F2) and the pole display (a part's price, the total after a change) go
+    ' to the port the setup names; with no serial device here each says that it failed, the pole
+    ' only once.
     <Fact>
     Public Sub DrawerAndPoleSayWhenTheirPortFails()
         Dim f As pointForm = Till.Start()
         Dim drawer As String = "", pole As String = ""
+        Dim poles As Integer = 0
         Try
             Till.WhenDialog(Sub(box)
                                 drawer = Till.MessageText(box)
@@ -77,21 +79,25 @@ Public Class SetupTests
                                                  Dim box As Form = Application.OpenForms(n)
                                                  If box.Modal AndAlso box.Visible Then
                                                      pole = Till.MessageText(box)
+                                                     poles += 1
                                                      box.Close()
                                                      Exit Sub
                                                  End If
                                              Next
                                          End Sub
             AddHandler Application.Idle, answer
-            posCompSetup0.poleOn0 = "1"
+            posCompSetup0.poleOn0 = "1" : posCompSetup0.itemsOnPole0 = "1"
             Try
-                ' The pole timer's tick, as after a change to the sale.
+                ' A part scanned (EACH), then the pole timer's tick (TOTAL): the failure is told once.
+                f.scanBox.Text = "NAIL50"
+                f.ScanOkBut.PerformClick()
                 f.GetType().GetMethod("TimerPole_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {f.TimerPole, EventArgs.Empty})
             Finally
                 posCompSetup0.poleOn0 = "0"
                 RemoveHandler Application.Idle, answer
             End Try
             Assert.Contains("Pole display on COM1 could not be written", pole)
+            Assert.Equal(1, poles)
         Finally
             f.Close()
         End Try
