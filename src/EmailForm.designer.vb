@@ -520,7 +520,7 @@ Partial Class EmailForm
         Me.PassWordBox.BackColor = System.Drawing.Color.WhiteSmoke
         Me.PassWordBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PassWordBox.Location = New System.Drawing.Point(108, 116)
-        Me.PassWordBox.MaxLength = 12
+        Me.PassWordBox.MaxLength = 30
         Me.PassWordBox.Name = "PassWordBox"
         Me.PassWordBox.Size = New System.Drawing.Size(284, 22)
         Me.PassWordBox.TabIndex = 13

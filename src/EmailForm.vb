@@ -60,12 +60,14 @@ Public Class EmailForm
         Else
             sender = SendTo   '# Only one address, no need for BCC list
         End If
-        If doctype < 4 And Len(Trim(IvTopRec0.IPre0)) = 1 Then
+        ' The invoice is marked as emailed only once the email is made.
+        Dim result As EmailModError = DoSendOutlookEmail(oApp, TextMessage, HTMLMessage, sender, bcc, Subject, FileAttachments)
+        If result = EmailModError.None And doctype < 4 And Len(Trim(IvTopRec0.IPre0)) = 1 Then
             loadone(Trim(IvTopRec0.IPre0) & "invtop.iv3", 0, Val(IvTopRec0.recordnum0), 20, IvTopLn)
             IvTopRec0.sentEmail0 = "2"
             saveone(Trim(IvTopRec0.IPre0) & "invtop.iv3", 0, Val(IvTopRec0.recordnum0), 20, IvTopLn)
         End If
-        Return DoSendOutlookEmail(oApp, TextMessage, HTMLMessage, sender, bcc, Subject, FileAttachments)
+        Return result
     End Function
 
     Private Function GetLetterHeadPath() As String
@@ -191,6 +193,7 @@ Public Class EmailForm
         Dim attachments() As String
         Dim smtpSent As New SmtpClient(HostSMTP)
         Dim tmpMessage As String
+        Dim mail As New System.Net.Mail.MailMessage()
         Try
             Rub = " SMTP Address (EG.. mail.bigpond.com.au )"
 
@@ -203,7 +206,6 @@ Public Class EmailForm
                 smtpSent.UseDefaultCredentials = True
             End If
 
-            Dim mail As New System.Net.Mail.MailMessage()
             mail.Priority = Net.Mail.MailPriority.Normal
 
             Rub = " [From] Email Address (Your email address)"
@@ -282,6 +284,7 @@ Public Class EmailForm
 
                     If fileInfo.Name <> "lheadpic-" & computer & ".jpg" Then
                         attachmentsList.Add(attachments(som))
+                        file.Dispose()
 
                     Else
                         file.ContentId = fileInfo.Name
@@ -311,6 +314,9 @@ Public Class EmailForm
         Catch ex As Exception
             somerror = True
         End Try
+        ' The message, its attachments and the client let go of their files and connection.
+        mail.Dispose()
+        smtpSent.Dispose()
         If somerror Then
             Return EmailModError.OtherError
         Else
@@ -394,7 +400,10 @@ Public Class EmailForm
         Else
             Message = MessageTxt.Text
         End If
-        SendOutlookEmail(Trim(Message) + "<BR>", HTMLMessage, ToTxt.Text, SubjectTxt.Text, Attachments)
+        If SendOutlookEmail(Trim(Message) + "<BR>", HTMLMessage, ToTxt.Text, SubjectTxt.Text, Attachments) <> EmailModError.None Then
+            MsgBox("The email could not be made in Outlook")
+            Exit Sub
+        End If
         Cancelbut_Click(sender, e)
 
     End Sub
@@ -770,10 +779,15 @@ Public Class EmailForm
                         If UCase(tempstring.Substring(tempstring.LastIndexOf(".") + 1)) = "CONTACT" Then
                             x1 = UCase(My.Computer.FileSystem.ReadAllText(tempstring))
                             left1 = 0
+                            ' Each contact starts with no address of its own.
+                            contactAemail0 = ""
+                            lineText = ""
 
                             If x1.Contains("@") Then
                                 While True
                                     left1 = x1.IndexOf("<C:EMAILADDRESS C:ELEMENTID", left1)
+                                    ' With none preferred the last address is taken.
+                                    If left1 < 0 Then Exit While
                                     y = x1.IndexOf("</C:EMAILADDRESS>", left1 + 4)
                                     lineText = x1.Substring(left1, y - left1)
                                     If lineText.Contains("PREFERRED") Then
@@ -783,10 +797,13 @@ Public Class EmailForm
                                     End If
                                 End While
                                 atIndex = lineText.IndexOf("@")
-                                'should be name directly after elementid
-                                left1 = lineText.Substring(0, atIndex).LastIndexOf(">")
-                                y = lineText.IndexOf("<", atIndex)
-                                contactAemail0 = LCase(lineText.Substring(left1 + 1, y - (left1 + 1)))
+                                left1 = 0
+                                If atIndex > 0 Then
+                                    'should be name directly after elementid
+                                    left1 = lineText.Substring(0, atIndex).LastIndexOf(">")
+                                    y = lineText.IndexOf("<", atIndex)
+                                    contactAemail0 = LCase(lineText.Substring(left1 + 1, y - (left1 + 1)))
+                                End If
                             End If
                             left1 = x1.IndexOf("<C:FORMATTEDNAME", left1)
                             y = x1.IndexOf("</C:FORMATTEDNAME>", left1 + 5)
@@ -869,7 +886,7 @@ Public Class EmailForm
                     User0(useredit).username0 = Rub
                     wcontactaray0(contact).name0 = User0(useredit).username0
                     Rub = (BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(useredit).userEmail0)))
-                    User0(useredit).userEmail0 = Rub
+                    If Not Rub = "" Then User0(useredit).userEmail0 = Rub
                     wcontactaray0(contact).email0 = User0(useredit).userEmail0
                 End If
                 saveNoPath(memoPath & "UserName6.fil", 0, useredit, 4, Userln)
@@ -963,7 +980,7 @@ Public Class EmailForm
         body = body.Replace("&", "and")
         body = body.Replace(vbCr, " ")
         Dim Job1 As Process
-        Rub = "mailto:" & Trim(too) & "?subject=" & Subject & " &body=" & body & " &bcc=" & bcc
+        Rub = "mailto:" & Trim(too) & "?subject=" & Uri.EscapeDataString(Subject) & " &body=" & Uri.EscapeDataString(body) & " &bcc=" & bcc
         On Error GoTo error1
         Job1 = New Process
         Job1.StartInfo.FileName = Trim(Rub)

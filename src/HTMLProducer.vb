@@ -54,7 +54,7 @@ Module HTMLProducer
             Dim s As String = "<font "
 
             If FontName <> "" Then
-                s &= "face=" & FontName & " "
+                s &= "face=" & DoubleQuote & FontName & DoubleQuote & " "
             End If
 
             ' A size of -1 leaves the size attribute out.
@@ -190,6 +190,8 @@ Module HTMLProducer
                     AlignString = " align=" & DoubleQuote & Alignment.ToString.ToLower & DoubleQuote
 
                     HTM1 = Row(ColIndex)
+                    ' A Nothing value gives an empty cell.
+                    If HTM1 Is Nothing Then HTM1 = ""
                     If HTM1.Contains("</font>") Then
                         CellString1 = HTM1
                     Else

@@ -45,10 +45,14 @@ Public Class Holdform
         saveone(fff, 1, 1, 28, postopln)
         Dim dte As Date = Now
         Rub = Replace(PosTop0.Name0, "*", " ")
+        For Each c As Char In IO.Path.GetInvalidFileNameChars()
+            Rub = Replace(Rub, c, " ")
+        Next
         Rub = Trim(Mid(Rub & Space(30), 1, 30))
         ' The stem looks like "14-05-09   dd-mm   Name". The name is cut to 30 characters, with
-        ' "*" turned into spaces.
+        ' "*" and the characters a file name can't hold turned into spaces.
         Rub = dte.ToString("HH-mm-ss   ") & PosTop0.day0 & "-" & PosTop0.month0 & "   " & Rub
+        Dim held As String = Rub & " .H" & Format(Val(computer), "00")
         changeamount = " "
         loadPosToInvoicingREC(PosTop0, posBot0)
         ' Header and body are copied under the same stem as " .Hnn" and " .Bnn". Loading finds the
@@ -64,7 +68,7 @@ Public Class Holdform
         saveone(fff, 1, 1, 27, posbotln)
         fff = "Curtop" & computer & ".pos"
         saveone(fff, 1, 1, 28, postopln)
-        FileListBox1.SetSelected(FileListBox1.Items.Count - 1, True)
+        FileListBox1.SelectedItem = held
         FileListBox1.Select()
     End Sub
 
@@ -74,16 +78,17 @@ Public Class Holdform
             Exit Sub
         End If
         Rub = CType(FileListBox1.SelectedItem, String)
-        ' On any error the message is shown and the next statement runs. The remaining copies,
-        ' deletes, reload and Hide still go ahead.
+        Dim heldTop As String = Rub
+        ' On any error the message is shown and the load stops; the held files are deleted only
+        ' once both are copied.
         On Error GoTo SkipCommand
         FileCopy(NetPath & Rub, NetPath & "Curtop" & computer & ".pos")
-        Kill(NetPath & Rub)
         ' For "Name .H03", retext is "03" and the stem "Name " becomes "Name .B03".
         Dim retext As String = Rub.Substring(Rub.LastIndexOf(".") + 2)
         Rub = Mid(Rub, 1, Rub.LastIndexOf("."))
         Rub = Rub & ".B" & retext
         FileCopy(NetPath & Rub, NetPath & "Curbot" & computer & ".pos")
+        Kill(NetPath & heldTop)
         Kill(NetPath & Rub)
         pointForm.pointForm_Load(Nothing, Nothing)
         ' Close, not Hide: under Mono a modal form that is only hidden returns from ShowDialog but
@@ -92,7 +97,6 @@ Public Class Holdform
         Exit Sub
 SkipCommand:
         MsgBox("An error loading the Held Invoice! " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical, "ERROR")
-        Resume Next
     End Sub
 
     Private Sub HoldExitBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HoldExitBut.Click

@@ -164,7 +164,7 @@ E1:
             System.Threading.Thread.Sleep(1000)
             count = count + 1
             If count = 6 Then
-                If (MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked")) = MsgBoxResult.Retry Then Resume
+                If (MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked")) = MsgBoxResult.Retry Then count = 0 : Resume
             Else
                 Resume
             End If

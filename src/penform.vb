@@ -30,15 +30,15 @@ Partial Public Class penform
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = CurDir() & "\ Invoices - " & bizName
 
-        ' ScrNo0 is a 1-based screen number, and 0 or a blank value gives index -1.
-        Me.Width = System.Windows.Forms.Screen.AllScreens(CInt(Val(posCompSetup0.ScrNo0)) - 1).WorkingArea.Width
+        ' ScrNo0 is a 1-based screen number; 0 or a blank value stands for the first screen.
+        Me.Width = System.Windows.Forms.Screen.AllScreens(Math.Max(CInt(Val(posCompSetup0.ScrNo0)), 1) - 1).WorkingArea.Width
         Dim tempval As Integer
         tempval = Me.Width
         If Me.Width > 1024 Then Me.Width = 1024
 
         ' Centres the capped width. A 1280 working area gives a width of 1024 and a left of 128.
-        Me.Left = System.Windows.Forms.Screen.AllScreens(CInt(Val(posCompSetup0.ScrNo0)) - 1).WorkingArea.Left + (tempval - Me.Width) / 2
-        Me.Top = System.Windows.Forms.Screen.AllScreens(CInt(Val(posCompSetup0.ScrNo0)) - 1).WorkingArea.Height - (Me.Height + 20)
+        Me.Left = System.Windows.Forms.Screen.AllScreens(Math.Max(CInt(Val(posCompSetup0.ScrNo0)), 1) - 1).WorkingArea.Left + (tempval - Me.Width) / 2
+        Me.Top = System.Windows.Forms.Screen.AllScreens(Math.Max(CInt(Val(posCompSetup0.ScrNo0)), 1) - 1).WorkingArea.Height - (Me.Height + 20)
     End Sub
 
     Private Sub penform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
@@ -132,8 +132,8 @@ errforce:
     End Sub
 
     Private Sub saveBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saveBut.Click
-        ' Errors in saving are ignored and the form still closes.
-        On Error Resume Next
+        ' A failed save is reported and the form stays open.
+        On Error GoTo saveErr
         HPPanel.BackgroundImage = Nothing
         ' With no stroke since the form was shown, the existing file is left as it is.
         If Tagnewmade = 0 Then
@@ -158,6 +158,9 @@ errforce:
             BitBlt(CInt(surfaceHDC), 0, 0, signPanel.ClientSize.Width, signPanel.ClientSize.Height, CInt(sceneHDC), 0, 0, SRCCOPY)
             scene.ReleaseHdc(sceneHDC)
             flatSurface.ReleaseHdc(surfaceHDC)
+            scene.Dispose()
+            flatSurface.Dispose()
+            On Error GoTo saveErr
             topath = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & IO.Path.DirectorySeparatorChar
             If Not Directory.Exists(topath) Then
                 Directory.CreateDirectory(topath)
@@ -169,11 +172,15 @@ errforce:
             ' Always scaled to 600x150 whatever the panel size, so a 994x373 panel is squeezed
             ' from about 2.7:1 to 4:1.
             Dim resizedImage As New Bitmap(surface, 600, 150)
+            surface.Dispose()
             resizedImage.Save(topath & Pre & Format(InvNumber, "0000") & ".gif", System.Drawing.Imaging.ImageFormat.Gif)
             resizedImage.Dispose()
         End With
 
         Me.Close()
+        Exit Sub
+saveErr:
+        MsgBox("The signature could not be saved " & Err.Description)
     End Sub
 
     Private Sub HPPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HPPanel.MouseDown

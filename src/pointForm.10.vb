@@ -193,7 +193,7 @@ Partial Public Class pointForm
         ' Moves botrecnum on to the next blank line after the note. Loop Until 1 = 2 is never
         ' true, so the loop ends only through Exit Sub.
         Do
-            If botrecnum < 80 Then
+            If botrecnum < 79 Then
                 botrecnum = botrecnum + 1
 
             Else
@@ -218,7 +218,7 @@ Partial Public Class pointForm
         ' after it.
         If Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0 Then
             Do
-                If botrecnum < 80 Then
+                If botrecnum < 79 Then
 
                     botrecnum = botrecnum + 1
                 Else
@@ -292,7 +292,7 @@ Partial Public Class pointForm
 
         posBot0.posItem0(botrecnum).TaxBeforMarkup0 = AllSetup0.TaxBeforMarkup0
         Do
-            If botrecnum < 80 Then
+            If botrecnum < 79 Then
 
                 botrecnum = botrecnum + 1
             Else

@@ -31,7 +31,7 @@ Partial Public Class pointForm
         Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0 _
          Then
 FindNext:
-            If (botrecnum < 80) Then
+            If (botrecnum < 79) Then
                 botrecnum = botrecnum + 1
             Else
                 MsgBox("BW did not find a blank line on this Invoice or Invoice full" & vbCr & _
@@ -55,6 +55,7 @@ FindNext:
                 On Error Resume Next
                 Dim sndPlayer As New System.Media.SoundPlayer("posprice.wav")
                 sndPlayer.Play()
+                On Error GoTo 0
             End If
 
             utilform.ExTaxKey.Visible = True
@@ -78,6 +79,7 @@ FindNext:
                 On Error Resume Next
                 Dim sndPlayer As New System.Media.SoundPlayer("posok.wav")
                 sndPlayer.Play()
+                On Error GoTo 0
             End If
 
 
@@ -160,7 +162,7 @@ FindNext:
 ' Moves the cursor to the next blank line after the adjustment. If there is none, it hands over to
 ' editing.
 FindNext1:
-        If (botrecnum < 80) Then
+        If (botrecnum < 79) Then
             botrecnum = botrecnum + 1
         Else
             fillboxs()

@@ -330,7 +330,7 @@ Loop1:
         keysfind = keysfind & e.KeyChar
 
         '    if not failed at all
-        If Not Mid(UCase(parttemp0(I).partnum0), 1, Len(keysfind)) = UCase(keysfind) Then
+        If Not Mid(UCase(parttemp0(plistnum).partnum0), 1, Len(keysfind)) = UCase(keysfind) Then
             For I = 1 To temparayENDI
                 If Mid(UCase(parttemp0(I).partnum0), 1, Len(keysfind)) = UCase(keysfind) Then
                     plistnum = I

@@ -30,13 +30,13 @@ Partial Public Class pointForm
 
 
         ' A line counts as used if it has any part number, name, cost or sell price. The search
-        ' runs up to index 80.
+        ' runs up to index 79, the last line.
         If Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or _
             Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or _
             Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or _
             Val(posBot0.posItem0(botrecnum).Sell0) <> 0 Then
 LOOK_FOR_BLANK_ROW:
-            If botrecnum < 80 Then
+            If botrecnum < 79 Then
                 botrecnum = botrecnum + 1
             Else
                 MsgBox("BW did not find a blank line on this Invoice or Invoice full")
@@ -69,12 +69,12 @@ BUILDTEST:
                 keyPanel.Visible = False
 
                 If posCompSetup0.Isoundoff0 <> "1" Then
-                    ' Once reached, On Error Resume Next stays in effect for the rest of this Sub,
-                    ' not just for the sound.
+                    ' A missing or unplayable sound file does not stop the item.
                     On Error Resume Next
 
                     Dim player As New System.Media.SoundPlayer("posqut.wav")
                     player.Play()
+                    On Error GoTo 0
 
                 End If
 
@@ -155,6 +155,7 @@ GET_PRICE_AGAIN:
 
                 Dim player As New System.Media.SoundPlayer("posprice.wav")
                 player.Play()
+                On Error GoTo 0
             End If
 
             HotKeyPanel.Visible = False
@@ -326,8 +327,8 @@ DIS_AGAIN:
                 Exit Sub
 
             End If
-            ' Discounts over 100 are asked for again.
-            If Val(Rub) > 100 Then GoTo DIS_AGAIN
+            ' Discounts over 100 or below 0 are asked for again.
+            If Val(Rub) > 100 Or Val(Rub) < 0 Then GoTo DIS_AGAIN
 
             tot1 = Val(Rub)
 
@@ -349,7 +350,7 @@ DIS_AGAIN:
 
 Look_For_Same:
 
-        If Trim(partrec0.LinkPartrecnum0) <> "" Then
+        If Val(partrec0.LinkPartrecnum0) > 0 Then
 
             Rub = Trim(partrec0.LinkPartrecnum0)
         Else
@@ -373,6 +374,7 @@ Look_For_Same:
 
                 Dim player As New System.Media.SoundPlayer("posrep.wav")
                 player.Play()
+                On Error GoTo 0
             End If
 
             ' With DCollateCk ticked, a repeat item still goes on the blank line found earlier.
@@ -399,6 +401,7 @@ Look_For_Same:
 
                 Dim player As New System.Media.SoundPlayer("posdone.wav")
                 player.Play()
+                On Error GoTo 0
             End If
 
 look_for_blank:
@@ -410,7 +413,7 @@ look_for_blank:
 
 GET_DATA_FROM_1:
 
-        If Trim(partrec0.LinkPartrecnum0) <> "" Then
+        If Val(partrec0.LinkPartrecnum0) > 0 Then
 
             ' PadRight only lengthens, so values longer than these widths are not cut.
             posBot0.posItem0(botrecnum).recordNum0 = Trim(partrec0.LinkPartrecnum0).PadRight(5)
@@ -498,7 +501,7 @@ GET_DATA_FROM_1:
 
 NEXT_BOT_LINE:
 
-        If botrecnum < 80 Then
+        If botrecnum < 79 Then
             botrecnum = botrecnum + 1
         Else
 

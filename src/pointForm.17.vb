@@ -131,7 +131,7 @@ Partial Public Class pointForm
 			' Scans parttemp0(1..temparayENDI) for part numbers that start with the typed text,
 			' ignoring case. Each prefix hit overwrites plistnum and the labels, so the last hit
 			' wins unless an exact match stops the loop. With "AB" and the items "AB12", "AB", the
-			' loop stops on "AB".
+			' loop stops on "AB". No hit at all leaves plistnum 0.
 			For I = 1 To temparayENDI
 				If VB.Mid(UCase(parttemp0(I).partnum0), 1, Len(keysfind)) = keysfind Then
 					plistnum = I
@@ -140,7 +140,7 @@ Partial Public Class pointForm
 					If UCase(Trim(keysfind)) = UCase(Trim(parttemp0(I).partnum0)) Then Exit For
 				End If
 			Next I
-			If I = temparayENDI + 1 Then
+			If plistnum = 0 Then
 				VB.Beep()
 				MsgBox("NUMBER NOT FOUND")
 				partnumLabel.Text = keysfind
@@ -238,9 +238,9 @@ Partial Public Class pointForm
             Else
                 hotkey0(CNT).finddata0 = Trim(filebox.Text)
             End If
-            ' InputBox returns an empty string on Cancel, so cancelling here saves an empty
-            ' caption.
-            hotkey0(CNT).caption0 = InputBox("Enter the Caption for this menu button", "HotKey Menu Button Change ", Trim(hotkey0(CNT).caption0))
+            ' InputBox returns an empty string on Cancel, which keeps the caption.
+            Rub = InputBox("Enter the Caption for this menu button", "HotKey Menu Button Change ", Trim(hotkey0(CNT).caption0))
+            If Rub <> "" Then hotkey0(CNT).caption0 = Rub
             saveone("hotkeys.fil", 0, CNT, 25, hotln)
             'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             sender.text = Trim(hotkey0(CNT).caption0)

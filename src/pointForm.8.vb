@@ -299,7 +299,9 @@ Pay:
         Else
 
             ' At most one type is checked here. With none checked, tendedtot still equals the
-            ' amount owed and the paycnt check below rejects it.
+            ' amount owed and the paycnt check below rejects it. Amounts entered before a return
+            ' to the choice are cleared, as this type takes the whole amount.
+            ReDim tpaid(8)
             tendedtot = temptot
             If utilform.card1ck.Checked = True Then
                 tpaid(1) = temptot
@@ -344,6 +346,7 @@ Pay:
 
 
         'calculate change after ed2 at special sale
+paychange:
         If (tendedtot - temptot > 0.01) And P = 1 Then
             ' Change includes any cash out. With 47.55 owed, 50.00 tendered and 20.00 cash out,
             ' change is 22.45.
@@ -420,6 +423,8 @@ invlay:
             On Error Resume Next
             Kill(NetPath & "Curbot" & computer & ".pos")
             Kill(NetPath & "Curtop" & computer & ".pos")
+            ' A missing temp file is passed over; a later failure is reported.
+            On Error GoTo afterSaveErr
 
             'IDraw.NET payment printing
             If posCompSetup0.IDrawPrint0 = "1" Then
@@ -509,6 +514,8 @@ invlay:
 
             Kill(NetPath & "Curbot" & computer & ".pos")
             Kill(NetPath & "Curtop" & computer & ".pos")
+            ' A missing temp file is passed over; a later failure is reported.
+            On Error GoTo afterSaveErr
             'IDraw.NET payment printing
             If posCompSetup0.IDrawPrint0 = "1" Then
                 If posCompSetup0.StopDrawCards0 = "1" Then
@@ -555,7 +562,7 @@ invlay:
                 msg$ = "The Tendered amount makes this Layby Paid in full" + vbCr + "Ok = Now Paid in Full" + vbCr + "Cancel = Redo Wrong Payment "
                 If MsgBox(msg$, vbExclamation + vbOKCancel, "Stop Layby is Paid") = vbOK Then
                     P = 1
-                    GoTo invlay
+                    GoTo paychange
                 Else
                     ReDim tpaid(8)
                     GoTo Pay
@@ -591,6 +598,8 @@ invlay:
         On Error Resume Next
         Kill(NetPath & "Curbot" & computer & ".pos")
         Kill(NetPath & "Curtop" & computer & ".pos")
+        ' A missing temp file is passed over; a later failure is reported.
+        On Error GoTo afterSaveErr
         'IDraw.NET payment printing
         If posCompSetup0.IDrawPrint0 = "1" Then
             If posCompSetup0.StopDrawCards0 = "1" Then
@@ -620,6 +629,10 @@ payfin:
         Me.Activate()
         Me.BringToFront()
         Me.scanBox.Select()
+        Exit Sub
+afterSaveErr:
+        MsgBox("An error after saving the sale! " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical, "ERROR")
+        Resume Next
     End Sub
 
 

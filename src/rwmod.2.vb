@@ -18,7 +18,7 @@ On Error GoTo OpenErr
     Else
         stream0 = New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
         ' Number of whole records; for example, 4000 bytes at 100 per record gives 40.
-        endi = Val(stream0.Length) / ln
+        endi = Val(stream0.Length) \ ln
         read = New StreamReader(stream0)
         Dim line As Char() = New Char(ln) {}
         rcnum = 0

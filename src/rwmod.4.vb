@@ -51,9 +51,6 @@ Partial Module rwmod
         newLedRec(cat1, i, ledrecnum, RCln)
     End Sub
     Sub newLedRec(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal ln As Integer)
-        Dim led_filestream As System.IO.FileStream
-        Dim statent As System.IO.StreamReader
-        Dim chararray As Char()
         Dim trec As String
         Dim i As Integer
         Dim errent As Integer
@@ -61,24 +58,21 @@ Partial Module rwmod
         On Error GoTo newLedRecERR
         'find either the ledger number or end
         endi = 1 'unless finding an existing record
-        Dim file As System.IO.FileInfo = New System.IO.FileInfo(netPath & openname)
-        If file.Exists = False Then
+        ' The file stays locked from the search for a free record to the write, so two tills
+        ' can't take the same record.
+        FileOpen(1, netPath & openname, OpenMode.Random, , OpenShare.LockReadWrite, ln)
+        If LOF(1) = 0 Then
             rcnum = 1
             endi = 1
             'need for display only
             GoTo procNewLEDRec
         End If
-        led_filestream = New System.IO.FileStream(netPath & openname, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite, ln)
-        endi = Val(led_filestream.Length) / ln
-        statent = New System.IO.StreamReader(led_filestream)
-        ' ReDim gives ln + 1 elements and only ln are read, so positions passed to Mid stay
-        ' 1-based within the record.
-        ReDim chararray(ln)
+        endi = LOF(1) \ ln
         'multiple records with the same last updated record = available record
         rcnum = 0
         For i = 1 To endi 'first empty Record
-            statent.ReadBlock(chararray, 0, ln)
-            trec = New String(chararray)
+            trec = Space(ln)
+            FileGet(1, trec, i, True)
             ' The first record whose characters 6-8 read as zero and whose characters 9-10 equal
             ' the month at the start of the file name is reused. If none matches, the entry is
             ' appended.
@@ -94,36 +88,26 @@ Partial Module rwmod
             If endi > 2095 Then MsgBox(" Record File is getting FULL. Now at >" & endi.ToString)
         End If
 procNewLEDRec:
-        ' When the file did not exist, led_filestream is Nothing, hence the guarded Close.
-        statent = Nothing
-        If led_filestream IsNot Nothing Then
-            led_filestream.Close()
-        End If
-        ' The file is reopened exclusively just for the write. Record numbers are 1-based,
-        ' matching loop index i.
-        FileOpen(1, netPath & openname, OpenMode.Random, , OpenShare.LockReadWrite, ln)
+        ' Record numbers are 1-based, matching loop index i.
         LEDrec0.recnum0 = Trim(Str(rcnum))
         FilePut(1, LEDrec0, rcnum)
         FileClose(1)
         Exit Sub
 newLedRecERR:
         ' Errors 70 and 75 are retried once a second, and Resume re-runs the failing statement.
-        ' errent is never reset, so the sixth failure in this call shows a prompt instead of
-        ' retrying silently.
+        ' The sixth failure shows a prompt instead of retrying silently; Retry starts the count
+        ' again.
         If Err.Number = 70 Or Err.Number = 75 Then ' File Locked - no sharing conflict
             System.Threading.Thread.Sleep(1000)
             errent = errent + 1
             If errent = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), (MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal), "File Locked") = MsgBoxResult.Retry Then
+                    errent = 0
                     Resume
                 End If
             Else
                 Resume
             End If
-        End If
-        statent = Nothing
-        If led_filestream IsNot Nothing Then
-            led_filestream.Close()
         End If
         ' Any other error ends here without writing the entry. endi = 0 tells the caller nothing
         ' was saved.
@@ -153,7 +137,7 @@ newLedRecERR:
         iv_filestream = New System.IO.FileStream(netPath & prefix & "invtop.iv4", System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite, IvTopLn)
         ' This is the number of fixed-length header records. An empty file returns with ivcount
         ' unchanged.
-        endi = Val(iv_filestream.Length) / IvTopLn
+        endi = Val(iv_filestream.Length) \ IvTopLn
         If endi = 0 Then
             If iv_filestream IsNot Nothing Then
                 iv_filestream.Close()
@@ -348,6 +332,7 @@ ERR_LOADInvListFile:
             errent = errent + 1
             If errent = 6 Then
                 If MsgBox("book " & prefix & Str(i) & " is " & Err.Description & " - " & Str(Err.Number), (MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal), "saveone error") = MsgBoxResult.Retry Then
+                    errent = 0
                     Resume
                 End If
             Else

@@ -42,7 +42,7 @@ Partial Module rwmod
         ' Shared read lets other tills keep writing while this one reads.
         holdReadStream = New System.IO.FileStream(NetPath & holdArchiveFileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, ln)
 
-        iseq = Val(holdReadStream.Length) / (ln)
+        iseq = Val(holdReadStream.Length) \ (ln)
         holdReadStreamReader = New System.IO.StreamReader(holdReadStream)
         ii = 0
         ' The buffer holds ln + 1 chars, and the last is never filled, so Mid positions 1 to ln
@@ -88,8 +88,7 @@ On_Error_GoTo1:
 
         ' Errors 70 and 75 are taken as a locked file. Resume re-runs the failing statement after
         ' one second. The sixth failure asks the user, and Cancel falls through to the cleanup.
-        ' After a Retry the count is past 6, so later failures retry every second without asking
-        ' again.
+        ' Retry starts the count again, so the user is asked after every six failures.
         If Err.Number = 70 Or Err.Number = 75 Then
 
             System.Threading.Thread.Sleep(1000)
@@ -98,6 +97,7 @@ On_Error_GoTo1:
             If holdErl = 6 Then
 
                 If MsgBox(holdArchiveFileName & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                    holdErl = 0
                     Resume
                 End If
             Else
@@ -152,7 +152,7 @@ On_Error_GoTo1:
 
         holdReadStream = New System.IO.FileStream(NetPath & holdArchiveFileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, ln)
 
-        endi = Val(holdReadStream.Length) / (ln)
+        endi = Val(holdReadStream.Length) \ (ln)
         holdReadStreamReader = New System.IO.StreamReader(holdReadStream)
         iseq = 0
         ReDim buffer(ln)
@@ -215,6 +215,7 @@ On_Error_GoTo1:
             If holdErl = 6 Then
 
                 If MsgBox(holdArchiveFileName & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                    holdErl = 0
                     Resume
                 End If
             Else
@@ -275,7 +276,7 @@ On_Error_GoTo1:
 
         holdReadStream = New System.IO.FileStream(NetPath & holdArchiveFileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, ln)
 
-        endi = Val(holdReadStream.Length) / (ln)
+        endi = Val(holdReadStream.Length) \ (ln)
         holdReadStreamReader = New System.IO.StreamReader(holdReadStream)
         iseq = 0
         ReDim buffer(ln)
@@ -328,6 +329,7 @@ On_Error_GoTo1:
             If holdErl = 6 Then
 
                 If MsgBox(holdArchiveFileName & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                    holdErl = 0
                     Resume
                 End If
             Else

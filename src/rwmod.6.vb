@@ -24,10 +24,11 @@ Partial Module rwmod
         Dim fs As New FileStream(NetPath & dateMY & "-top" & Till & ".arc", FileMode.Open, FileAccess.Read, FileShare.ReadWrite, postopln)
         ' The record count is the file length divided by the fixed record length. For example,
         ' 3000 bytes with postopln 300 gives 10.
-        endi = Val(fs.Length) / postopln
-        ' An empty file returns without resetting toparay0, ivcount or the totals, unlike the
-        ' missing-file case.
+        endi = Val(fs.Length) \ postopln
+        ' An empty file, like a missing one, lists nothing.
         If endi = 0 Then
+            ReDim toparay0(endi + 10)
+            ivcount = 0
             If fs IsNot Nothing Then fs.Close()
             Exit Sub
         End If
@@ -179,7 +180,7 @@ loadarcherror:
         FileClose(2)
         endi = 1
         Dim fs As New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
-        endi = Val(fs.Length) / ln
+        endi = Val(fs.Length) \ ln
         Dim sr As New StreamReader(fs)
         Dim line(ln) As Char
         For I = 1 To endi

@@ -51,7 +51,7 @@ Partial Module rwmod
         ' The read itself shares the file, so other users can keep writing while the records are
         ' parsed.
         strFile = New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
-        RecNstr = Val(strFile.Length) / ln ' NUMBER OF RECORDS IN FILE
+        RecNstr = Val(strFile.Length) \ ln ' NUMBER OF RECORDS IN FILE
         ' There are 500 spare slots beyond the last record, so new items can be added without
         ' resizing. Index 0 is unused.
         ReDim part0(RecNstr + 500)     ' FROM PART FILE
@@ -132,7 +132,7 @@ hell:
             If cnt = 6 Then
                 Dim typemsg As String
                 typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
+                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
@@ -284,7 +284,7 @@ hell:
             If cnt = 6 Then
                 Dim typemsg As String
                 typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
+                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
@@ -351,7 +351,7 @@ hell:
             If cnt = 6 Then
                 Dim typemsg As String
                 typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
+                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If

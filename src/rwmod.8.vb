@@ -41,7 +41,7 @@ Partial Module rwmod
         FileClose(2)
         endi = 1
         fss = New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
-        endi = Val(fss.Length) / ln
+        endi = Val(fss.Length) \ ln
         sr = New StreamReader(fss)
 
         ReDim custaray0(endi + 500)
@@ -107,13 +107,12 @@ Partial Module rwmod
 
 errorHandler:
         ' Errors 70 and 75 mean the file is locked; wait one second and Resume retries the failing
-        ' statement. Only the sixth failure asks the user, and every other failure retries
-        ' silently.
+        ' statement. Every sixth failure asks the user, and the others retry silently.
         If Err.Number = 70 Or Err.Number = 75 Then
             Threading.Thread.Sleep(1000)
             X += 1
             If X = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbYesNo + vbOKCancel, "File locked") = vbRetry Then Resume
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbYesNo + vbOKCancel, "File locked") = vbRetry Then X = 0 : Resume
             Else
                 Resume
             End If
@@ -157,7 +156,7 @@ errorHandler:
         FileClose(2)
         endi = 1
         fss = New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
-        endi = Val(fss.Length) / ln
+        endi = Val(fss.Length) \ ln
         sr = New StreamReader(fss)
         ReDim PartBuild0(endi + 100)
         ii = 0
@@ -206,7 +205,7 @@ errorHandler:
             Threading.Thread.Sleep(1000)
             X += 1
             If X = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbYesNo + vbOKCancel, "File locked") = vbRetry Then Resume
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbYesNo + vbOKCancel, "File locked") = vbRetry Then X = 0 : Resume
             Else
                 Resume
             End If
@@ -277,7 +276,7 @@ errorHandler:
         Reset()
         ' Any answer but Yes ends the program at once.
         If MsgBox(NetPath & Chr(13) & "Files were not found or Network not found. " & Chr(13) & "Press YES to fix or change" & Chr(13) & "Press NO to exit", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
-        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & Chr(13) & CurDir() & Chr(13) & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
+        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & Chr(13) & CurDir() & Chr(13) & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
         NetPath = CurDir() & IO.Path.DirectorySeparatorChar
         Exit Sub
     End Sub

@@ -103,7 +103,7 @@ err_Renamed:
         FileClose(1)
 		' endi = 0 on the failure path tells the caller nothing was done.
 		endi = 0
-		MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal)
+		MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal)
 	End Sub
 	
     Public Sub loadNoPath(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)

@@ -20,7 +20,7 @@ Public Class HotKeyHoldListTests
     End Function
 
     ' J8: each kind of sample hot key: a discount key takes 10 % off the sale, a scan key looks
-    ' its part up, a find key lists the parts with "paint", a refine key narrows the list to
+    ' its part up (by the start of its number too), a find key lists the parts with "paint", a refine key narrows the list to
     ' "white"; menu key m2 shows its own page's captions.
     <Fact>
     Public Sub SampleHotKeysDiscountScanFindRefineAndPage()
@@ -32,6 +32,9 @@ Public Class HotKeyHoldListTests
             Assert.Equal("22.50", Trim(PosTop0.total0))
             Press(f.b1)
             Assert.Equal("NAIL50", Trim(f.partnumLabel.Text))
+            hotkey0(1).finddata0 = "NAIL"
+            Press(f.b1)
+            Assert.Equal("2", Trim(posBot0.posItem0(2).Qty0))
             Press(f.b2)
             Assert.True(f.stockpanel.Visible)
             Assert.Equal("paint", f.findbox.Text)
@@ -80,8 +83,8 @@ Public Class HotKeyHoldListTests
         End Try
     End Sub
 
-    ' J8: right click on a menu key sets its caption and the stock file selected then; its page
-    ' then finds and scans on that file.
+    ' J8: right click on a menu key sets its caption (kept when the caption is cancelled) and the
+    ' stock file selected then; its page then finds and scans on that file.
     <Fact>
     Public Sub RightClickOnAMenuKeySetsItsCaptionAndStockFile()
         Dim f As pointForm = Till.Start()
@@ -103,6 +106,12 @@ Public Class HotKeyHoldListTests
                             End Sub)
             Press(f.m3, MouseButtons.Right)
             Assert.Equal("Paints", f.m3.Text)
+            Till.WhenDialog(Sub(box)
+                                Till.WhenDialog(Sub(input) input.Close())
+                                box.DialogResult = DialogResult.OK
+                            End Sub)
+            Press(f.m3, MouseButtons.Right)
+            Assert.Equal("Paints", f.m3.Text)
             choose("Stock.Pbf")
             Assert.Equal(8, partarayENDI)
             f.m3.PerformClick()
@@ -120,14 +129,14 @@ Public Class HotKeyHoldListTests
     End Sub
 
     ' J16: a cash sale held under a name is listed, the till is left empty; with the till empty
-    ' the list shows this till's holds, or all tills' with "all holds", and loading the held sale
-    ' brings back its name, lines and totals.
+    ' the list shows this till's holds, or all tills' with "all holds"; a hold whose body file is
+    ' missing stays held; loading the held sale brings back its name, lines and totals.
     <Fact>
     Public Sub HeldSaleIsListedAndLoadsBack()
         Dim f As pointForm = StartWithSale()
         Dim h As Holdform = Global.Point.My.MyProject.Forms.Holdform
         Dim held As String = ""
-        Dim mine As Integer, all As Integer
+        Dim mine As Integer, all As Integer, kept As Boolean
         Try
             f.onholdbut.PerformClick()
             Assert.True(f.custPanel.Visible)
@@ -150,12 +159,18 @@ Public Class HotKeyHoldListTests
                                 mine = h.FileListBox1.Items.Count
                                 h.allholdCk.Checked = True
                                 all = h.FileListBox1.Items.Count
+                                ' Till two's hold has no body file: its load stops and keeps it.
+                                h.FileListBox1.SelectedItem = "09-00-00   01-01   Till two .H02"
+                                Till.WhenDialog(Sub(box) box.Close())
+                                h.LoadBut.PerformClick()
+                                kept = h.Visible And File.Exists(Path.Combine("company", "09-00-00   01-01   Till two .H02"))
                                 h.FileListBox1.SelectedItem = held
                                 h.LoadBut.PerformClick()
                             End Sub)
             f.onholdbut.PerformClick()
             Assert.Equal(1, mine)
             Assert.Equal(2, all)
+            Assert.True(kept)
             Assert.True(f.Enabled)
             Assert.Equal("NAIL50", f.partBox1.Text)
             Assert.Equal("Mrs Taylor", f.nameBox.Text)

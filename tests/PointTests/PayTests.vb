@@ -171,6 +171,25 @@ Public Class PayTests
         Assert.Equal(37.42, Val(Company("DayTake1.pos").Substring(80, 10)))
     End Sub
 
+    ' A zero amount goes back to the choice of types; one type chosen then pays the whole, and no
+    ' amount entered before is kept.
+    <Fact>
+    Public Sub SingleTypeAfterAZeroAmountPaysTheWholeAlone()
+        Sale("NAIL50")
+        Dim chequeOnly As Action(Of Form) = Sub(d)
+                                                Dim u As utilform = CType(d, utilform)
+                                                u.card1ck.Checked = False
+                                                u.EftposCk.Checked = False
+                                                u.ChequeCk.Checked = True
+                                                u.paidSaleBut.PerformClick()
+                                            End Sub
+        Answer(Choose("Paid", "1 Visa", "Eftpos"), Amount("5"), Amount("0"), chequeOnly)
+        f.paywizBut.PerformClick()
+        Dim take As String = Company("DayTake1.pos")
+        Assert.Equal(12.5, Val(take.Substring(90, 10)))
+        Assert.Equal(0, Val(take.Substring(100, 10)))
+    End Sub
+
     ' With rounding set, cash rounds the total to 5 cents (22.53 to 22.55), and the change
     ' follows; a card is not rounded.
     <Fact>
@@ -199,8 +218,8 @@ Public Class PayTests
         Assert.Equal("*** CASH OUT Added To Total ***", Trim(ivlist0(2).partname0))
     End Sub
 
-    ' A lay-by takes a part payment and notes it on the invoice; a later payment of the rest
-    ' pays it in full once confirmed.
+    ' A lay-by takes a part payment and notes it on the invoice; a later payment of more than the
+    ' rest pays it in full once confirmed, with the change given back.
     <Fact>
     Public Sub LayByTakesAPartPaymentAndNotesIt()
         Sale("NAIL50", "HAMMER")
@@ -214,9 +233,11 @@ Public Class PayTests
         Assert.StartsWith("$10.00 on ", Trim(ivlist0(3).partname0))
         Pre = "A" : InvNumber = 1
         f.loadOldInvToPos()
-        Answer(Choose("Lay-by", "Cash"), Amount("27.45"), Reply(DialogResult.OK))
+        Answer(Choose("Lay-by", "Cash"), Amount("30"), Reply(DialogResult.OK))
         f.paywizBut.PerformClick()
         Assert.Contains("Paid in full", said(0))
+        Assert.Equal("$2.55", f.changeLabel.Text)
+        Assert.Equal(27.45, Val(Company("DayTake1.pos").Substring(DayTakeLn + 80, 10)))
         Assert.Equal("P", Book(1).Stat0)
         Assert.Equal("*FULLY PAID*", Trim(ivlist0(4).partnum0))
     End Sub

@@ -83,4 +83,26 @@ Public Class ProgramTests
             f.Close()
         End Try
     End Sub
+
+    ' The screens from other versions: the signature form opens on the first screen when the
+    ' setup names none, and a table row may hold a cell with no value.
+    <Fact>
+    Public Sub SignatureFormOpensWithNoScreenSetAndTablesTakeEmptyCells()
+        Dim f As pointForm = Till.Start()
+        Dim pen As New penform()
+        Try
+            posCompSetup0.ScrNo0 = " "
+            pen.Show()
+            Assert.Equal(Math.Min(Screen.AllScreens(0).WorkingArea.Width, 1024), pen.Width)
+            Dim page As New HTMLProducer.HTMLMake()
+            page.StartTable()
+            page.TableAddRow("Nails", Nothing)
+            page.EndTable()
+            Assert.Contains(">Nails &nbsp;</font></td>", page.HTML)
+            Assert.EndsWith("> &nbsp;</font></td></tr></table></body></html>", page.HTML)
+        Finally
+            pen.Close()
+            f.Close()
+        End Try
+    End Sub
 End Class

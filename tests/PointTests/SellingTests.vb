@@ -350,7 +350,7 @@ Public Class SellingTests
     End Sub
 
     ' J6: the adjustment line's tax rate is the sale's: on a line at 15 % tax, a new total keeps
-    ' the tax at 15 % of what is left.
+    ' the tax at 15 % of what is left. With all 80 lines in use there is no line for it.
     <Fact>
     Public Sub AdjustmentCarriesTheSalesTaxRate()
         Dim f As pointForm = Till.Start()
@@ -365,6 +365,14 @@ Public Class SellingTests
             f.adjTotBut.PerformClick()
             Assert.Equal("$10.00", f.GtotLabel.Text)
             Assert.Equal("1.30", f.taxtotLabel.Text)
+            For n As Integer = 0 To 79
+                posBot0.posItem0(n).partnum0 = "NAIL50"
+            Next
+            f.botrecnum = 79
+            Dim said As String = ""
+            Reply(DialogResult.OK, Sub(t) said = t)
+            f.adjTotBut.PerformClick()
+            Assert.Contains("did not find a blank line", said)
         Finally
             f.Close()
         End Try
