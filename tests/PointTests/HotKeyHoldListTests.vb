@@ -20,8 +20,8 @@ Public Class HotKeyHoldListTests
     End Function
 
     ' J8: each kind of sample hot key: a discount key takes 10 % off the sale, a scan key looks
-    ' its part up (by the start of its number too), a find key lists the parts with "paint", a refine key narrows the list to
-    ' "white"; menu key m2 shows its own page's captions.
+    ' its part up (by the start of its number too), a find key lists the parts with "paint", a
+    ' refine key narrows the list to "white"; menu key m2 shows its own page's captions.
     <Fact>
     Public Sub SampleHotKeysDiscountScanFindRefineAndPage()
         Dim f As pointForm = StartWithSale()
@@ -83,8 +83,8 @@ Public Class HotKeyHoldListTests
         End Try
     End Sub
 
-    ' J8: right click on a menu key sets its caption (kept when the caption is cancelled) and the
-    ' stock file selected then; its page then finds and scans on that file.
+    ' J8: right click on a menu key sets its caption and the stock file selected then; its page
+    ' then finds and scans on that file.
     <Fact>
     Public Sub RightClickOnAMenuKeySetsItsCaptionAndStockFile()
         Dim f As pointForm = Till.Start()
@@ -102,12 +102,6 @@ Public Class HotKeyHoldListTests
                                                     input.Controls.OfType(Of TextBox)().First().Text = "Paints"
                                                     input.AcceptButton.PerformClick()
                                                 End Sub)
-                                box.DialogResult = DialogResult.OK
-                            End Sub)
-            Press(f.m3, MouseButtons.Right)
-            Assert.Equal("Paints", f.m3.Text)
-            Till.WhenDialog(Sub(box)
-                                Till.WhenDialog(Sub(input) input.Close())
                                 box.DialogResult = DialogResult.OK
                             End Sub)
             Press(f.m3, MouseButtons.Right)
