@@ -6,6 +6,7 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
 Imports RareFind.DigitalDocumentCreation
 Imports System.Runtime.InteropServices
+Imports Microsoft.Win32
 
 
 Imports System.Math

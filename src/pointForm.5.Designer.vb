@@ -1,4 +1,0 @@
-Partial Class pointForm
-    Inherits System.Windows.Forms.Form
-
-End Class
