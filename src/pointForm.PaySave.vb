@@ -423,7 +423,7 @@ Partial Public Class pointForm
         utilform.paidSaleBut.Enabled = True
 
         If Val(posCompSetup0.CashOutCk0) = 0 Then
-            I = MsgBox("Do you need CASH-OUT", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.OkCancel, " CASH OUT ")
+            I = MsgBox("Do you need CASH-OUT", MsgBoxStyle.YesNoCancel + MsgBoxStyle.DefaultButton2, " CASH OUT ")
             If I = MsgBoxResult.Yes Then
                 cashoutTag = 1
                 utilform.cashoutBut.Enabled = True
