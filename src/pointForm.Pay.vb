@@ -373,7 +373,6 @@ Pay2:
         'payment finished start printing etc
         If P = 1 Then
 
-invlay:
             If paycnt% < 1 Then
                 MsgBox("Payment Type was not Selected", vbCritical, "Check")
                 ReDim tpaid(8)
