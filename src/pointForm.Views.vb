@@ -288,7 +288,6 @@ Partial Public Class pointForm
     ''' Switches to the scan view (posmode 1). An open stock file list is closed first.
     ''' </summary>
     Private Sub scanBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scanBut.Click
-        Dim filnam1 As String
         Dim fromm, toM As Integer
         popupBut()
         scanBut.BackgroundImage = My.Resources.butin1
@@ -313,10 +312,9 @@ Partial Public Class pointForm
             editRetotal(1)
             editBut.Visible = True
             editokBut.Visible = False
-            filnam1 = "Curbot" & computer & ".pos"
             fromm = 1
             toM = 1
-            saveone(filnam1, fromm, toM, 27, posbotln)
+            saveone("Curbot" & computer & ".pos", fromm, toM, 27, posbotln)
         End If
         ' Customer (7) and staff (5) modes save the customer name before leaving.
         If posmode = 7 Or posmode = 5 Then savecustname()
@@ -333,7 +331,6 @@ Partial Public Class pointForm
     ''' the PIN dialog must succeed first. The dialog leaving password at 0 means it failed.
     ''' </summary>
     Private Sub staffBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles staffBut.Click
-        Dim filnam1 As String
         Dim fromm, toM As Integer
         If LockStaffCk.Checked Then
             If Val(pinSetup0.pinChangePos0) <> 0 Then
@@ -364,10 +361,9 @@ Partial Public Class pointForm
             editRetotal(1)
             editBut.Visible = True
             editokBut.Visible = False
-            filnam1 = "Curbot" & computer & ".pos"
             fromm = 1
             toM = 1
-            saveone(filnam1, fromm, toM, 27, posbotln)
+            saveone("Curbot" & computer & ".pos", fromm, toM, 27, posbotln)
         End If
         ' Only customer mode saves the name here, since staff mode is where this view leads.
         If posmode = 7 Then savecustname()
@@ -393,7 +389,6 @@ Partial Public Class pointForm
     ''' The item panel stays visible but disabled, so the sale shows and cannot be edited.
     ''' </summary>
     Private Sub custBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles custBut.Click, CustNameLabel.Click
-        Dim filnam1 As String
         Dim fromm, toM As Integer
         If FileListBox.Visible Then FileListBox_DoubleClick(sender, e)
 
@@ -415,10 +410,9 @@ Partial Public Class pointForm
             editRetotal(1)
             editBut.Visible = True
             editokBut.Visible = False
-            filnam1 = "Curbot" & computer & ".pos"
             fromm = 1
             toM = 1
-            saveone(filnam1, fromm, toM, 27, posbotln)
+            saveone("Curbot" & computer & ".pos", fromm, toM, 27, posbotln)
         End If
         keyPanel.Visible = True
         hotkeyshow.Visible = False
@@ -447,7 +441,6 @@ Partial Public Class pointForm
     ''' pressed button image before leaving.
     ''' </summary>
     Private Sub setupBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles setupBut.Click
-        Dim filnam1 As String
         Dim fromm, toM As Integer
         popupBut()
         setupBut.BackgroundImage = My.Resources.butin1
@@ -468,10 +461,9 @@ Partial Public Class pointForm
             editRetotal(1)
             editBut.Visible = True
             editokBut.Visible = False
-            filnam1 = "Curbot" & computer & ".pos"
             fromm = 1
             toM = 1
-            saveone(filnam1, fromm, toM, 27, posbotln)
+            saveone("Curbot" & computer & ".pos", fromm, toM, 27, posbotln)
         End If
         If posmode = 7 Or posmode = 5 Then savecustname()
 
@@ -492,7 +484,6 @@ Partial Public Class pointForm
     ''' and, in modes 1, 3 and 7, the key panel. posmode is not changed either way.
     ''' </summary>
     Private Sub stockfilebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stockfilebut.Click
-        Dim filnam1 As String
         Dim fromm, toM As Integer
         If FileListBox.Visible Then
             FileListBox_DoubleClick(sender, e)
@@ -507,10 +498,9 @@ Partial Public Class pointForm
             If posmode = 4 Then
                 fillboxs()
                 editRetotal(1)
-                filnam1 = "Curbot" & computer & ".pos"
                 fromm = 1
                 toM = 1
-                saveone(filnam1, fromm, toM, 27, posbotln)
+                saveone("Curbot" & computer & ".pos", fromm, toM, 27, posbotln)
             End If
             If posmode = 7 Or posmode = 5 Then savecustname()
             itemPanel.Enabled = True
