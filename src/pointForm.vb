@@ -200,20 +200,20 @@ Partial Public Class pointForm
 
 		' This needs NetPath, so it must come after the company path is loaded. A missing per-till
 		' file is copied from the shared template and then saved under this till's name.
-		Dim file3 As New FileInfo(NetPath & "posSetup" & computer & ".fil")
-		If Not file3.Exists Then
+		Dim tillSetupFile As New FileInfo(NetPath & "posSetup" & computer & ".fil")
+		If Not tillSetupFile.Exists Then
 			MsgBox("Starting new POS settings file Please check Setups", MsgBoxStyle.SystemModal)
 			loadone("posSetup.fil", 0, 1, 17, posCompSetupln)
 			saveone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
-			file3 = Nothing
+			tillSetupFile = Nothing
 		End If
 
-		file3 = New FileInfo(NetPath & "invSetup" & computer & ".fil")
-		If Not file3.Exists Then
+		tillSetupFile = New FileInfo(NetPath & "invSetup" & computer & ".fil")
+		If Not tillSetupFile.Exists Then
 			MsgBox("Starting new INVOICING settings file Please check Setups", MsgBoxStyle.SystemModal)
 			loadone("invSetup.fil", 0, 1, 7, compsetupln)
 			saveone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
-			file3 = Nothing
+			tillSetupFile = Nothing
 		End If
 		'always same location
 		LOADHEAD()
