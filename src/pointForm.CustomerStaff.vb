@@ -288,7 +288,7 @@ Partial Public Class pointForm
         Dim j As Integer
         If e.KeyData = Keys.Enter Then staffOKBut_Click(Nothing, Nothing) : Exit Sub
         If e.KeyData = Keys.Space Then keysfind = "" : helpbox.Text = ""
-        If e.KeyValue < 48 Or e.KeyValue > 105 Then Exit Sub
+        If e.KeyValue < Keys.D0 Or e.KeyValue > Keys.NumPad9 Then Exit Sub
         ' Keys 96 to 105 are numeric keypad digits; subtracting 48 maps them to the characters 0
         ' to 9, so NumPad3 (99) becomes 51, "3".
         If e.KeyValue > 95 Then j = e.KeyValue - 48 Else j = e.KeyCode

@@ -35,7 +35,7 @@ FindNext:
                 botrecnum = botrecnum + 1
             Else
                 MsgBox("BW did not find a blank line on this Invoice or Invoice full" & vbCr & _
-                    "Please select a blank line", 48, "Retotal Invoice")
+                    "Please select a blank line", MsgBoxStyle.Exclamation, "Retotal Invoice")
                 Exit Sub
             End If
             If Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" _
@@ -451,13 +451,12 @@ FindNext1:
     Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown, TextBox2.KeyDown, TextBox3.KeyDown, TextBox4.KeyDown, TextBox5.KeyDown, TextBox6.KeyDown, TextBox7.KeyDown
         ' Enter or Tab moves to the sell box. Suppressing the key stops the text box from acting
         ' on it as well.
-        If e.KeyData = 13 Or e.KeyData = Keys.Tab Then
+        If e.KeyData = Keys.Enter Or e.KeyData = Keys.Tab Then
             sellbox(row).Select()
             e.SuppressKeyPress = True
         End If
-        ' 40 is the down arrow and 38 the up arrow. Each moves one line within 0 to 79 and beeps
-        ' at either end.
-        If e.KeyData = 40 Then
+        ' Down and Up each move one line within 0 to 79 and beep at either end.
+        If e.KeyData = Keys.Down Then
             If botrecnum < 79 Then
                 scanBut.Select()
                 botrecnum = botrecnum + 1
@@ -468,7 +467,7 @@ FindNext1:
             End If
             e.SuppressKeyPress = True
         End If
-        If e.KeyData = 38 Then
+        If e.KeyData = Keys.Up Then
             If botrecnum > 0 Then
                 scanBut.Select()
                 botrecnum = botrecnum - 1
