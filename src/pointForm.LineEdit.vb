@@ -401,8 +401,5 @@ Partial Public Class pointForm
             e.SuppressKeyPress = True
         End If
     End Sub
-#Region " Windows Form Designer generated code "
-
-#End Region
 
 End Class

@@ -213,7 +213,6 @@ FindNext1:
 
 
     Sub fillboxs()
-        Dim c1 As Color
         If row = 0 Then
             row = 1
         End If
