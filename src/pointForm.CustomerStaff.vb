@@ -61,8 +61,7 @@ Partial Public Class pointForm
         ' outstanding" is ticked.
         odueCk_Click(Nothing, Nothing)
 
-        Dim filen As String = "ANameMemo" + ".bw1"
-        loadone(filen, 0, custrecnum, 11, 256)
+        loadone("ANameMemo.bw1", 0, custrecnum, 11, 256)
         ' The memo is shown only when its first character is "*".
         If Mid(memo0.TextMemo0, 1, 1) = "*" Then MsgBox(memo0.TextMemo0, , "Customers Memo")
         custdoneBut.Select()
