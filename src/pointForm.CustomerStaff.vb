@@ -356,8 +356,8 @@ Partial Public Class pointForm
         FileListBox.Visible = False
         filebox.Enabled = True
         If Not Trim(filebox.Text) = "" Then
-            Dim E = BCaseF(Trim(filebox.Text))
-            FILENAME = BCaseF(E)
+            Dim typedName = BCaseF(Trim(filebox.Text))
+            FILENAME = BCaseF(typedName)
             Cursor = Cursors.WaitCursor
             LOADpartFile(FILENAME + ".Pbf", partarayENDI, 416)
             Cursor = Cursors.Default
