@@ -241,10 +241,8 @@ GET_PRICE_AGAIN:
 
         If Val(partrec0.LinkPartrecnum0) > 0 Then
 
-            Dim rubbb As String
-            rubbb = FILENAME + ".Pbf"
             ret = 0
-            loadone(rubbb, ret, Val(partrec0.LinkPartrecnum0), 23, 416)
+            loadone(FILENAME + ".Pbf", ret, Val(partrec0.LinkPartrecnum0), 23, 416)
 
 
             ' A linked item draws on the linked record's stock, needing qty times LinkPartQut0.

@@ -35,10 +35,9 @@ Partial Public Class pointForm
 		' gets stored.
 		If AskPriceCk.Checked = True Then posCompSetup0.IAskPrice0 = "1" Else posCompSetup0.IAskPrice0 = "0"
 		' The file name includes computer, so each terminal keeps its own setup file.
-		Dim fileName As String = "posSetup" & computer & ".fil"
 		backrec = 0
 		unlen = 1
-		saveone(fileName, backrec, unlen, 17, posCompSetupln)
+		saveone("posSetup" & computer & ".fil", backrec, unlen, 17, posCompSetupln)
 
 		' Return focus to the input for the current mode: scanBox in mode 1, findbox in mode 3.
 		If posmode = 1 Then scanBox.Select()
@@ -71,10 +70,9 @@ Partial Public Class pointForm
 			End If
 		End If
 		If AskDisCk.Checked = True Then posCompSetup0.IAskDis0 = "1" Else posCompSetup0.IAskDis0 = "0"
-		Dim fileName As String = "posSetup" & computer & ".fil"
 		backrec = 0
 		unlen = 1
-		saveone(fileName, backrec, unlen, 17, posCompSetupln)
+		saveone("posSetup" & computer & ".fil", backrec, unlen, 17, posCompSetupln)
 
 		If posmode = 1 Then scanBox.Select()
 		If posmode = 3 Then findbox.Select()
@@ -90,10 +88,9 @@ Partial Public Class pointForm
 		If catalogCk.Checked = True Then posCompSetup0.findpartcatalog0 = "1" Else posCompSetup0.findpartcatalog0 = "0"
 		If groupCk.Checked = True Then posCompSetup0.findpartgroup0 = "1" Else posCompSetup0.findpartgroup0 = "0"
 		If noteCk.Checked = True Then posCompSetup0.findpartnote0 = "1" Else posCompSetup0.findpartnote0 = "0"
-		Dim fileName As String = "posSetup" & computer & ".fil"
 		backrec = 0
 		unlen = 1
-		saveone(fileName, backrec, unlen, 17, posCompSetupln)
+		saveone("posSetup" & computer & ".fil", backrec, unlen, 17, posCompSetupln)
 
 		If posmode = 1 Then scanBox.Select()
 		If posmode = 3 Then findbox.Select()
