@@ -8,18 +8,18 @@ Partial Public Class pointForm
 
     Private Sub AddPartToInv()
 
-        Dim ISNEW As Integer
+        Dim addDiscountNote As Integer
         Dim NoteLine As String
-        Dim rubb As String = ""
+        Dim qtySuffix As String = ""
 
-        ISNEW = 0
+        addDiscountNote = 0
         NoteLine = ""
 
         Dim partFile As String = FILENAME + ".Pbf"
 
 
-        Dim ret As Integer = 0
-        loadone(partFile, ret, partrecnum, 1, 416)
+        Dim endi As Integer = 0
+        loadone(partFile, endi, partrecnum, 1, 416)
 
         ' The record is read again from the file and compared with the cached stock list. A
         ' different part number means the list is stale, so nothing is added.
@@ -56,7 +56,7 @@ LOOK_FOR_BLANK_ROW:
 
         J = 0
 
-BUILDTEST:
+ASK_QTY_AGAIN:
 
         If Val(partrec0.AskCostAt0) = 0 Then
 
@@ -88,8 +88,8 @@ BUILDTEST:
                 BringToFront()
 
                 qty = Val(Rub)
-                rubb = UCase(Trim(Rub))
-                getstring(rubb)
+                qtySuffix = UCase(Trim(Rub))
+                getstring(qtySuffix)
 
                 ' A quantity over 999999 becomes 0. Qty0 is written with a width of 6.
                 If qty > 999999 Then
@@ -218,7 +218,7 @@ GET_PRICE_AGAIN:
 
             ElseIf sell < subtot And sell > 0 Then
 
-                ISNEW = 1
+                addDiscountNote = 1
 
                 NoteLine = "* Discounted " + (Format(subtot - sell, "c")) + " off " + (Format(subtot, "c"))
 
@@ -241,8 +241,8 @@ GET_PRICE_AGAIN:
 
         If Val(partrec0.LinkPartrecnum0) > 0 Then
 
-            ret = 0
-            loadone(FILENAME + ".Pbf", ret, Val(partrec0.LinkPartrecnum0), 23, 416)
+            endi = 0
+            loadone(FILENAME + ".Pbf", endi, Val(partrec0.LinkPartrecnum0), 23, 416)
 
 
             ' A linked item draws on the linked record's stock, needing qty times LinkPartQut0.
@@ -255,9 +255,9 @@ GET_PRICE_AGAIN:
                          "In stock -> " + linkpartrec0.Stock0 + "Needed -> " + qty.ToString + " * " + partrec0.LinkPartQut0 + " = " + (qty * Val(partrec0.LinkPartQut0)).ToString _
                          + vbCr + "Press YES to overide Must have Stock  OR  No to re-Enter Quantity.", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
                         ' Answering No sets J = 1, which forces the quantity prompt when control
-                        ' returns to BUILDTEST.
+                        ' returns to ASK_QTY_AGAIN.
                         J = 1
-                        GoTo BUILDTEST
+                        GoTo ASK_QTY_AGAIN
                     End If
 
                 End If
@@ -272,7 +272,7 @@ GET_PRICE_AGAIN:
                         "In stock -> " + partrec0.Stock0 + "Needed -> " + qty.ToString + _
                         vbCr + "Press YES to overide Must have Stock  OR  No to re-Enter Quantity.", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then
                         J = 1
-                        GoTo BUILDTEST
+                        GoTo ASK_QTY_AGAIN
                     End If
                 End If
             End If
@@ -332,7 +332,7 @@ DIS_AGAIN:
 
             If tot1 <> 0 Then
 
-                ISNEW = 1
+                addDiscountNote = 1
                 NoteLine = Format(sell, "c")
                 ' For example, sell 20 with 15 entered gives 17.
                 sell = sell - (sell * (tot1 / 100))
@@ -364,7 +364,7 @@ Look_For_Same:
 
             ' A merged item gets no discount note, and note = 1 stops the part's "*" note from
             ' being added again.
-            ISNEW = 0
+            addDiscountNote = 0
             note = 1
 
             If posCompSetup0.Isoundoff0 <> "1" Then
@@ -426,8 +426,8 @@ GET_DATA_FROM_1:
         posBot0.posItem0(botrecnum).FileName0 = FILENAME.PadRight(8)
 
         ' Adds to the line's existing quantity, which only matters for a merged line, then appends
-        ' rubb. For example, an existing 2 plus qty 3 gives 5.
-        posBot0.posItem0(botrecnum).Qty0 = ((Val(posBot0.posItem0(botrecnum).Qty0) + qty).ToString + rubb).PadRight(6)
+        ' qtySuffix. For example, an existing 2 plus qty 3 gives 5.
+        posBot0.posItem0(botrecnum).Qty0 = ((Val(posBot0.posItem0(botrecnum).Qty0) + qty).ToString + qtySuffix).PadRight(6)
         posBot0.posItem0(botrecnum).partnum0 = Trim(partrec0.partnum0).PadRight(15)
         posBot0.posItem0(botrecnum).partname0 = Trim(partrec0.partname0).PadRight(45)
         posBot0.posItem0(botrecnum).Points0 = Trim(partrec0.Points0).PadRight(1)
@@ -523,13 +523,13 @@ NEXT_BOT_LINE:
 
         ' The discount note is shown only when LineDiscountShow0 is 1. Otherwise a part note
         ' starting with "*" is added once, without the "*".
-        If ISNEW = 1 And Val(posCompSetup0.LineDiscountShow0) = 1 Then
+        If addDiscountNote = 1 And Val(posCompSetup0.LineDiscountShow0) = 1 Then
             cleanposbot(posBot0.posItem0(botrecnum))
 
             posBot0.posItem0(botrecnum).partname0 = NoteLine
 
 
-            ISNEW = 0
+            addDiscountNote = 0
 
         Else
             If Mid(partrec0.partnote0, 1, 1) = "*" And note = 0 Then
