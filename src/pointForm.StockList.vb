@@ -219,13 +219,13 @@ Partial Public Class pointForm
             ' raises.
             On Error Resume Next
 
-            Dim partppp As String = UCase(Trim(parttemp0(plistnum).partpict0))
+            Dim pictExt As String = UCase(Trim(parttemp0(plistnum).partpict0))
             ' Keeps the text after the last dot; with no dot the whole name is kept.
-            partppp = partppp.Substring(partppp.LastIndexOf(".") + 1)
+            pictExt = pictExt.Substring(pictExt.LastIndexOf(".") + 1)
 
             ' The result must be above 1, so a match must come after the leading "-". An empty
             ' extension gives 1 and shows the stock picture.
-            If InStr("-GIF-JPG-JPEG-BMP-WMF-PNG-ICO", partppp) > 1 Then
+            If InStr("-GIF-JPG-JPEG-BMP-WMF-PNG-ICO", pictExt) > 1 Then
                 PictureBox2.Visible = True
                 PictureBox2.ImageLocation = NetPath & "Pictures" & IO.Path.DirectorySeparatorChar & Trim(parttemp0(plistnum).partpict0)
                 PictureBox2.Load()
@@ -319,7 +319,7 @@ Partial Public Class pointForm
 
 
     Private Sub PartsList_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PartsList.KeyPress
-Loop1:
+RetryKey:
         ' A control or non-ASCII key clears the type-ahead buffer.
         If Asc(e.KeyChar) < 32 Or Asc(e.KeyChar) > 126 Then
             keysfind = ""
@@ -335,7 +335,7 @@ Loop1:
                 If Mid(UCase(parttemp0(I).partnum0), 1, Len(keysfind)) = UCase(keysfind) Then
                     plistnum = I
                     repeat = 0
-                    GoTo Loop2
+                    GoTo ShowMatch
                 End If
             Next I
 
@@ -356,11 +356,11 @@ Loop1:
                 Beep()
                 keysfind = ""
                 repeat = 1
-                GoTo Loop1
+                GoTo RetryKey
             End If
         End If
 
-Loop2:
+ShowMatch:
 
         typedIn = typedIn & e.KeyChar
         e.KeyChar = Chr(0)
@@ -435,9 +435,9 @@ Loop2:
         findCk.Checked = True
         findCk.BackgroundImage = My.Resources.butinorg
 
-        Dim things As String
+        Dim searchText As String
 
-        ' This is only a warning. With no fields chosen, "things" is just " ", so only a blank
+        ' This is only a warning. With no fields chosen, "searchText" is just " ", so only a blank
         ' search matches.
         If partnumCk.Checked = False And descripCk.Checked = False And catalogCk.Checked = False And groupCk.Checked = False And noteCk.Checked = False Then
             MsgBox("No find option have been setup.", MsgBoxStyle.Question, "Check Setups")
@@ -448,23 +448,23 @@ Loop2:
         temparayENDI = 0
 
         finddata = UCase(Trim(findbox.Text))
-        ' A blank search becomes " ", which matches every part because "things" always starts with
-        ' a space.
+        ' A blank search becomes " ", which matches every part because "searchText" always starts
+        ' with a space.
         If finddata = "" Then finddata = " "
 
         For I = 1 To partarayENDI
             ' Entries with a blank part number are never listed.
             If Not Trim(part0(I).partnum0) = "" Then
-                things = " "
+                searchText = " "
                 ' The fields are joined without separators, so a term can match across two of
                 ' them: part "AB" with description "CD" matches "BC".
-                If partnumCk.Checked = True Then things = things & Trim(part0(I).partnum0)
-                If descripCk.Checked = True Then things = things & Trim(part0(I).partname0)
-                If catalogCk.Checked = True Then things = things & Trim(part0(I).catalogNum0)
-                If groupCk.Checked = True Then things = things & Trim(part0(I).groupNam0)
-                If noteCk.Checked = True Then things = things & Trim(part0(I).partnote0)
+                If partnumCk.Checked = True Then searchText = searchText & Trim(part0(I).partnum0)
+                If descripCk.Checked = True Then searchText = searchText & Trim(part0(I).partname0)
+                If catalogCk.Checked = True Then searchText = searchText & Trim(part0(I).catalogNum0)
+                If groupCk.Checked = True Then searchText = searchText & Trim(part0(I).groupNam0)
+                If noteCk.Checked = True Then searchText = searchText & Trim(part0(I).partnote0)
 
-                If InStr(UCase(things), finddata) > 0 Then
+                If InStr(UCase(searchText), finddata) > 0 Then
                     temparayENDI = temparayENDI + 1
                     parttemp0(temparayENDI) = part0(I)
                 End If
@@ -485,7 +485,7 @@ Loop2:
         findCk.BackgroundImage = Nothing
 
 
-        Dim things As String
+        Dim searchText As String
         Dim tempsizeary As Integer
 
         If partnumCk.Checked = False And descripCk.Checked = False And catalogCk.Checked = False And groupCk.Checked = False And noteCk.Checked = False Then
@@ -504,14 +504,14 @@ Loop2:
         For I = 1 To tempsizeary
 
             If Not Trim(parttemp0(I).partnum0) = "" Then
-                things = " "
-                If partnumCk.Checked = True Then things = things & Trim(parttemp0(I).partnum0)
-                If descripCk.Checked = True Then things = things & Trim(parttemp0(I).partname0)
-                If catalogCk.Checked = True Then things = things & Trim(parttemp0(I).catalogNum0)
-                If groupCk.Checked = True Then things = things & Trim(parttemp0(I).groupNam0)
-                If noteCk.Checked = True Then things = things & Trim(parttemp0(I).partnote0)
+                searchText = " "
+                If partnumCk.Checked = True Then searchText = searchText & Trim(parttemp0(I).partnum0)
+                If descripCk.Checked = True Then searchText = searchText & Trim(parttemp0(I).partname0)
+                If catalogCk.Checked = True Then searchText = searchText & Trim(parttemp0(I).catalogNum0)
+                If groupCk.Checked = True Then searchText = searchText & Trim(parttemp0(I).groupNam0)
+                If noteCk.Checked = True Then searchText = searchText & Trim(parttemp0(I).partnote0)
 
-                If InStr(UCase(things), finddata) > 0 Then
+                If InStr(UCase(searchText), finddata) > 0 Then
                     temparayENDI = temparayENDI + 1
                     parttemp0(temparayENDI) = parttemp0(I)
                 End If
