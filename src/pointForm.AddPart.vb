@@ -280,7 +280,6 @@ GET_PRICE_AGAIN:
         End If
 
         If Val(partrec0.AskDiscount0) = 1 Or AskDisCk.Checked Or DiscountNxCk.Checked Then
-TakeOff10:
 
             HotKeyPanel.Visible = False
 
@@ -409,7 +408,6 @@ look_for_blank:
         End If
 
 
-GET_DATA_FROM_1:
 
         If Val(partrec0.LinkPartrecnum0) > 0 Then
 

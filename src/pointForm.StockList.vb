@@ -386,7 +386,6 @@ ShowMatch:
         ElseIf e.KeyData = Keys.Escape Then
             e.SuppressKeyPress = 1
             ExitFindBut_Click(Nothing, Nothing)
-        Else
         End If
     End Sub
 

@@ -260,6 +260,4 @@ Partial Public Class pointForm
 		End If
 	End Sub
 
-#Region "Windows Form Designer generated code "
-#End Region
 End Class
