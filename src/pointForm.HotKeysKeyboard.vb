@@ -11,7 +11,6 @@ Partial Public Class pointForm
 	''' </summary>
 	Private Sub b1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles b1.MouseDown, b2.MouseDown, b3.MouseDown, b4.MouseDown, b5.MouseDown, b6.MouseDown, b7.MouseDown, b8.MouseDown, b9.MouseDown, b10.MouseDown, b11.MouseDown, b12.MouseDown, b13.MouseDown, b14.MouseDown, b15.MouseDown, b16.MouseDown, b17.MouseDown, b18.MouseDown, b19.MouseDown, b20.MouseDown, b21.MouseDown, b22.MouseDown, b23.MouseDown, b24.MouseDown, b25.MouseDown, b26.MouseDown, b27.MouseDown, b28.MouseDown, b29.MouseDown, b30.MouseDown, b31.MouseDown, b32.MouseDown, b33.MouseDown, b34.MouseDown, b35.MouseDown, b36.MouseDown, b37.MouseDown, b38.MouseDown, b39.MouseDown, b40.MouseDown
 		Dim t As Integer
-        'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		t = Val(sender.tag) + hotmenu
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			If Val(Trim(pinSetup0.pinPosSetup0)) <> 0 And posCompSetup0.hotPinLock0 = "1" Then
@@ -229,7 +228,6 @@ Partial Public Class pointForm
     End Sub
 	Private Sub m1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles m1.MouseDown, m2.MouseDown, m3.MouseDown, m4.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
-            'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             CNT = 160 + Val(sender.tag)
             If MsgBox("Press OK to set this menu to Find or Scan ONLY on the '" & UCase(filebox.Text) & "' Stock file." & Chr(13) & "To use a different stock file select the file before changing the menu button." & Chr(13) & "Press CANCEL to not Specify a file just use the selected one.", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information Or MsgBoxStyle.DefaultButton2, " ") = MsgBoxResult.Cancel Then
                 ' A single space in finddata0, rather than a file name, marks a menu button that
@@ -242,7 +240,6 @@ Partial Public Class pointForm
             Rub = InputBox("Enter the Caption for this menu button", "HotKey Menu Button Change ", Trim(hotkey0(CNT).caption0))
             If Rub <> "" Then hotkey0(CNT).caption0 = Rub
             saveone("hotkeys.fil", 0, CNT, 25, hotln)
-            'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             sender.text = Trim(hotkey0(CNT).caption0)
         End If
 	End Sub
@@ -338,7 +335,6 @@ Partial Public Class pointForm
 	End Sub
 	Private Sub keysNorm_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Nkey0.MouseDown, Nkey9.MouseDown, Nkey8.MouseDown, Nkey7.MouseDown, Nkey6.MouseDown, Nkey5.MouseDown, Nkey4.MouseDown, Nkey3.MouseDown, Nkey2.MouseDown, Nkey1.MouseDown, key1.MouseDown, key2.MouseDown, key3.MouseDown, key4.MouseDown, key5.MouseDown, key6.MouseDown, key7.MouseDown, key8.MouseDown, key9.MouseDown, key10.MouseDown, key11.MouseDown, key12.MouseDown, key13.MouseDown, key14.MouseDown, key15.MouseDown, key16.MouseDown, key17.MouseDown, key18.MouseDown, key19.MouseDown, key20.MouseDown, key21.MouseDown, key22.MouseDown, key23.MouseDown, key24.MouseDown, key25.MouseDown, key26.MouseDown, Label62.MouseDown, Label57.MouseDown, Label56.MouseDown, Label54.MouseDown, Label23.MouseDown
         Dim kcur As Integer
-        'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         sender.BackColor = System.Drawing.Color.LightGoldenrodYellow
         ' The caret is read before the selection is removed. Removing a selection leaves its start
         ' in place, so kcur is still the insert point.
@@ -346,7 +342,6 @@ Partial Public Class pointForm
         If Eboxtext.SelectedText.Length > 0 Then
             Eboxtext.Text = Eboxtext.Text.Remove(Eboxtext.SelectionStart, Eboxtext.SelectedText.Length)
         End If
-        'UPGRADE_WARNING: Couldn't resolve default property of object sender.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         If UCase(sender.text) = "X" And keyenter = 3 Then
             If Val(taxbox(row).Text) = 0 Then
                 tax = Trim(AllSetup0.taxdefault0) / 100
@@ -364,7 +359,6 @@ Partial Public Class pointForm
             taxbox(row).Select()
             Exit Sub
         End If
-        'UPGRADE_WARNING: Couldn't resolve default property of object sender.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         Eboxtext.Text = edittext(Eboxtext.Text, sender.text, kcur, Eboxtext.Text.Length)
         ' With keyenter 1 the part search runs again after every edit, so the match follows the
         ' typed text.
@@ -378,110 +372,58 @@ Partial Public Class pointForm
         ' key1 serves as the case indicator for all 26 letter keys, so they all flip together on
         ' each press.
         If key1.Text = "A" Then
-            'UPGRADE_WARNING: Couldn't resolve default property of object key1.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key1.Text = LCase(key1.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key2.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key2.Text = LCase(key2.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key3.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key3.Text = LCase(key3.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key4.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key4.Text = LCase(key4.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key5.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key5.Text = LCase(key5.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key6.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key6.Text = LCase(key6.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key7.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key7.Text = LCase(key7.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key8.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key8.Text = LCase(key8.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key9.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key9.Text = LCase(key9.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key10.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key10.Text = LCase(key10.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key11.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key11.Text = LCase(key11.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key12.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key12.Text = LCase(key12.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key13.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key13.Text = LCase(key13.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key14.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key14.Text = LCase(key14.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key15.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key15.Text = LCase(key15.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key16.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key16.Text = LCase(key16.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key17.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key17.Text = LCase(key17.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key18.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key18.Text = LCase(key18.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key19.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key19.Text = LCase(key19.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key20.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key20.Text = LCase(key20.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key21.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key21.Text = LCase(key21.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key22.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key22.Text = LCase(key22.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key23.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key23.Text = LCase(key23.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key24.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key24.Text = LCase(key24.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key25.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key25.Text = LCase(key25.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key26.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key26.Text = LCase(key26.Text)
         Else
-            'UPGRADE_WARNING: Couldn't resolve default property of object key1.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key1.Text = UCase(key1.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key2.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key2.Text = UCase(key2.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key3.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key3.Text = UCase(key3.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key4.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key4.Text = UCase(key4.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key5.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key5.Text = UCase(key5.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key6.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key6.Text = UCase(key6.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key7.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key7.Text = UCase(key7.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key8.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key8.Text = UCase(key8.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key9.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key9.Text = UCase(key9.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key10.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key10.Text = UCase(key10.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key11.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key11.Text = UCase(key11.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key12.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key12.Text = UCase(key12.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key13.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key13.Text = UCase(key13.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key14.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key14.Text = UCase(key14.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key15.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key15.Text = UCase(key15.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key16.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key16.Text = UCase(key16.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key17.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key17.Text = UCase(key17.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key18.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key18.Text = UCase(key18.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key19.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key19.Text = UCase(key19.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key20.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key20.Text = UCase(key20.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key21.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key21.Text = UCase(key21.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key22.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key22.Text = UCase(key22.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key23.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key23.Text = UCase(key23.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key24.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key24.Text = UCase(key24.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key25.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key25.Text = UCase(key25.Text)
-            'UPGRADE_WARNING: Couldn't resolve default property of object key26.text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             key26.Text = UCase(key26.Text)
         End If
     End Sub
@@ -490,7 +432,6 @@ Partial Public Class pointForm
 	''' MouseDown handler left early.
 	''' </summary>
 	Private Sub capskey_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles capskey.MouseUp, Spacekey1.MouseUp, key1.MouseUp, key2.MouseUp, key3.MouseUp, key4.MouseUp, key5.MouseUp, key6.MouseUp, key7.MouseUp, key8.MouseUp, key9.MouseUp, key10.MouseUp, key11.MouseUp, key12.MouseUp, key13.MouseUp, key14.MouseUp, key15.MouseUp, key16.MouseUp, key17.MouseUp, key18.MouseUp, key19.MouseUp, key20.MouseUp, key21.MouseUp, key22.MouseUp, key23.MouseUp, key24.MouseUp, key25.MouseUp, key26.MouseUp, Nkey0.MouseUp, Nkey1.MouseUp, Nkey2.MouseUp, Nkey3.MouseUp, Nkey4.MouseUp, Nkey5.MouseUp, Nkey6.MouseUp, Nkey7.MouseUp, Nkey8.MouseUp, Nkey9.MouseUp, backkey.MouseUp, Spacekey.MouseUp, Label62.MouseUp, Label57.MouseUp, Label56.MouseUp, Label54.MouseUp, Label23.MouseUp, DelKey.MouseUp, LeftKey.MouseUp, RightKey.MouseUp, ClearKey.MouseUp
-        'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         sender.BackColor = System.Drawing.Color.Transparent
 	End Sub
 	Private Sub backkey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles backkey.MouseDown
@@ -580,7 +521,6 @@ Partial Public Class pointForm
 	End Sub
 	Private Sub SpaceKey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Spacekey.MouseDown, Spacekey1.MouseDown
 		Dim k As Integer
-        'UPGRADE_WARNING: Couldn't resolve default property of object sender. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         sender.BackColor = System.Drawing.Color.LightGoldenrodYellow
 		k = Eboxtext.SelectionStart
 		If Eboxtext.SelectedText.Length > 0 Then
