@@ -22,7 +22,7 @@ Module rwmod
         Dim template(last) As String
         Dim I As Integer
         For I = 0 To last
-            template(I) = CStr(arr.GetValue(I).ToString)
+            template(I) = arr.GetValue(I).ToString
 
         Next
         Array.Sort(template, arr, start, last - start + 1, Nothing)
