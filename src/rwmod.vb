@@ -10,7 +10,6 @@ Imports RareFind.DigitalDocumentCreation
 Module rwmod
 	<VBFixedString(5)> Public reci0 As String
     Public SortIndex As Integer
-    Private TNetPath As String
     ''' <summary>
     ''' Sorts the elements of arr from start to last in place, keyed by each element's ToString
     ''' text. SortIndex is stored before the keys are built.
