@@ -101,7 +101,7 @@ newLedRecERR:
             System.Threading.Thread.Sleep(1000)
             errent = errent + 1
             If errent = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), (MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal), "File Locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), (MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal), "File Locked") = MsgBoxResult.Retry Then
                     errent = 0
                     Resume
                 End If
@@ -331,7 +331,7 @@ ERR_LOADInvListFile:
             System.Threading.Thread.Sleep(1000)
             errent = errent + 1
             If errent = 6 Then
-                If MsgBox("book " & prefix & Str(i) & " is " & Err.Description & " - " & Str(Err.Number), (MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal), "saveone error") = MsgBoxResult.Retry Then
+                If MsgBox("book " & prefix & Str(i) & " is " & Err.Description & " - " & Str(Err.Number), (MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal), "saveone error") = MsgBoxResult.Retry Then
                     errent = 0
                     Resume
                 End If

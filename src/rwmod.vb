@@ -52,7 +52,7 @@ err_Renamed:
             Threading.Thread.Sleep(1000)
             counter = counter + 1
             If counter = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.OkCancel Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
                     counter = 0
                     Resume
                 End If
@@ -91,7 +91,7 @@ err_Renamed:
             Threading.Thread.Sleep(1000)
             counter = counter + 1
             If counter = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.OkCancel Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
                     counter = 0
                     Resume
                 End If
@@ -139,7 +139,7 @@ err_Renamed:
 			Threading.Thread.Sleep(1000)
 			counter = counter + 1
 			If counter = 6 Then
-				If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.OkCancel Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
+				If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
 					counter = 0
 					Resume
 				End If
@@ -221,7 +221,7 @@ err_Renamed:
 			Threading.Thread.Sleep(1000)
 			counter = counter + 1
 			If counter = 6 Then
-				If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.OkCancel Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
+				If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
 					counter = 0
 					Resume
 				End If
@@ -297,7 +297,7 @@ err_Renamed:
             Threading.Thread.Sleep(1000)
             counter = counter + 1
             If counter = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.OkCancel Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.RetryCancel, "File locked") = MsgBoxResult.Retry Then
                     counter = 0
                     Resume
                 End If
