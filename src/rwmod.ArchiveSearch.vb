@@ -21,7 +21,7 @@ Partial Module rwmod
         Dim holdErl As Integer
         holdArchiveFileName = NameDate & "-bot" & Till & ".arc"
         holdErl = 0
-        On Error GoTo On_Error_GoTo1
+        On Error GoTo errorHandler
 
         ' An exclusive open waits until no other till holds the file; errors 70 and 75 go to the
         ' retry handler below.
@@ -84,7 +84,7 @@ Partial Module rwmod
         holdReadStream.Close()
         Exit Sub
 
-On_Error_GoTo1:
+errorHandler:
 
         ' Errors 70 and 75 are taken as a locked file. Resume re-runs the failing statement after
         ' one second. The sixth failure asks the user, and Cancel falls through to the cleanup.
@@ -136,7 +136,7 @@ On_Error_GoTo1:
         Dim holdErl As Integer
         holdArchiveFileName = NameDate & "-bot" & Till & ".arc"
         holdErl = 0
-        On Error GoTo On_Error_GoTo1
+        On Error GoTo errorHandler
 
         FileOpen(2, NetPath & holdArchiveFileName, OpenMode.Random, , OpenShare.LockReadWrite, ln)
         endi = Format(LOF(2) / ln, "0")
@@ -205,7 +205,7 @@ On_Error_GoTo1:
 
         Exit Sub
 
-On_Error_GoTo1:
+errorHandler:
 
         If Err.Number = 70 Or Err.Number = 75 Then
 
@@ -252,7 +252,7 @@ On_Error_GoTo1:
 
         holdArchiveFileName = NameDate & "-bot" & Till & ".arc"
         holdErl = 0
-        On Error GoTo On_Error_GoTo1
+        On Error GoTo errorHandler
 
         FileOpen(2, NetPath & holdArchiveFileName, OpenMode.Random, , OpenShare.LockReadWrite, ln)
         endi = Format(LOF(2) / ln, "0")
@@ -319,7 +319,7 @@ On_Error_GoTo1:
         FileClose(1)
         Exit Sub
 
-On_Error_GoTo1:
+errorHandler:
 
         If Err.Number = 70 Or Err.Number = 75 Then
 

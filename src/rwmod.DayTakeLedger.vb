@@ -10,7 +10,7 @@ Partial Module rwmod
         Dim buffer1() As Char
         Dim objfilestreamR As FileStream
         Dim objstreamreaderR As StreamReader
-        On Error GoTo E1
+        On Error GoTo errorHandler
         ' This open, with LockReadWrite, only sizes the file and fails with a lock error if the
         ' file is held elsewhere. The data itself is read through a shared FileStream below.
         FileOpen(2, NetPath & openname, OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, ln)
@@ -157,7 +157,7 @@ Partial Module rwmod
             If previnv Then setupform.TextBox15.Text = Format(Val(DayTakeAy0(0).cash0) - Val(DayTakeAy0(0).cashout0), "0.00")
         End If
         Exit Sub
-E1:
+errorHandler:
         ' Errors 70 and 75 are retried silently once a second, and Resume re-runs the statement
         ' that failed. On the sixth failure the user chooses Retry or Cancel.
         If Err.Number = 70 Or Err.Number = 75 Then

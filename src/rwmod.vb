@@ -35,7 +35,7 @@ Module rwmod
 
 		Dim counter As Integer
 		counter = 0
-		On Error GoTo err_Renamed
+		On Error GoTo errorHandler
         If rw = 0 Then
             textstr = My.Computer.FileSystem.ReadAllText(NetPath & openname)
         Else
@@ -44,7 +44,7 @@ Module rwmod
         
         Exit Sub
         
-err_Renamed: 
+errorHandler: 
         ' Errors 70 and 75 are treated as the file being locked by another workstation. Resume
         ' re-runs the failing statement once a second. After 6 tries the user is asked, and Retry
         ' restarts the count. Any other answer or error falls through to the failure message.
@@ -67,7 +67,7 @@ err_Renamed:
 		
 		Dim counter As Integer
 		counter = 0
-		On Error GoTo err_Renamed
+		On Error GoTo errorHandler
 		' LockReadWrite keeps other workstations out until FileClose. That is what makes them land
 		' in their retry loop.
 		FileOpen(1, openname, OpenMode.Random, , OpenShare.LockReadWrite, ln)
@@ -86,7 +86,7 @@ err_Renamed:
         End If
         FileClose(1)
 		Exit Sub
-err_Renamed: 
+errorHandler: 
         If Err.Number = 70 Or Err.Number = 75 Then
             Threading.Thread.Sleep(1000)
             counter = counter + 1
@@ -109,7 +109,7 @@ err_Renamed:
 
 		Dim counter As Integer
 		counter = 0
-		On Error GoTo err_Renamed
+		On Error GoTo errorHandler
         ' The existence check stops Random mode from creating an empty file just to read it. A
         ' missing file reports endi = 0.
         If System.IO.File.Exists(openname) = False Then
@@ -134,7 +134,7 @@ err_Renamed:
         FileClose(1)
         Exit Sub
 
-err_Renamed: 
+errorHandler: 
 		If Err.Number = 70 Or Err.Number = 75 Then
 			Threading.Thread.Sleep(1000)
 			counter = counter + 1
@@ -156,7 +156,7 @@ err_Renamed:
 
 		Dim counter As Integer
 		counter = 0
-		On Error GoTo err_Renamed
+		On Error GoTo errorHandler
         If System.IO.File.Exists(NetPath & openname) = False Then
             endi = 0
             Exit Sub
@@ -216,7 +216,7 @@ err_Renamed:
         FileClose(1)
 		Exit Sub
 
-err_Renamed: 
+errorHandler: 
 		If Err.Number = 70 Or Err.Number = 75 Then
 			Threading.Thread.Sleep(1000)
 			counter = counter + 1
@@ -239,7 +239,7 @@ err_Renamed:
 
 		Dim counter As Integer
 		counter = 0
-		On Error GoTo err_Renamed
+		On Error GoTo errorHandler
 		' There is no existence check here, so saving to a missing file creates it.
 		FileOpen(1, NetPath & openname, OpenMode.Random, , OpenShare.LockReadWrite, ln)
 		endi = Format(LOF(1) / ln, "0")
@@ -292,7 +292,7 @@ err_Renamed:
         FileClose(1)
 		Exit Sub
 
-err_Renamed: 
+errorHandler: 
         If Err.Number = 70 Or Err.Number = 75 Then
             Threading.Thread.Sleep(1000)
             counter = counter + 1
