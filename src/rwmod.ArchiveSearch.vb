@@ -18,9 +18,9 @@ Partial Module rwmod
         Dim holdArchiveFileName As String
         Dim i As Integer
         Dim buffer() As Char
-        Dim holdErl As Integer
+        Dim tries As Integer
         holdArchiveFileName = NameDate & "-bot" & Till & ".arc"
-        holdErl = 0
+        tries = 0
         On Error GoTo errorHandler
 
         ' An exclusive open waits until no other till holds the file; errors 70 and 75 go to the
@@ -92,12 +92,12 @@ errorHandler:
         If Err.Number = 70 Or Err.Number = 75 Then
 
             System.Threading.Thread.Sleep(1000)
-            holdErl = holdErl + 1
+            tries = tries + 1
 
-            If holdErl = 6 Then
+            If tries = 6 Then
 
                 If MsgBox(holdArchiveFileName & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
-                    holdErl = 0
+                    tries = 0
                     Resume
                 End If
             Else
@@ -133,9 +133,9 @@ errorHandler:
         Dim holdArchiveFileName As String
         Dim i As Integer
         Dim buffer() As Char
-        Dim holdErl As Integer
+        Dim tries As Integer
         holdArchiveFileName = NameDate & "-bot" & Till & ".arc"
-        holdErl = 0
+        tries = 0
         On Error GoTo errorHandler
 
         FileOpen(2, NetPath & holdArchiveFileName, OpenMode.Random, , OpenShare.LockReadWrite, ln)
@@ -210,12 +210,12 @@ errorHandler:
         If Err.Number = 70 Or Err.Number = 75 Then
 
             System.Threading.Thread.Sleep(1000)
-            holdErl = holdErl + 1
+            tries = tries + 1
 
-            If holdErl = 6 Then
+            If tries = 6 Then
 
                 If MsgBox(holdArchiveFileName & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
-                    holdErl = 0
+                    tries = 0
                     Resume
                 End If
             Else
@@ -247,11 +247,11 @@ errorHandler:
         Dim holdReadStream As System.IO.FileStream
         Dim holdReadStreamReader As System.IO.StreamReader
         Dim buffer() As Char
-        Dim holdErl As Integer
+        Dim tries As Integer
         Dim lastrec As Integer
 
         holdArchiveFileName = NameDate & "-bot" & Till & ".arc"
-        holdErl = 0
+        tries = 0
         On Error GoTo errorHandler
 
         FileOpen(2, NetPath & holdArchiveFileName, OpenMode.Random, , OpenShare.LockReadWrite, ln)
@@ -324,12 +324,12 @@ errorHandler:
         If Err.Number = 70 Or Err.Number = 75 Then
 
             System.Threading.Thread.Sleep(1000)
-            holdErl = holdErl + 1
+            tries = tries + 1
 
-            If holdErl = 6 Then
+            If tries = 6 Then
 
                 If MsgBox(holdArchiveFileName & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel + MsgBoxStyle.DefaultButton1 + MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
-                    holdErl = 0
+                    tries = 0
                     Resume
                 End If
             Else
