@@ -18,13 +18,13 @@ Module rwmod
                          ByVal start As Integer, ByVal last As Integer)
         SortIndex = insortindex
         ' Keys are built from index 0 so their positions line up with arr for Array.Sort.
-        Dim template(last) As String
+        Dim sortKeys(last) As String
         Dim I As Integer
         For I = 0 To last
-            template(I) = arr.GetValue(I).ToString
+            sortKeys(I) = arr.GetValue(I).ToString
 
         Next
-        Array.Sort(template, arr, start, last - start + 1, Nothing)
+        Array.Sort(sortKeys, arr, start, last - start + 1, Nothing)
 
     End Sub
     ''' <summary>
