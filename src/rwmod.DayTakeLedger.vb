@@ -182,9 +182,9 @@ errorHandler:
     ''' The first two characters of filedate0 are the month and the last four are the year.
     ''' </summary>
     Sub saveinvToLedger(ByVal filedate0 As String, ByVal cat As String, ByVal bank As String, ByVal amount As String, ByVal type As String)
-        Dim remsales As Decimal
+        Dim amountTax As Decimal
         ' This is the share of the invoice's tax that belongs to this payment amount.
-        remsales = GettaxonsubF(Val(amount), Val(PosTop0.total0), Val(PosTop0.tottax0))
+        amountTax = GettaxonsubF(Val(amount), Val(PosTop0.total0), Val(PosTop0.tottax0))
         custrecnum = Val(PosTop0.actnum0)
         ' A category outside 101 to 150 falls back to 101, and the format pads to three digits.
         If Val(cat) > 150 Or Val(cat) < 101 Then cat = "101"
@@ -205,7 +205,7 @@ errorHandler:
         LEDrec0.RecTot0 = Trim(Format(Val(amount), "#00000000.00"))
         LEDrec0.RecPer0 = Trim(Format(0, "#00000000.00"))
         ' Tax keeps six integer digits, so 1.25 becomes "000001.25".
-        LEDrec0.tax0 = Trim(Format(remsales, "#000000.00"))
+        LEDrec0.tax0 = Trim(Format(amountTax, "#000000.00"))
         LEDrec0.remit0 = "  "
         LEDrec0.deposit0 = "  "
         LEDrec0.bkrec0 = "0"
@@ -222,7 +222,7 @@ errorHandler:
         LEDrec0.spare0 = " "
         Dim filename As String
         filename = filedate0 & ".LG6"
-        Dim ret As Integer = 0
-        newLedRec(filename, ret, ledrecnum, RCln)
+        Dim endi As Integer = 0
+        newLedRec(filename, endi, ledrecnum, RCln)
     End Sub
 End Module

@@ -3,9 +3,9 @@ Option Explicit On
 
 Partial Module rwmod
     Public Sub saveDayToLedger(ByVal filedate0 As String, ByVal cat As String, ByVal bank As String, ByVal amount As String, ByVal taxt As Decimal, ByVal type As String)
-        Dim str1, cat1 As String
-        Dim i As Integer
-        str1 = datemonth0 & dateday0 & "PS" & Trim(computer)
+        Dim orderRef, filename As String
+        Dim endi As Integer
+        orderRef = datemonth0 & dateday0 & "PS" & Trim(computer)
         'get the ledger entry
         'load the details
         If Val(cat) > 150 Or Val(cat) < 101 Then
@@ -18,7 +18,7 @@ Partial Module rwmod
         ' names the ledger file.
         LEDrec0.mon0 = Left(filedate0, 2)
         LEDrec0.inv0 = " "
-        LEDrec0.order0 = Trim(str1) & " "
+        LEDrec0.order0 = Trim(orderRef) & " "
         LEDrec0.dis0 = "Last Pos Invoice " & lastinvNo0.Number0
         LEDrec0.nam0 = type & " DAY Till " & computer
         LEDrec0.day0 = dateday0
@@ -46,9 +46,9 @@ Partial Module rwmod
         LEDrec0.reconDate0 = Space(10)
         LEDrec0.AcctSuppNum0 = "00000"
         LEDrec0.spare0 = " "
-        cat1 = filedate0 & ".LG6"
-        i = 0 'not used
-        newLedRec(cat1, i, ledrecnum, RCln)
+        filename = filedate0 & ".LG6"
+        endi = 0 'not used
+        newLedRec(filename, endi, ledrecnum, RCln)
     End Sub
     Sub newLedRec(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal ln As Integer)
         Dim trec As String
@@ -119,11 +119,11 @@ newLedRecERR:
     Sub LOADInvListFile(ByVal prefix As String, ByRef ivcount As Integer, ByVal findtext As String, ByVal staff As Integer, ByVal paytype As Integer, ByVal invType As String, ByVal actnum As Integer, ByVal bot1 As Integer, ByVal bot2 As Integer, ByVal printed As Integer, ByVal firstlineshow As Integer)
         Dim iv_filestream As System.IO.FileStream
         Dim whole_addr As String
-        Dim up As String
+        Dim bot2Text As String
         Dim errent As Integer
-        Dim buy0 As String
+        Dim botText As String
         Dim endi As Integer
-        Dim statent As System.IO.StreamReader
+        Dim topReader As System.IO.StreamReader
         Dim chararray As Char()
         Dim trec As String
         Dim i As Integer
@@ -149,12 +149,12 @@ newLedRecERR:
         ' the whole scan.
         FileOpen(1, netPath & prefix & "invbot.iv4", OpenMode.Random, , OpenShare.LockReadWrite, IvbotLn)
         FileOpen(2, netPath & prefix & "invbot2.iv4", OpenMode.Random, , OpenShare.LockReadWrite, Ivbot2Ln)
-        statent = New System.IO.StreamReader(iv_filestream)
+        topReader = New System.IO.StreamReader(iv_filestream)
         ReDim chararray(IvTopLn)
         CNT = 0
         For i = 1 To endi
-            buy0 = Space(IvbotLn)
-            statent.ReadBlock(chararray, 0, IvTopLn)
+            botText = Space(IvbotLn)
+            topReader.ReadBlock(chararray, 0, IvTopLn)
             trec = New String(chararray)
             ' ivcount is not reset here, so several prefixes append into one IvAray0. At most
             ' 50000 entries are kept.
@@ -214,14 +214,14 @@ newLedRecERR:
             If bot1 = 0 And bot2 = 0 Then GoTo nextread
             'check the invoice bot for findtext
             FileGet(1, strivbot10, i)
-            buy0 = strivbot10.str0
-            If InStr(UCase(buy0), findtext) > 0 Then GoTo inside
+            botText = strivbot10.str0
+            If InStr(UCase(botText), findtext) > 0 Then GoTo inside
             'need to check the stopdel and invadd files for the findtext
             K = Val(Mid(trec, 11, 5))
             If bot2 = 1 And K > 0 Then
                 FileGet(2, strivbot20, K)
-                up = strivbot20.str20
-                If InStr(UCase(up), findtext) > 0 Then GoTo inside
+                bot2Text = strivbot20.str20
+                If InStr(UCase(bot2Text), findtext) > 0 Then GoTo inside
             Else
                 GoTo nextread
             End If
@@ -240,7 +240,7 @@ inside:
             ' part number and name are shown instead.
             If actnum > 1 And UCase(Trim(custaray0(actnum).name0)) = UCase(Trim(Mid(trec, 26, 40))) And firstlineshow = 1 Then
                 FileGet(1, IvBot10.line0, i)
-                buy0 = IvBot10.line0(1).partname0
+                botText = IvBot10.line0(1).partname0
                 IvAray0(ivcount).name0 = Trim(IvBot10.line0(0).partnum0) + " " + IvBot10.line0(0).partname0
             Else
                 IvAray0(ivcount).name0 = Mid(trec, 26, 40)
@@ -318,7 +318,7 @@ inside:
             End If
 nextread:
         Next i
-        statent = Nothing 'to have all
+        topReader = Nothing 'to have all
         FileClose(1)
         FileClose(2)
         If iv_filestream IsNot Nothing Then
@@ -339,7 +339,7 @@ ERR_LOADInvListFile:
                 Resume
             End If
         End If
-        statent = Nothing 'to have all
+        topReader = Nothing 'to have all
         If iv_filestream IsNot Nothing Then
             iv_filestream.Close()
         End If
