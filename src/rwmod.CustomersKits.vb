@@ -112,7 +112,7 @@ errorHandler:
             Threading.Thread.Sleep(1000)
             X += 1
             If X = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbYesNo + vbOKCancel, "File locked") = vbRetry Then X = 0 : Resume
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbRetryCancel, "File locked") = vbRetry Then X = 0 : Resume
             Else
                 Resume
             End If
@@ -205,7 +205,7 @@ errorHandler:
             Threading.Thread.Sleep(1000)
             X += 1
             If X = 6 Then
-                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbYesNo + vbOKCancel, "File locked") = vbRetry Then X = 0 : Resume
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), vbSystemModal + vbRetryCancel, "File locked") = vbRetry Then X = 0 : Resume
             Else
                 Resume
             End If

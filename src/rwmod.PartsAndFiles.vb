@@ -132,7 +132,7 @@ hell:
             If cnt = 6 Then
                 Dim typemsg As String
                 typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
+                If MsgBox(typemsg, MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
@@ -284,7 +284,7 @@ hell:
             If cnt = 6 Then
                 Dim typemsg As String
                 typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
+                If MsgBox(typemsg, MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
@@ -351,7 +351,7 @@ hell:
             If cnt = 6 Then
                 Dim typemsg As String
                 typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
+                If MsgBox(typemsg, MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
