@@ -300,7 +300,6 @@ LoadHKerror:
     End Sub
 
     Public Sub FindEmptyInvoice(ByVal openname As String, ByVal endi As Integer, ByRef rcnum As Integer, ByVal ln As Integer)
-        Dim wdata As String
         Dim InvTopRec As InvTop
         Dim FileLocked As Integer = 0
         On Error GoTo opentoperror
@@ -322,10 +321,9 @@ LoadHKerror:
         If (endi - 20) < 1 Then J = 1 Else J = endi - 20
         For I As Integer = J To endi
             FileGet(1, InvTopRec, I)
-            wdata = UCase(Trim(InvTopRec.name0))
             ' A deleted record is reused only if its lock tag is "0", which means no other till
             ' has claimed it.
-            If wdata = "* DELETED *" And InvTopRec.locktag0 = "0" Then
+            If UCase(Trim(InvTopRec.name0)) = "* DELETED *" And InvTopRec.locktag0 = "0" Then
                 rcnum = I
                 ' The record number is zero-padded to four digits, so 7 becomes "0007".
                 IvTopRec0.recordnum0 = Format(rcnum, "0000")

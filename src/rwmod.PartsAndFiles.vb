@@ -130,9 +130,7 @@ hell:
             Thread.Sleep(1000)
             cnt += 1
             If cnt = 6 Then
-                Dim typemsg As String
-                typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
@@ -282,9 +280,7 @@ hell:
             Thread.Sleep(1000)
             cnt += 1
             If cnt = 6 Then
-                Dim typemsg As String
-                typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
@@ -349,9 +345,7 @@ hell:
             Thread.Sleep(1000)
             cnt += 1
             If cnt = 6 Then
-                Dim typemsg As String
-                typemsg = openname & " is " & Err.Description & " - " & Str(Err.Number)
-                If MsgBox(typemsg, MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
+                If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then cnt = 0 : Resume
             Else
                 Resume
             End If
