@@ -231,7 +231,7 @@ errorHandler:
         Dim kit As PartRec = partrec0
         Dim kitrec As Integer = Val(kit.recordNum0)
         Dim endi As Integer
-        Dim ret As Integer
+        Dim stockEndi As Integer
         Dim rec As Integer
         Dim b As Integer
 
@@ -239,15 +239,15 @@ errorHandler:
         For b = 1 To endi
             If Mid(PartBuild0(b).partname0, 1, 1) <> "*" Then
                 rec = Val(PartBuild0(b).Partfilenum0)
-                loadone(FILENAME & ".Pbf", ret, rec, 1, 416)
+                loadone(FILENAME & ".Pbf", stockEndi, rec, 1, 416)
                 partrec0.Stock0 = (Val(partrec0.Stock0) - q * Val(PartBuild0(b).PartQty0)).ToString
-                saveone(FILENAME & ".Pbf", ret, rec, 1, 416)
+                saveone(FILENAME & ".Pbf", stockEndi, rec, 1, 416)
                 part0(rec) = partrec0
             End If
         Next b
-        loadone(FILENAME & ".Pbf", ret, kitrec, 1, 416)
+        loadone(FILENAME & ".Pbf", stockEndi, kitrec, 1, 416)
         partrec0.Stock0 = (Val(partrec0.Stock0) + q).ToString
-        saveone(FILENAME & ".Pbf", ret, kitrec, 1, 416)
+        saveone(FILENAME & ".Pbf", stockEndi, kitrec, 1, 416)
         kit.Stock0 = partrec0.Stock0
         partrec0 = kit
     End Sub

@@ -187,8 +187,8 @@ loadarcherror:
             sr.ReadBlock(line, 0, ln)
             wline = line
             ' Only records with status N, L or H are included in the balances.
-            Dim inouth As String = Mid(wline, 7, 1)
-            If inouth = "N" Or inouth = "L" Or inouth = "H" Then
+            Dim invStat As String = Mid(wline, 7, 1)
+            If invStat = "N" Or invStat = "L" Or invStat = "H" Then
 
                 Dim custno1, custno2 As Integer
                 Dim dueday As Double

@@ -12,7 +12,7 @@ Partial Module rwmod
     ''' </summary>
     Public Sub LOADpartFile(ByVal openname As String, ByRef endi As Integer, ByVal ln As Integer)
         'gets the part records in the file
-        Dim RecNstr As Integer
+        Dim recCount As Integer
         Dim dataread As String
         Dim strFile As System.IO.FileStream
         Dim reader As System.IO.StreamReader
@@ -51,15 +51,15 @@ Partial Module rwmod
         ' The read itself shares the file, so other users can keep writing while the records are
         ' parsed.
         strFile = New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
-        RecNstr = Val(strFile.Length) \ ln ' NUMBER OF RECORDS IN FILE
+        recCount = Val(strFile.Length) \ ln ' NUMBER OF RECORDS IN FILE
         ' There are 500 spare slots beyond the last record, so new items can be added without
         ' resizing. Index 0 is unused.
-        ReDim part0(RecNstr + 500)     ' FROM PART FILE
-        ReDim parttemp0(RecNstr + 500) ' STOCK ITEM DESCRIPTION EG NAILS 8" 3kg BOX
+        ReDim part0(recCount + 500)     ' FROM PART FILE
+        ReDim parttemp0(recCount + 500) ' STOCK ITEM DESCRIPTION EG NAILS 8" 3kg BOX
         reader = New StreamReader(strFile)
 
         ReDim arrCharData(ln)
-        For r = 1 To RecNstr
+        For r = 1 To recCount
             reader.ReadBlock(arrCharData, 0, ln)
             dataread = New String(arrCharData)
 
@@ -120,7 +120,7 @@ Partial Module rwmod
         reader = Nothing
         strFile.Close()
 
-        endi = RecNstr
+        endi = recCount
 
         Exit Sub
 ' Errors 70 and 75 are treated as a lock held by another user. Resume retries the failing
