@@ -8,7 +8,6 @@ Public Class EmailForm
     Dim contactcount As Integer
     Dim contactsPath As String
     Dim contactfilenam As String
-    Dim h As Integer
     Dim contact As Integer
 
     ''' <summary>
@@ -944,7 +943,7 @@ Public Class EmailForm
         If Attachlst.Items.Count > 0 Then
             attach = Attachlst.Items.Item(Attachlst.Items.Count - 1).ToString
             MsgBox("The Attachments will need to be dragged and dropped into the email." + vbCr + "The Folder will be opened for You.", MsgBoxStyle.Exclamation, "WARNING ATTACHMENTS")
-            Dim shellId As Object = Shell("explorer.exe " + NetPath + "documents\computer" + computer + "\", AppWinStyle.NormalFocus)
+            Shell("explorer.exe " + NetPath + "documents\computer" + computer + "\", AppWinStyle.NormalFocus)
         End If
 
         SendDefault(sendTo, Subject, body, bcc, attach)

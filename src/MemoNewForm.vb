@@ -114,12 +114,10 @@ Public Class MemoNewForm
 retry:
         helpbox.Text = keysfind & " .. " & Chr(e.KeyValue - 48)
         H = -1
-        Dim tmprec As Integer
         For I = 0 To sender.Items.Count - 1
             ' A match on the whole item text counts only once two or more keys have been typed.
             If Strings.Left(Trim(sender.items.item(I).ToString) & Space(30), Len(keysfind)) = keysfind And Len(keysfind) > 1 Then
                 H = I
-                tmprec = I
                 Exit For
             End If
 
@@ -127,7 +125,6 @@ retry:
             ' "01 - SMITH". The item is upper-cased because letter key codes give capitals.
             If Mid(UCase(Trim(sender.items.item(I).ToString)) & Space(30), 6, Len(keysfind)) = keysfind Then
                 H = I
-                tmprec = I
                 Exit For
             End If
         Next

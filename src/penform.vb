@@ -19,8 +19,8 @@ Partial Public Class penform
 
     End Sub
 
-    Dim begin, Tagnewmade As Integer
-    Dim start, x2, y2, posx, posy As Integer
+    Dim Tagnewmade As Integer
+    Dim start, x2, y2 As Integer
     Dim topath As String = ""
 
     ' API is used
@@ -71,7 +71,6 @@ Partial Public Class penform
 
     Private Sub signPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles signPanel.MouseDown
         HPPanel.Visible = False
-        If begin = 0 Then begin = 1
         signPanel.BackColor = Color.White
         Tagnewmade = 1
         On Error GoTo errforce
