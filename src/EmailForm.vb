@@ -596,7 +596,7 @@ Public Class EmailForm
 
             HMTLRendererObj.AllowWebBrowserDrop = False
 
-            HMTLRendererObj.Anchor = CType(AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right, AnchorStyles)
+            HMTLRendererObj.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
             HMTLRendererObj.IsWebBrowserContextMenuEnabled = False
             HMTLRendererObj.Location = New System.Drawing.Point(10, 230)
             HMTLRendererObj.Name = "HMTLRendererObj"
@@ -610,9 +610,9 @@ Public Class EmailForm
             If Attachments IsNot Nothing Then Attachlst.Items.AddRange(Attachments)
             If Trim(HTMLMessage) = "" Then
                 MessageTxt.Height = HMTLRendererObj.Top - MessageTxt.Top + HMTLRendererObj.Height
-                MessageTxt.Anchor = CType(AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right, AnchorStyles)
+                MessageTxt.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
             Else
-                MessageTxt.Anchor = CType(AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right, AnchorStyles)
+                MessageTxt.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
                 MessageTxt.Height = 81
             End If
 
