@@ -80,7 +80,6 @@ Public Class EmailForm
     End Function
 
     Private Function GetLetterHeadFileName(ByVal LetterHeadPath As String) As String
-        Dim LetterHeadName As String
         HEAD0(0).textdata0 = "lheadpic-" & computer & ".jpg"
         HEAD0(0).width0 = "650"
         HEAD0(0).height0 = "165"
@@ -91,8 +90,7 @@ Public Class EmailForm
             HEAD0(0).width0 = "360"
             HEAD0(0).height0 = "10"
         End If
-        LetterHeadName = Trim(HEAD0(0).textdata0)
-        Return LetterHeadName
+        Return Trim(HEAD0(0).textdata0)
     End Function
 
     Private Function DoSendOutlookEmail(ByVal oApp As Object, ByVal TextMessage As String, ByVal HTMLMessage As String, ByVal SendTo As String, ByVal bcc As String, ByVal Subject As String, ByVal ParamArray FileAttachments() As String) As EmailModError
@@ -251,10 +249,9 @@ Public Class EmailForm
             End If
             Rub = " Body Error "
 
-            Dim messageBody As String = HTMLMessage
             mail.IsBodyHtml = True
 
-            Dim htmlView As AlternateView = AlternateView.CreateAlternateViewFromString(messageBody, Nothing, "text/html")
+            Dim htmlView As AlternateView = AlternateView.CreateAlternateViewFromString(HTMLMessage, Nothing, "text/html")
 
 
             Rub = " File Attachments Error "
@@ -915,9 +912,7 @@ Public Class EmailForm
     End Sub
 
     Private Sub Attachlst_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Attachlst.DoubleClick
-        Dim myAttachmentName As String
-        myAttachmentName = Attachlst.Text.Trim
-        loadprogramNoDir(myAttachmentName)
+        loadprogramNoDir(Attachlst.Text.Trim)
 
     End Sub
 

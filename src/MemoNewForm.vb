@@ -13,10 +13,9 @@ Public Class MemoNewForm
             FromCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
             toCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
         Next
-        Dim FNAME2 As String = "pinSetup" & computer & ".fil"
         reccount = 0
         Dim IX As Integer = 1
-        loadone(FNAME2, reccount, IX, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", reccount, IX, 26, pinsetupln)
         ' A stored user below 1 becomes "01", so the selected index is never negative.
         If Val(pinSetup0.user0) < 1 Then pinSetup0.user0 = "01"
         FromCombo.SelectedIndex = Val(pinSetup0.user0) - 1
