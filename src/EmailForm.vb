@@ -566,8 +566,8 @@ Public Class EmailForm
                 HMTLRendererObj = Nothing
             End If
         Else
-            Me.Height = 615
-            Me.Width = 731
+            Me.Height = Ht
+            Me.Width = wt
             loadone("posSetup" & computer & ".fil", 0, 1, 17, compsetupln)
             If Val(posCompSetup0.mailReadReceipt0) = 0 Then
                 ReadreceiptCk.Checked = False

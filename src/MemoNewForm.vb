@@ -96,7 +96,7 @@ Public Class MemoNewForm
         End If
         ' Only key codes from D0 (48) to NumPad9 (105) go on to the search, which covers digits,
         ' letters and the number pad. Anything else keeps normal combo handling.
-        If e.KeyValue < Keys.D0 Or e.KeyValue > 105 Then Exit Sub
+        If e.KeyValue < Keys.D0 Or e.KeyValue > Keys.NumPad9 Then Exit Sub
 
         Dim findone As String
         ' Number pad codes 96–105 are shifted down by 48 to the matching digit, e.g. NumPad3 (99)
