@@ -568,7 +568,7 @@ Public Class EmailForm
         Else
             Me.Height = Ht
             Me.Width = wt
-            loadone("posSetup" & computer & ".fil", 0, 1, 17, compsetupln)
+            loadone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
             If Val(posCompSetup0.mailReadReceipt0) = 0 Then
                 ReadreceiptCk.Checked = False
             Else
@@ -948,24 +948,24 @@ Public Class EmailForm
     End Sub
 
     Private Sub ReadreceiptCk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadreceiptCk.Click
-        loadone("posSetup" & computer & ".fil", 0, 1, 17, compsetupln)
+        loadone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
         If ReadreceiptCk.Checked Then
             posCompSetup0.mailReadReceipt0 = "1"
         Else
             posCompSetup0.mailReadReceipt0 = "0"
         End If
-        saveone("posSetup" & computer & ".fil", 0, 1, 17, compsetupln)
+        saveone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
 
     End Sub
 
     Private Sub copyCk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copyCk.Click
-        loadone("posSetup" & computer & ".fil", 0, 1, 17, compsetupln)
+        loadone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
         If copyCk.Checked Then
             posCompSetup0.copyemail0 = "1"
         Else
             posCompSetup0.copyemail0 = "0"
         End If
-        saveone("posSetup" & computer & ".fil", 0, 1, 17, compsetupln)
+        saveone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
     End Sub
     ''' <summary>
     ''' Send simply using users computer mail program
