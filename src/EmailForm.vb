@@ -51,16 +51,16 @@ Public Class EmailForm
             Return EmailModError.InitializationFailed
         End If
         bcc = ""
-        Dim sender As String = ""
+        Dim toAddress As String = ""
         I = SendTo.IndexOf(",")
         If I > 0 Then
-            sender = SendTo.Substring(0, I)
+            toAddress = SendTo.Substring(0, I)
             bcc = Trim(SendTo.Substring(I + 1))
         Else
-            sender = SendTo   '# Only one address, no need for BCC list
+            toAddress = SendTo   '# Only one address, no need for BCC list
         End If
         ' The invoice is marked as emailed only once the email is made.
-        Dim result As EmailModError = DoSendOutlookEmail(oApp, TextMessage, HTMLMessage, sender, bcc, Subject, FileAttachments)
+        Dim result As EmailModError = DoSendOutlookEmail(oApp, TextMessage, HTMLMessage, toAddress, bcc, Subject, FileAttachments)
         If result = EmailModError.None And doctype < 4 And Len(Trim(IvTopRec0.IPre0)) = 1 Then
             loadone(Trim(IvTopRec0.IPre0) & "invtop.iv3", 0, Val(IvTopRec0.recordnum0), 20, IvTopLn)
             IvTopRec0.sentEmail0 = "2"
@@ -186,7 +186,7 @@ Public Class EmailForm
 
     Public Function SendSMTPEmail(ByVal HostSMTP As String, ByVal textMessage As String, ByVal HTMLMessage As String, ByVal SendFrom As String, ByVal SendTo As String, ByVal BccAddress As String, ByVal Subject As String, ByVal ParamArray FileAttachments() As String) As EmailModError
 
-        Dim somerror As Boolean = False
+        Dim sendError As Boolean = False
         Dim attachments() As String
         Dim smtpSent As New SmtpClient(HostSMTP)
         Dim tmpMessage As String
@@ -242,10 +242,10 @@ Public Class EmailForm
             End If
             HTMLMessage = ("<html><font  size=" + Chr(34) + "3" + Chr(34) + ">" + tmpMessage + HTMLMessage)
             Rub = " Error in letter head or cid: input "
-            Dim Newpath As String = GetLetterHeadPath()
-            Dim LetterHeadFilename As String = GetLetterHeadFileName(Newpath)
+            Dim LetterHeadPath As String = GetLetterHeadPath()
+            Dim LetterHeadFilename As String = GetLetterHeadFileName(LetterHeadPath)
             If AttachLetterHeadBeforeSend Then
-                HTMLMessage = HTMLMessage.Replace(Newpath, "cid:")
+                HTMLMessage = HTMLMessage.Replace(LetterHeadPath, "cid:")
             End If
             Rub = " Body Error "
 
@@ -260,14 +260,14 @@ Public Class EmailForm
                 'Attach the Letterhead
                 If FileAttachments Is Nothing Then
                     ReDim attachments(0)
-                    attachments(0) = Newpath & LetterHeadFilename
+                    attachments(0) = LetterHeadPath & LetterHeadFilename
                 Else
                     I = FileAttachments.Length
                     ReDim attachments(I)
                     For J = 0 To I - 1
                         attachments(J) = FileAttachments(J)
                     Next
-                    attachments(I) = Newpath & LetterHeadFilename
+                    attachments(I) = LetterHeadPath & LetterHeadFilename
                 End If
             End If
             'Attach each attached file.
@@ -298,7 +298,7 @@ Public Class EmailForm
 
 
             'Send the email.
-            somerror = False
+            sendError = False
             If Val(pinSetup0.port0) > 0 Then
                 smtpSent.Port = Val(pinSetup0.port0)
             End If
@@ -308,12 +308,12 @@ Public Class EmailForm
             smtpSent.Send(mail)
 
         Catch ex As Exception
-            somerror = True
+            sendError = True
         End Try
         ' The message, its attachments and the client let go of their files and connection.
         mail.Dispose()
         smtpSent.Dispose()
-        If somerror Then
+        If sendError Then
             Return EmailModError.OtherError
         Else
             smtpSent = Nothing
@@ -429,7 +429,7 @@ Public Class EmailForm
 
     Private wt As Integer = 731
     Private Ht As Integer = 615
-    Private Hgt As Integer
+    Private screenHeight As Integer
     Private topp As Integer
 
 
@@ -444,10 +444,10 @@ Public Class EmailForm
             Me.Width = wt
         Else
             Me.Top = 5
-            If (Hgt - 10) < Ht Then
+            If (screenHeight - 10) < Ht Then
                 Me.Height = Ht
             Else
-                Me.Height = Hgt - 20
+                Me.Height = screenHeight - 20
             End If
             Me.Width = wt
         End If
@@ -615,14 +615,14 @@ Public Class EmailForm
 
             MessageTxt.Refresh()
             '*************alter form height and width and top *******************
-            Hgt = Screen.PrimaryScreen.WorkingArea.Size.Height
-            topp = CInt((Hgt - Ht) / 2)
-            If Hgt < 780 Then
+            screenHeight = Screen.PrimaryScreen.WorkingArea.Size.Height
+            topp = CInt((screenHeight - Ht) / 2)
+            If screenHeight < 780 Then
                 topp = 5
             End If
             If pinSetup0.Maxheight0 = "1" Or pinSetup0.MaxList0 = "1" Then
                 Me.Top = 5
-                Me.Height = Hgt - 20
+                Me.Height = screenHeight - 20
                 Me.Width = wt
             Else
                 Me.Top = topp
@@ -682,9 +682,9 @@ Public Class EmailForm
     ''' used by the email and Customer invoice form.. invcustsd in selection dialog
     ''' </summary>
     Private Sub getcontacts()
-        Dim contactAnum0 As Integer
-        Dim contactAnam0 As String = ""
-        Dim contactAemail0 As String = ""
+        Dim lineIndex As Integer
+        Dim contactName As String = ""
+        Dim contactEmail As String = ""
         Dim atIndex As Integer
         Dim x As Integer
         Dim y As Integer
@@ -692,10 +692,10 @@ Public Class EmailForm
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim contactAdir As DirectoryInfo
+        Dim contactsDir As DirectoryInfo
         Dim contactFiles As FileInfo() = Nothing
-        Dim tempstring As String
-        Dim x1 As String
+        Dim contactFilePath As String
+        Dim contactText As String
         Dim left1 As Integer
 
         Dim filepath As String
@@ -712,11 +712,11 @@ Public Class EmailForm
 
 
         contactsPath = filepath
-        contactAdir = New DirectoryInfo(filepath)
+        contactsDir = New DirectoryInfo(filepath)
         contactcount = 0
         Dim lineText As String = ""
-        If contactAdir.Exists Then
-            contactFiles = contactAdir.GetFiles()
+        If contactsDir.Exists Then
+            contactFiles = contactsDir.GetFiles()
             contactcount = contactFiles.Length
         End If
         If pinSetup0.GetContacts0 = "1" Then
@@ -743,14 +743,14 @@ Public Class EmailForm
         If Val(custrec0.custnum0) > 1 Then
             ReDim contactaray0.cLine0(4)
             loadone("ANamecont.bw1", 0, Val(custrec0.custnum0), 13, 750)
-            For contactAnum0 = 0 To 4
-                If InStr(contactaray0.cLine0(contactAnum0).cemail0, "@") > 1 Then
+            For lineIndex = 0 To 4
+                If InStr(contactaray0.cLine0(lineIndex).cemail0, "@") > 1 Then
                     contactendi += 1
                     wcontactaray0(contactendi).number0 = Format(contactendi, "0000")
-                    wcontactaray0(contactendi).email0 = Trim(contactaray0.cLine0(contactAnum0).cemail0)
-                    wcontactaray0(contactendi).name0 = Trim(contactaray0.cLine0(contactAnum0).contactname0)
+                    wcontactaray0(contactendi).email0 = Trim(contactaray0.cLine0(lineIndex).cemail0)
+                    wcontactaray0(contactendi).name0 = Trim(contactaray0.cLine0(lineIndex).contactname0)
                     wcontactaray0(contactendi).UserNum0 = "*"
-                    toBoxcombo.Items.Add("*" + (contactAnum0 + 1).ToString + " " + UCase(Trim(contactaray0.cLine0(contactAnum0).contactname0)) + " - " + Trim(contactaray0.cLine0(contactAnum0).cemail0) + Space(50) + Format(contactendi, "###0"))
+                    toBoxcombo.Items.Add("*" + (lineIndex + 1).ToString + " " + UCase(Trim(contactaray0.cLine0(lineIndex).contactname0)) + " - " + Trim(contactaray0.cLine0(lineIndex).cemail0) + Space(50) + Format(contactendi, "###0"))
                 End If
             Next
         End If
@@ -767,25 +767,25 @@ Public Class EmailForm
 
         Next
 
-        If contactAdir.Exists Then
+        If contactsDir.Exists Then
             If pinSetup0.GetContacts0 = "1" Then
                 If contactcount > 0 Then
                     For x = 0 To contactcount - 1
-                        tempstring = Path.Combine(filepath, contactFiles(x).Name)
-                        If UCase(tempstring.Substring(tempstring.LastIndexOf(".") + 1)) = "CONTACT" Then
-                            x1 = UCase(My.Computer.FileSystem.ReadAllText(tempstring))
+                        contactFilePath = Path.Combine(filepath, contactFiles(x).Name)
+                        If UCase(contactFilePath.Substring(contactFilePath.LastIndexOf(".") + 1)) = "CONTACT" Then
+                            contactText = UCase(My.Computer.FileSystem.ReadAllText(contactFilePath))
                             left1 = 0
                             ' Each contact starts with no address of its own.
-                            contactAemail0 = ""
+                            contactEmail = ""
                             lineText = ""
 
-                            If x1.Contains("@") Then
+                            If contactText.Contains("@") Then
                                 While True
-                                    left1 = x1.IndexOf("<C:EMAILADDRESS C:ELEMENTID", left1)
+                                    left1 = contactText.IndexOf("<C:EMAILADDRESS C:ELEMENTID", left1)
                                     ' With none preferred the last address is taken.
                                     If left1 < 0 Then Exit While
-                                    y = x1.IndexOf("</C:EMAILADDRESS>", left1 + 4)
-                                    lineText = x1.Substring(left1, y - left1)
+                                    y = contactText.IndexOf("</C:EMAILADDRESS>", left1 + 4)
+                                    lineText = contactText.Substring(left1, y - left1)
                                     If lineText.Contains("PREFERRED") Then
                                         Exit While
                                     Else
@@ -798,26 +798,26 @@ Public Class EmailForm
                                     'should be name directly after elementid
                                     left1 = lineText.Substring(0, atIndex).LastIndexOf(">")
                                     y = lineText.IndexOf("<", atIndex)
-                                    contactAemail0 = LCase(lineText.Substring(left1 + 1, y - (left1 + 1)))
+                                    contactEmail = LCase(lineText.Substring(left1 + 1, y - (left1 + 1)))
                                 End If
                             End If
-                            left1 = x1.IndexOf("<C:FORMATTEDNAME", left1)
-                            y = x1.IndexOf("</C:FORMATTEDNAME>", left1 + 5)
-                            lineText = x1.Substring(left1, y - left1)
+                            left1 = contactText.IndexOf("<C:FORMATTEDNAME", left1)
+                            y = contactText.IndexOf("</C:FORMATTEDNAME>", left1 + 5)
+                            lineText = contactText.Substring(left1, y - left1)
                             left1 = lineText.LastIndexOf(">")
 
-                            contactAnam0 = lineText.Substring(left1 + 1)
-                            If contactAnam0.Contains("&AMP;") Then
-                                left1 = contactAnam0.LastIndexOf("&AMP;")
-                                contactAnam0 = contactAnam0.Substring(0, left1 + 1) + contactAnam0.Substring(left1 + 5)
+                            contactName = lineText.Substring(left1 + 1)
+                            If contactName.Contains("&AMP;") Then
+                                left1 = contactName.LastIndexOf("&AMP;")
+                                contactName = contactName.Substring(0, left1 + 1) + contactName.Substring(left1 + 5)
                             End If
                             contactendi += 1
 
                             wcontactaray0(contactendi).number0 = Format(contactendi, "###0")
-                            wcontactaray0(contactendi).name0 = contactAnam0
-                            wcontactaray0(contactendi).email0 = Trim(contactAemail0)
+                            wcontactaray0(contactendi).name0 = contactName
+                            wcontactaray0(contactendi).email0 = Trim(contactEmail)
                             wcontactaray0(contactendi).UserNum0 = "0"
-                            toBoxcombo.Items.Add(Trim(contactAnam0) + " - " + Trim(contactAemail0) + Space(50) + Format(contactendi, "###0"))
+                            toBoxcombo.Items.Add(Trim(contactName) + " - " + Trim(contactEmail) + Space(50) + Format(contactendi, "###0"))
                         End If
                     Next
                 End If
