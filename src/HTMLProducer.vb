@@ -131,31 +131,31 @@ Module HTMLProducer
             HTMLSource = HTMLSource & "<br>"
         End Sub
         Public Sub WriteLine(ByVal Line As String)
-            Dim FC As String
+            Dim LineHTML As String
 
             If Line.Contains("</font>") Then
-                FC = Line
+                LineHTML = Line
             Else
-                FC = "<font " & FFontName & " " & FFontSize & ">" & Line & "</font>"
+                LineHTML = "<font " & FFontName & " " & FFontSize & ">" & Line & "</font>"
             End If
 
-            HTMLSource = HTMLSource & FC & "<br>"
+            HTMLSource = HTMLSource & LineHTML & "<br>"
         End Sub
         Public Sub EndTable()
-            Dim HTM1 As String
+            Dim CellText As String
             Dim Width As Integer
             Dim Alignment As HTMLColumnAlignment
             Dim AlignString As String
             Dim ColIndex, RowIndex As Integer
-            Dim HeaderString1, CellString1 As String
-            Dim tmp As String = ""
+            Dim HeaderHTML, CellHTML As String
+            Dim BorderAttribute As String = ""
 
             Dim Row As Array
             If TableBorderStyle = HTMLTableBorderStyle.Solid Then
-                tmp = "border=1"
+                BorderAttribute = "border=1"
             End If
 
-            TableHTML = "<table " & tmp & " bordercolordark=" & DoubleQuote & "#0000FF" & DoubleQuote & " bordercolorlight=" & DoubleQuote & "#FFFFFF" & DoubleQuote & " cellpadding=0 cellspacing=0 width=100%>"
+            TableHTML = "<table " & BorderAttribute & " bordercolordark=" & DoubleQuote & "#0000FF" & DoubleQuote & " bordercolorlight=" & DoubleQuote & "#FFFFFF" & DoubleQuote & " cellpadding=0 cellspacing=0 width=100%>"
             ' A header row is written only when there are two or more captions; the single empty
             ' caption set by StartTable, or one caption alone, yields no header row.
             If UBound(TableHeaderCaps) > 0 Then
@@ -167,16 +167,16 @@ Module HTMLProducer
                     If ColIndex <= UBound(TableHeaderAlignments) Then Alignment = TableHeaderAlignments(ColIndex) Else Alignment = HTMLColumnAlignment.Left
                     AlignString = " align=" & DoubleQuote & Alignment.ToString.ToLower & DoubleQuote
 
-                    HTM1 = TableHeaderCaps(ColIndex)
+                    CellText = TableHeaderCaps(ColIndex)
                     ' Text that already holds a closing font tag, for example from
                     ' HTMLSpecialFontString, keeps its own font and is not wrapped in the default
                     ' one.
-                    If HTM1.Contains("</font>") Then
-                        HeaderString1 = " &nbsp; " & HTM1 & " &nbsp;"
+                    If CellText.Contains("</font>") Then
+                        HeaderHTML = " &nbsp; " & CellText & " &nbsp;"
                     Else
-                        HeaderString1 = "<font " & FFontName & " " & FFontSize & "> &nbsp; " & HTM1 & " &nbsp;</font>"
+                        HeaderHTML = "<font " & FFontName & " " & FFontSize & "> &nbsp; " & CellText & " &nbsp;</font>"
                     End If
-                    TableHTML &= "<th nowrap width=" & Width & "%" & AlignString & ">" & HeaderString1 & "</th>"
+                    TableHTML &= "<th nowrap width=" & Width & "%" & AlignString & ">" & HeaderHTML & "</th>"
 
                 Next
             End If
@@ -189,15 +189,15 @@ Module HTMLProducer
                     If ColIndex <= UBound(TableHeaderAlignments) Then Alignment = TableHeaderAlignments(ColIndex) Else Alignment = HTMLColumnAlignment.Left
                     AlignString = " align=" & DoubleQuote & Alignment.ToString.ToLower & DoubleQuote
 
-                    HTM1 = Row(ColIndex)
+                    CellText = Row(ColIndex)
                     ' A Nothing value gives an empty cell.
-                    If HTM1 Is Nothing Then HTM1 = ""
-                    If HTM1.Contains("</font>") Then
-                        CellString1 = HTM1
+                    If CellText Is Nothing Then CellText = ""
+                    If CellText.Contains("</font>") Then
+                        CellHTML = CellText
                     Else
-                        CellString1 = "<font " & FFontName & " " & FFontSize & ">" & HTM1 & " &nbsp;</font>"
+                        CellHTML = "<font " & FFontName & " " & FFontSize & ">" & CellText & " &nbsp;</font>"
                     End If
-                    TableHTML &= "<td nowrap width=" & Width & "%" & AlignString & ">&nbsp;" & CellString1 & "</td>"
+                    TableHTML &= "<td nowrap width=" & Width & "%" & AlignString & ">&nbsp;" & CellHTML & "</td>"
                 Next
                 TableHTML &= "</tr>"
             Next
@@ -205,7 +205,7 @@ Module HTMLProducer
             ' line breaks, so rows ("a","b") and ("c","d") give two cells holding "a<br>c" and
             ' "b<br>d".
             If TableInlineRows.Count > 0 Then
-                Dim ColumnBody As New ArrayList, ColumnString As String, PreviousText As String
+                Dim ColumnBody As New ArrayList, ColumnString As String, CellValue As String
                 TableHTML = TableHTML & "<tr>"
                 For RowIndex = 0 To TableInlineRows.Count - 1
                     Row = (TableInlineRows(RowIndex))
@@ -214,17 +214,17 @@ Module HTMLProducer
                         ' nothing to the columns it lacks.
                         If ColumnBody.Count < ColIndex + 1 Then ColumnBody.Add("")
                         ColumnString = ColumnBody(ColIndex)
-                        PreviousText = Row(ColIndex)
+                        CellValue = Row(ColIndex)
                         ' An empty or Nothing value becomes a space so that the stacked line is
                         ' still output.
-                        If PreviousText = Nothing Then PreviousText = " "
-                        HTM1 = PreviousText
-                        If HTM1.Contains("</font>") Then
-                            CellString1 = HTM1
+                        If CellValue = Nothing Then CellValue = " "
+                        CellText = CellValue
+                        If CellText.Contains("</font>") Then
+                            CellHTML = CellText
                         Else
-                            CellString1 = "<font " & FFontName & " " & FFontSize & ">" & HTM1 & "</font>"
+                            CellHTML = "<font " & FFontName & " " & FFontSize & ">" & CellText & "</font>"
                         End If
-                        ColumnString = ColumnString & "&nbsp;" & CellString1 & " &nbsp;<br>"
+                        ColumnString = ColumnString & "&nbsp;" & CellHTML & " &nbsp;<br>"
                         ColumnBody(ColIndex) = ColumnString
                     Next
                 Next
