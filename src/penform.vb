@@ -32,12 +32,12 @@ Partial Public Class penform
 
         ' ScrNo0 is a 1-based screen number; 0 or a blank value stands for the first screen.
         Me.Width = System.Windows.Forms.Screen.AllScreens(Math.Max(CInt(Val(posCompSetup0.ScrNo0)), 1) - 1).WorkingArea.Width
-        Dim tempval As Integer
-        tempval = Me.Width
+        Dim areaWidth As Integer
+        areaWidth = Me.Width
         If Me.Width > 1024 Then Me.Width = 1024
 
         ' Centres the capped width. A 1280 working area gives a width of 1024 and a left of 128.
-        Me.Left = System.Windows.Forms.Screen.AllScreens(Math.Max(CInt(Val(posCompSetup0.ScrNo0)), 1) - 1).WorkingArea.Left + (tempval - Me.Width) / 2
+        Me.Left = System.Windows.Forms.Screen.AllScreens(Math.Max(CInt(Val(posCompSetup0.ScrNo0)), 1) - 1).WorkingArea.Left + (areaWidth - Me.Width) / 2
         Me.Top = System.Windows.Forms.Screen.AllScreens(Math.Max(CInt(Val(posCompSetup0.ScrNo0)), 1) - 1).WorkingArea.Height - (Me.Height + 20)
     End Sub
 
@@ -73,7 +73,7 @@ Partial Public Class penform
         HPPanel.Visible = False
         signPanel.BackColor = Color.White
         Tagnewmade = 1
-        On Error GoTo errforce
+        On Error GoTo deleteErr
         ' saveBut.Text doubles as state: "Keep Last Done" means a saved file exists, and that file
         ' is deleted on the first stroke only. If the delete fails, start stays 0 and nothing is
         ' drawn.
@@ -83,7 +83,7 @@ Partial Public Class penform
         y2 = e.Y
         start = 1
         Exit Sub
-errforce:
+deleteErr:
         MsgBox("File is open and can not be replaced")
     End Sub
 
@@ -119,13 +119,13 @@ errforce:
         HPPanel.Visible = False
         HPPanel.BackgroundImage = Nothing
         Dim canvas As Graphics
-        On Error GoTo errforce
+        On Error GoTo deleteErr
         If File.Exists(topath & Pre & Format(InvNumber, "0000") & ".gif") Then File.Delete(topath & Pre & Format(InvNumber, "0000") & ".gif")
         canvas = signPanel.CreateGraphics
         canvas.Clear(Color.White)
         canvas.Dispose()
         Exit Sub
-errforce:
+deleteErr:
         MsgBox("file is open and can not be replaced")
 
     End Sub
