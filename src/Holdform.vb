@@ -39,10 +39,10 @@ Public Class Holdform
     End Sub
 
     Private Sub holdButt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles holdButt.Click
-        Dim fff As String = "Curbot" & computer & ".pos"
-        saveone(fff, 1, 1, 27, posbotln)
-        fff = "Curtop" & computer & ".pos"
-        saveone(fff, 1, 1, 28, postopln)
+        Dim curFile As String = "Curbot" & computer & ".pos"
+        saveone(curFile, 1, 1, 27, posbotln)
+        curFile = "Curtop" & computer & ".pos"
+        saveone(curFile, 1, 1, 28, postopln)
         Dim dte As Date = Now
         Rub = Replace(PosTop0.Name0, "*", " ")
         For Each c As Char In IO.Path.GetInvalidFileNameChars()
@@ -64,10 +64,10 @@ Public Class Holdform
         pointForm.resetpos()
         holdButt.Enabled = False
         LoadBut.Enabled = True
-        fff = "Curbot" & computer & ".pos"
-        saveone(fff, 1, 1, 27, posbotln)
-        fff = "Curtop" & computer & ".pos"
-        saveone(fff, 1, 1, 28, postopln)
+        curFile = "Curbot" & computer & ".pos"
+        saveone(curFile, 1, 1, 27, posbotln)
+        curFile = "Curtop" & computer & ".pos"
+        saveone(curFile, 1, 1, 28, postopln)
         FileListBox1.SelectedItem = held
         FileListBox1.Select()
     End Sub
@@ -83,10 +83,10 @@ Public Class Holdform
         ' once both are copied.
         On Error GoTo SkipCommand
         FileCopy(NetPath & Rub, NetPath & "Curtop" & computer & ".pos")
-        ' For "Name .H03", retext is "03" and the stem "Name " becomes "Name .B03".
-        Dim retext As String = Rub.Substring(Rub.LastIndexOf(".") + 2)
+        ' For "Name .H03", tillDigits is "03" and the stem "Name " becomes "Name .B03".
+        Dim tillDigits As String = Rub.Substring(Rub.LastIndexOf(".") + 2)
         Rub = Mid(Rub, 1, Rub.LastIndexOf("."))
-        Rub = Rub & ".B" & retext
+        Rub = Rub & ".B" & tillDigits
         FileCopy(NetPath & Rub, NetPath & "Curbot" & computer & ".pos")
         Kill(NetPath & heldTop)
         Kill(NetPath & Rub)
