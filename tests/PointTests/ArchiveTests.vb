@@ -35,7 +35,7 @@ Public Class ArchiveTests
         Return f
     End Function
 
-    ' J18: after two paid sales the archive button shows both in place of the till, with their
+    ' After two paid sales the archive button shows both in place of the till, with their
     ' totals and lines; a part finds the sale that sold it; closing shows the till again.
     <Fact>
     Public Sub ArchivesShowTodaysSalesTheirLinesAndAPartAndCloseToTheTill()

@@ -28,7 +28,7 @@ Public Class CustomerTests
         Return g
     End Function
 
-    ' J10: the list picks the trade account by typed name; its details and rate show, the sale
+    ' The list picks the trade account by typed name; its details and rate show, the sale
     ' carries them when done, and a part scanned after is priced at trade; tax exemption ticked
     ' in the customer view is kept with the sale and takes the tax out of later parts.
     <Fact>
@@ -66,7 +66,7 @@ Public Class CustomerTests
         End Try
     End Sub
 
-    ' J10: add customer makes a named account that the list still shows after a restart; a
+    ' Add customer makes a named account that the list still shows after a restart; a
     ' cancelled list leaves the sale's customer as it was.
     <Fact>
     Public Sub AddedCustomerStaysAfterRestart()
@@ -93,7 +93,7 @@ Public Class CustomerTests
         End Try
     End Sub
 
-    ' J10: picking an account shows its memo (starting with "*") and, after an account sale, the
+    ' Picking an account shows its memo (starting with "*") and, after an account sale, the
     ' due, overdue and total of its unpaid invoices in the books named in the book box.
     <Fact>
     Public Sub PickedAccountShowsMemoAndOutstanding()
@@ -135,7 +135,7 @@ Public Class CustomerTests
         End Try
     End Sub
 
-    ' J11: the staff view picks another salesperson, who shows and is saved with the sale; a
+    ' The staff view picks another salesperson, who shows and is saved with the sale; a
     ' renamed salesperson and the till's default user are kept after a restart.
     <Fact>
     Public Sub StaffViewPicksRenamesAndSetsDefault()
@@ -165,7 +165,7 @@ Public Class CustomerTests
         End Try
     End Sub
 
-    ' J12: every setting on the main screen is stored and comes back after a restart.
+    ' Every setting on the main screen is stored and comes back after a restart.
     <Fact>
     Public Sub MainScreenSettingsSurviveRestart()
         Dim boxes = Function(g As pointForm) New CheckBox() {g.AskQutCk, g.AskPriceCk, g.AskDisCk, g.DCollateCk, g.partnumCk,
@@ -197,7 +197,7 @@ Public Class CustomerTests
         End Try
     End Sub
 
-    ' J12 and the PIN rule: with a POS change PIN and the price lock set, the ask price setting
+    ' The PIN rule: with a POS change PIN and the price lock set, the ask price setting
     ' asks for the PIN; a wrong PIN leaves it as stored, the right one changes it.
     <Fact>
     Public Sub LockedSettingNeedsTheChangePin()

@@ -19,7 +19,7 @@ Public Class HotKeyHoldListTests
         Return f
     End Function
 
-    ' J8: each kind of sample hot key: a discount key takes 10 % off the sale, a scan key looks
+    ' Each kind of sample hot key: a discount key takes 10 % off the sale, a scan key looks
     ' its part up (by the start of its number too), a find key lists the parts with "paint", a
     ' refine key narrows the list to "white"; menu key m2 shows its own page's captions.
     <Fact>
@@ -54,7 +54,7 @@ Public Class HotKeyHoldListTests
         End Try
     End Sub
 
-    ' J8: right click edits a key in the hot key form; its new caption and mode (its find text
+    ' Right click edits a key in the hot key form; its new caption and mode (its find text
     ' left empty) are saved to hotkeys.fil and show again after a restart.
     <Fact>
     Public Sub RightClickEditsAKeyThatKeepsItsCaptionAfterRestart()
@@ -83,7 +83,7 @@ Public Class HotKeyHoldListTests
         End Try
     End Sub
 
-    ' J8: right click on a menu key sets its caption and the stock file selected then; its page
+    ' Right click on a menu key sets its caption and the stock file selected then; its page
     ' then finds and scans on that file.
     <Fact>
     Public Sub RightClickOnAMenuKeySetsItsCaptionAndStockFile()
@@ -122,7 +122,7 @@ Public Class HotKeyHoldListTests
         End Try
     End Sub
 
-    ' J16: a cash sale held under a name is listed, the till is left empty; with the till empty
+    ' A cash sale held under a name is listed, the till is left empty; with the till empty
     ' the list shows this till's holds, or all tills' with "all holds"; a hold whose body file is
     ' missing stays held; loading the held sale brings back its name, lines and totals.
     <Fact>
@@ -176,7 +176,7 @@ Public Class HotKeyHoldListTests
         End Try
     End Sub
 
-    ' J17: with the till empty the list button lists the book's invoices; choosing an account
+    ' With the till empty the list button lists the book's invoices; choosing an account
     ' invoice loads it into the till (number, customer, lines, total) and payment takes its
     ' balance: the same book invoice is then paid.
     <Fact>

@@ -1,4 +1,4 @@
-' Payment (J13), quick pay buttons (J14) and printing (J15) on the sample company.
+' Payment, quick pay buttons and printing on the sample company.
 <Collection("till")>
 Public Class PayTests
     Implements IDisposable
@@ -91,7 +91,7 @@ Public Class PayTests
         Return File.ReadAllText(Path.Combine("company", name), Text.Encoding.GetEncoding(28591))
     End Function
 
-    ' J13: a cash sale of two lines paid with more cash shows the change, takes book A's next
+    ' A cash sale of two lines paid with more cash shows the change, takes book A's next
     ' number, is kept in the day's takings, the ledger and the archive, and a new sale starts.
     <Fact>
     Public Sub CashSaleShowsChangeAndIsSavedEverywhere()
@@ -113,7 +113,7 @@ Public Class PayTests
         Assert.Empty(said)
     End Sub
 
-    ' J14: Cash, EFTPOS (no cash out), Cheque and Account start payment with their type; each
+    ' Cash, EFTPOS (no cash out), Cheque and Account start payment with their type; each
     ' sale takes the book's next number; the account sale stays unpaid in the book.
     <Fact>
     Public Sub QuickPayButtonsPayWithTheirType()
@@ -256,7 +256,7 @@ Public Class PayTests
         Assert.Equal("2", Trim(Company("DayTake1.pos").Substring(192, 8)))
     End Sub
 
-    ' J15: printing after payment gives the full invoice, print last invoice the docket when the
+    ' Printing after payment gives the full invoice, print last invoice the docket when the
     ' setup says so; each PDF shows the number, the lines and the total.
     <Fact>
     Public Sub PaymentAndPrintLastInvoicePrintThePdf()

@@ -1,6 +1,6 @@
 <Collection("till")>
 Public Class ProgramTests
-    ' J21: the memo, menu, invoice, stock, order and ledger buttons start the suite's programs
+    ' The memo, menu, invoice, stock, order and ledger buttons start the suite's programs
     ' from the till's folder (the stand-ins record it); help (F1) opens the screen's page through
     ' the desktop, which can't open it here and says so.
     <Fact>
@@ -32,7 +32,7 @@ Public Class ProgramTests
         End Try
     End Sub
 
-    ' J22: exit offers to abort the open sale (No keeps the till), then saves the emptied sale and
+    ' Exit offers to abort the open sale (No keeps the till), then saves the emptied sale and
     ' ends the program. Exit ends the process, so the till runs as its own program here, started
     ' as README starts it, on a display of its own, clicked with xdotool.
     <Fact>

@@ -1,5 +1,5 @@
 
-' Selling (J2 to J7, J9) on the sample company: scanning, finding, the stock file, editing lines,
+' Selling on the sample company: scanning, finding, the stock file, editing lines,
 ' adjusting the total, the on-screen keys and abort, through the till's own controls, read back
 ' from the screen and from the files the till writes.
 <Collection("till")>
@@ -72,7 +72,7 @@ Public Class SellingTests
         End With
     End Function
 
-    ' J2: scanning the plain part adds one line at its retail price; the totals and tax show it,
+    ' Scanning the plain part adds one line at its retail price; the totals and tax show it,
     ' the sale file holds it, the part's stock drops by one and its month's sales rise.
     <Fact>
     Public Sub ScanAddsThePartAtItsRetailPrice()
@@ -91,7 +91,7 @@ Public Class SellingTests
             f.Close()
         End Try
     End Sub
-    ' J2: typing shows the first part whose number starts with what is typed, as it is typed.
+    ' Typing shows the first part whose number starts with what is typed, as it is typed.
     <Fact>
     Public Sub TypingShowsTheFirstMatch()
         Dim f As pointForm = Till.Start()
@@ -107,7 +107,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J2: a number no part has says NUMBER NOT FOUND and adds nothing; the OK button confirms.
+    ' A number no part has says NUMBER NOT FOUND and adds nothing; the OK button confirms.
     <Fact>
     Public Sub UnknownNumberSaysNotFound()
         Dim f As pointForm = Till.Start()
@@ -125,7 +125,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J2: the part that asks its quantity takes the typed quantity with its text ("3.5m"); a
+    ' The part that asks its quantity takes the typed quantity with its text ("3.5m"); a
     ' blank quantity cancels the item.
     <Fact>
     Public Sub AskedQuantityIsTakenAndBlankCancels()
@@ -145,7 +145,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J2: the price follows the rate (trade 38.00 for the paint); tax exemption takes the tax out
+    ' The price follows the rate (trade 38.00 for the paint); tax exemption takes the tax out
     ' of it, the tax in the price (GST) or, for a part taxed before its markup, the tax on its
     ' cost; a part with no price asks it, and the ex tax key adds the tax to what is typed.
     <Fact>
@@ -180,7 +180,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J2: the same part scanned again goes on its line, and the stock follows the line's quantity.
+    ' The same part scanned again goes on its line, and the stock follows the line's quantity.
     <Fact>
     Public Sub SamePartAgainAddsToItsLine()
         Dim f As pointForm = Till.Start()
@@ -197,7 +197,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J2: the kit, built when asked, takes its build items (10 nails, 4 brackets) from stock; a
+    ' The kit, built when asked, takes its build items (10 nails, 4 brackets) from stock; a
     ' linked part draws on the linked part's stock.
     <Fact>
     Public Sub KitBuildsFromItsItemsAndLinkedPartUsesLinkedStock()
@@ -219,7 +219,7 @@ Public Class SellingTests
             f.Close()
         End Try
     End Sub
-    ' J2: a "%" entry of the stock list stands for another part number: scanning it rescans that
+    ' A "%" entry of the stock list stands for another part number: scanning it rescans that
     ' number and adds that part.
     <Fact>
     Public Sub PercentEntryAddsThePartItNames()
@@ -233,7 +233,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J3: F3 opens the stock list; a column header sorts it; a find by description lists the
+    ' F3 opens the stock list; a column header sorts it; a find by description lists the
     ' matching parts, refine narrows them, the chosen part's details and picture show, and
     ' selecting it adds it to the sale.
     <Fact>
@@ -268,7 +268,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J4: the stock file button lists the company's stock files; choosing one loads its parts,
+    ' The stock file button lists the company's stock files; choosing one loads its parts,
     ' stores it as the till's stock file, and sales then move its stock.
     <Fact>
     Public Sub ChoosingAStockFileLoadsAndStoresIt()
@@ -290,7 +290,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J5: in edit mode (F4) a line's quantity is changed; OK retotals, saves the sale and moves
+    ' In edit mode (F4) a line's quantity is changed; OK retotals, saves the sale and moves
     ' the stock to match. Deleting the line puts its stock back.
     <Fact>
     Public Sub EditingAQuantityRetotalsAndDeleteRemovesTheLine()
@@ -318,7 +318,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J6: a new lower total puts the difference on the sale as a discount line with its share of
+    ' A new lower total puts the difference on the sale as a discount line with its share of
     ' the tax; a percent discount on the total does the same; behind a POS change PIN set and
     ' locked, a wrong PIN changes nothing.
     <Fact>
@@ -349,7 +349,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J6: the adjustment line's tax rate is the sale's: on a line at 15 % tax, a new total keeps
+    ' The adjustment line's tax rate is the sale's: on a line at 15 % tax, a new total keeps
     ' the tax at 15 % of what is left. With all 80 lines in use there is no line for it.
     <Fact>
     Public Sub AdjustmentCarriesTheSalesTaxRate()
@@ -378,7 +378,7 @@ Public Class SellingTests
         End Try
     End Sub
 
-    ' J7: the on-screen keys type into the scan box with the live lookup; back, clear and caps
+    ' The on-screen keys type into the scan box with the live lookup; back, clear and caps
     ' work; the on-screen enter key adds the part.
     <Fact>
     Public Sub OnScreenKeysTypeIntoTheScanBox()
@@ -414,7 +414,7 @@ Public Class SellingTests
         Return Nothing
     End Function
 
-    ' J9: abort, confirmed, puts the stock and sales of every line back and clears the sale.
+    ' Abort, confirmed, puts the stock and sales of every line back and clears the sale.
     <Fact>
     Public Sub AbortPutsTheStockBack()
         Dim f As pointForm = Till.Start()

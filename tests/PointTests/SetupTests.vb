@@ -8,7 +8,7 @@ Public Class SetupTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New KeyEventArgs(key)})
     End Sub
 
-    ' J19: setup (F8) shows the day's cash less cash out; hide lay-by and quick cash ticked there
+    ' Setup (F8) shows the day's cash less cash out; hide lay-by and quick cash ticked there
     ' are stored, hide the payment form's lay-by button (F9) and are there again after a restart.
     <Fact>
     Public Sub SetupShowsTheDaysCashAndKeepsAndAppliesItsSettings()
@@ -57,7 +57,7 @@ Public Class SetupTests
         End Try
     End Sub
 
-    ' J19, J20: the drawer (F2) and the pole display (a part's price, the total after a change) go
+    ' The drawer (F2) and the pole display (a part's price, the total after a change) go
     ' to the port the setup names; with no serial device here each says that it failed, the pole
     ' only once.
     <Fact>

@@ -1,6 +1,6 @@
 <Collection("till")>
 Public Class StartTests
-    ' J1: the till starts on the sample company with its till number, company, staff, hot keys
+    ' The till starts on the sample company with its till number, company, staff, hot keys
     ' and stock list, the scan box ready.
     <Fact>
     Public Sub StartShowsTheTillOnTheSampleCompany()
@@ -23,7 +23,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    ' J1: a sale left unfinished is reloaded at the next start, with its notice.
+    ' A sale left unfinished is reloaded at the next start, with its notice.
     <Fact>
     Public Sub StartReloadsAnUnfinishedSale()
         Till.NewCompany()
