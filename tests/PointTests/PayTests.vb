@@ -213,8 +213,7 @@ Public Class PayTests
         Answer(Reply(DialogResult.Yes), Amount("20"), Choose("Paid"))
         f.payEftBut.PerformClick()
         Assert.Equal("$20.00", f.changeLabel.Text)
-        Dim top As InvTop = Book(1)
-        Assert.Equal(32.5, Val(top.invTotal0))
+        Assert.Equal(32.5, Val(Book(1).invTotal0))
         Assert.Equal("*** CASH OUT Added To Total ***", Trim(ivlist0(2).partname0))
     End Sub
 
