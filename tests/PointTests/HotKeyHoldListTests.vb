@@ -6,9 +6,8 @@ Public Class HotKeyHoldListTests
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {New MouseEventArgs(button, 1, 5, 5, 0)})
     End Sub
 
-
-    ' The till the program shows (its default form), on a new company with the sale above; the
-    ' notice of the unfinished sale is answered.
+    ' The till the program shows (its default form), on a new company with an unfinished sale of
+    ' two NAIL50 on file (Till.SaleOnFile); the notice of the unfinished sale is answered.
     Private Shared Function StartWithSale() As pointForm
         Till.NewCompany()
         Till.SaleOnFile(2)
