@@ -738,7 +738,7 @@ Public Module PosGlobals
 
     ' Screens
     Public Rub As String = ""
-    Public P As Integer
+    Public payChoice As Integer
     Public password As Integer
     Public cashoutTag As Integer
     Public SkipPayWizzTag As Integer

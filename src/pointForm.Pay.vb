@@ -153,14 +153,14 @@ Pay:
         End If
 
 
-        ' P 0 returns to scanning and P 4 to customer entry without saving.
-        If P = 0 Then
+        ' payChoice 0 returns to scanning and payChoice 4 to customer entry without saving.
+        If payChoice = 0 Then
             Me.Enabled = True
             Call scanBut_Click(sender, e)
             Exit Sub
         End If
 
-        If P = 4 Then
+        If payChoice = 4 Then
             Me.Enabled = True
             Call custBut_Click(sender, e)
             Exit Sub
@@ -192,7 +192,7 @@ Pay:
         temptot = ivTotAmt - ivPartPaid
         ' Rounding applies only to cash on paid or account sales, never lay-bys. It is added to
         ' both ivTotAmt and total0 so the shown and saved totals agree.
-        If utilform.cashCk.Checked = True And P < 3 Then
+        If utilform.cashCk.Checked = True And payChoice < 3 Then
             If Val(posCompSetup0.round0) = 1 Then
                 Round = 0
                 Call payRound(temptot, Round)
@@ -205,7 +205,7 @@ Pay:
 
         ' Each amount is asked for only when several types are chosen, cash is chosen, or the sale
         ' is account or lay-by. A single non-cash type on a paid sale takes the whole amount owed.
-        If (paycnt% > 1) Or (utilform.cashCk.Checked = True) Or (P > 1) Then
+        If (paycnt% > 1) Or (utilform.cashCk.Checked = True) Or (payChoice > 1) Then
 
             If utilform.card1ck.Checked = True Then
                 utilform.InputLabel.Text = "Input " & UCase(Trim(AllSetup0.card1name0)) & " Tendered Amount"
@@ -347,7 +347,7 @@ Pay:
 
         'calculate change after ed2 at special sale
 paychange:
-        If (tendedtot - temptot > 0.01) And P = 1 Then
+        If (tendedtot - temptot > 0.01) And payChoice = 1 Then
             ' Change includes any cash out. With 47.55 owed, 50.00 tendered and 20.00 cash out,
             ' change is 22.45.
             changeLabel.Text = Format(cashout + tendedtot - temptot, "c")
@@ -361,17 +361,17 @@ paychange:
         ' Cash is trimmed so the tpaid total equals the amount owed; the overpayment is change,
         ' not takings. With 60.00 owed, EFTPOS 20.00 and cash 50.00, cash is stored as 40.00 and
         ' change is 10.00.
-        If tpaid(8) <> 0 And P = 1 Then
+        If tpaid(8) <> 0 And payChoice = 1 Then
             If tpaid(8) + tpaid(7) + tpaid(6) + tpaid(5) + tpaid(4) + tpaid(3) + tpaid(2) + tpaid(1) > temptot Then
                 tpaid(8) = temptot - (tpaid(7) + tpaid(6) + tpaid(5) + tpaid(4) + tpaid(3) + tpaid(2) + tpaid(1))
             End If
         End If
-' After a save each branch sets P to 0 and jumps back here, so none of the P = 1, 2 or 3 blocks
-' match and the P = 3 test's Else sends control to payfin.
+' After a save each branch sets payChoice to 0 and jumps back here, so none of the payChoice = 1,
+' 2 or 3 blocks match and the payChoice = 3 test's Else sends control to payfin.
 Pay2:
 
         'payment finished start printing etc
-        If P = 1 Then
+        If payChoice = 1 Then
 
             If paycnt% < 1 Then
                 MsgBox("Payment Type was not Selected", vbCritical, "Check")
@@ -449,11 +449,11 @@ Pay2:
 
             End If
 
-            P = 0
+            payChoice = 0
             GoTo Pay2
         End If
 
-        If P = 2 Then
+        If payChoice = 2 Then
             ' Cash out above the tendered amount is allowed only when nothing is owed, that is on
             ' a credit.
             If ivcashout > tendedtot And temptot > 0 Then
@@ -537,13 +537,13 @@ Pay2:
                 End If
             End If
 
-            P = 0
+            payChoice = 0
 
             GoTo Pay2
         End If
 
 
-        If P = 3 Then
+        If payChoice = 3 Then
 
             If paycnt% < 1 Then
                 MsgBox("Payment Type was not Selected", vbCritical, "Check")
@@ -560,7 +560,7 @@ Pay2:
             If tendedtot >= temptot Then
                 msg$ = "The Tendered amount makes this Layby Paid in full" + vbCr + "Ok = Now Paid in Full" + vbCr + "Cancel = Redo Wrong Payment "
                 If MsgBox(msg$, vbExclamation + vbOKCancel, "Stop Layby is Paid") = vbOK Then
-                    P = 1
+                    payChoice = 1
                     GoTo paychange
                 Else
                     ReDim tpaid(8)
@@ -568,7 +568,7 @@ Pay2:
                 End If
             End If
         Else
-            ' Any P other than 1, 2 or 3 only resets the sale.
+            ' Any payChoice other than 1, 2 or 3 only resets the sale.
             GoTo payfin
         End If
 
@@ -620,7 +620,7 @@ Pay2:
             End If
 
         End If
-        P = 0
+        payChoice = 0
 
 payfin:
         Call resetpos()

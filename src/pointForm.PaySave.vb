@@ -389,7 +389,7 @@ Partial Public Class pointForm
         utilform.cashCk.BackgroundImage = My.Resources.butinorg
         utilform.paidSaleBut.Enabled = True
         SkipPayWizzTag = 1
-        P = 1
+        payChoice = 1
         payBut_Click(Nothing, Nothing)
         Activate()
         BringToFront()
@@ -432,7 +432,7 @@ Partial Public Class pointForm
             If I = MsgBoxResult.Cancel Then Exit Sub
         End If
         SkipPayWizzTag = 1
-        P = 1
+        payChoice = 1
         payBut_Click(Nothing, Nothing)
         Activate()
         BringToFront()

@@ -502,8 +502,9 @@ Partial Public Class pointForm
         utilform.paidSaleBut.Enabled = True
 
         SkipPayWizzTag = 1
-        ' checkBut sets P to 1 and actBut sets P to 2 before the same pay routine runs.
-        P = 1
+        ' checkBut sets payChoice to 1 and actBut sets payChoice to 2 before the same pay routine
+        ' runs.
+        payChoice = 1
         payBut_Click(Nothing, Nothing)
         Me.Activate()
         Me.BringToFront()
@@ -522,7 +523,7 @@ Partial Public Class pointForm
 
 
         SkipPayWizzTag = 1
-        P = 2
+        payChoice = 2
         ' The account state on utilform is set up before payBut_Click runs.
         utilform.onActBut_Click(Nothing, Nothing)
         payBut_Click(Nothing, Nothing)

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The till's input dialog and payment form. As an input dialog it shows InputLabel over the
 ''' TextBox and hands the typed text back in Rub (blank on cancel). As the payment form (payPanel)
-''' it offers the payment types and hands the choice back in P: 0 exit, 1 paid, 2 account,
+''' it offers the payment types and hands the choice back in payChoice: 0 exit, 1 paid, 2 account,
 ''' 3 lay-by, 4 customer first; cashoutBut sets cashoutTag.
 ''' </summary>
 Public Class utilform
@@ -128,7 +128,7 @@ Public Class utilform
 
 
     ' The payment part: payPanel over the input panel, the cards the setup names and nothing
-    ' else; each button hides it again, hands back its choice in P and closes.
+    ' else; each button hides it again, hands back its choice in payChoice and closes.
     Private Sub utilform_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
         If Not (Visible And payPanel.Visible) Then Exit Sub
         inputPanel.Visible = False
@@ -156,7 +156,7 @@ Public Class utilform
     End Sub
 
     Private Sub payDone(ByVal choice As Integer)
-        P = choice
+        payChoice = choice
         payPanel.Visible = False
         ' The account button is also pressed from the till without the form shown.
         If Modal Then Close()
@@ -165,7 +165,7 @@ Public Class utilform
     ' Closing the form while it offers payment is the exit.
     Private Sub utilform_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If payPanel.Visible Then
-            P = 0
+            payChoice = 0
             payPanel.Visible = False
         End If
     End Sub
@@ -175,7 +175,7 @@ Public Class utilform
     End Sub
 
     ' An account sale needs an account: on the cash sale customer the till asks for one first
-    ' (P = 4), and the customer's done button comes back to payment.
+    ' (payChoice = 4), and the customer's done button comes back to payment.
     Public Sub onActBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles onActBut.Click
         If Val(PosTop0.actnum0) <= 1 Then
             holdgetnameTag = 2
