@@ -742,7 +742,7 @@ Public Module PosGlobals
     Public password As Integer
     Public cashoutTag As Integer
     Public SkipPayWizzTag As Integer
-    Public Eboxtext As Object
+    Public editBox As Object
     Public scrollbut As Integer
     Public hotmenu As Integer
     Public hotkeynum As Integer

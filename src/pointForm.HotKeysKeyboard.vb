@@ -338,9 +338,9 @@ Partial Public Class pointForm
         sender.BackColor = System.Drawing.Color.LightGoldenrodYellow
         ' The caret is read before the selection is removed. Removing a selection leaves its start
         ' in place, so kcur is still the insert point.
-        kcur = Eboxtext.SelectionStart
-        If Eboxtext.SelectedText.Length > 0 Then
-            Eboxtext.Text = Eboxtext.Text.Remove(Eboxtext.SelectionStart, Eboxtext.SelectedText.Length)
+        kcur = editBox.SelectionStart
+        If editBox.SelectedText.Length > 0 Then
+            editBox.Text = editBox.Text.Remove(editBox.SelectionStart, editBox.SelectedText.Length)
         End If
         If UCase(sender.text) = "X" And keyenter = 3 Then
             If Val(taxbox(row).Text) = 0 Then
@@ -350,22 +350,22 @@ Partial Public Class pointForm
                 tax = Val(taxbox(row).Text) / 100
             End If
             Dim saprice As Decimal
-            saprice = Val(Eboxtext.Text.ToString)
+            saprice = Val(editBox.Text.ToString)
             ' A zero rate leaves the price as typed.
             If tax <> 0 Then
                 saprice = saprice + (saprice * tax)
             End If
-            Eboxtext.Text = saprice.ToString
+            editBox.Text = saprice.ToString
             taxbox(row).Select()
             Exit Sub
         End If
-        Eboxtext.Text = edittext(Eboxtext.Text, sender.text, kcur, Eboxtext.Text.Length)
+        editBox.Text = edittext(editBox.Text, sender.text, kcur, editBox.Text.Length)
         ' With keyenter 1 the part search runs again after every edit, so the match follows the
         ' typed text.
         If keyenter = 1 Then scanBoxpartfind()
-        Eboxtext.Select()
+        editBox.Select()
         ' Assigning Text puts the caret at the start, so it is put back to kcur here.
-        Eboxtext.SelectionStart = kcur
+        editBox.SelectionStart = kcur
     End Sub
 	Private Sub capskey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles capskey.MouseDown
 		capskey.BackColor = System.Drawing.Color.LightGoldenrodYellow
@@ -438,99 +438,99 @@ Partial Public Class pointForm
 		backkey.BackColor = System.Drawing.Color.LightGoldenrodYellow
 		' A selection is not deleted here. The caret jumps to the end of the text, so backspace
 		' then removes the last character.
-		If Eboxtext.SelectedText.Length > 0 Then
-			Eboxtext.Select(Eboxtext.Text.Length, 0)
+		If editBox.SelectedText.Length > 0 Then
+			editBox.Select(editBox.Text.Length, 0)
 		End If
 		Dim leftPart As String = ""
 		Dim rightPart As String = ""
 		Dim kcur As Integer
-		kcur = Eboxtext.SelectionStart
+		kcur = editBox.SelectionStart
 		' With the caret at the start there is nothing to remove, and the text stays unchanged.
 		If kcur < 1 Then Exit Sub
 		' Mid is 1-based: with "ABCD" and the caret at 2, leftPart is "A" and rightPart is "CD",
 		' giving "ACD" with the caret at 1.
-		leftPart = VB.Mid(Eboxtext.Text, 1, kcur - 1)
-		If kcur < (Eboxtext.Text.Length) Then rightPart = VB.Mid(Eboxtext.Text, kcur + 1, Eboxtext.Text.Length - kcur)
-		Eboxtext.Text = leftPart & rightPart
+		leftPart = VB.Mid(editBox.Text, 1, kcur - 1)
+		If kcur < (editBox.Text.Length) Then rightPart = VB.Mid(editBox.Text, kcur + 1, editBox.Text.Length - kcur)
+		editBox.Text = leftPart & rightPart
 		kcur = kcur - 1
 		If keyenter = 1 Then scanBoxpartfind()
-		Eboxtext.Select()
-		Eboxtext.SelectionStart = kcur
+		editBox.Select()
+		editBox.SelectionStart = kcur
 	End Sub
 	Private Sub DelKey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DelKey.MouseDown
 		Dim leftPart, rightPart As String
 		Dim kcur As Integer
 		DelKey.BackColor = System.Drawing.Color.LightGoldenrodYellow
-		kcur = Eboxtext.SelectionStart
+		kcur = editBox.SelectionStart
 		' Deleting a selection leaves the focus, the caret and the part search as they are.
-		If Eboxtext.SelectedText.Length > 0 Then
-			Eboxtext.Text = Eboxtext.Text.Remove(Eboxtext.SelectionStart, Eboxtext.SelectedText.Length)
+		If editBox.SelectedText.Length > 0 Then
+			editBox.Text = editBox.Text.Remove(editBox.SelectionStart, editBox.SelectedText.Length)
 		Else
 			leftPart = ""
 			rightPart = ""
-			If kcur > (Eboxtext.Text.Length) Then Exit Sub
+			If kcur > (editBox.Text.Length) Then Exit Sub
 			' Keeps the first kcur characters and drops the one after the caret: "ABCD" with the
 			' caret at 1 gives "A" + "CD". At the end of the text rightPart stays empty and the
 			' text is unchanged.
-			leftPart = VB.Mid(Eboxtext.Text, 1, kcur)
-			If kcur < (Eboxtext.Text.Length) Then rightPart = VB.Mid(Eboxtext.Text, kcur + 2, Eboxtext.Text.Length - kcur - 1)
-			Eboxtext.Text = leftPart & rightPart
+			leftPart = VB.Mid(editBox.Text, 1, kcur)
+			If kcur < (editBox.Text.Length) Then rightPart = VB.Mid(editBox.Text, kcur + 2, editBox.Text.Length - kcur - 1)
+			editBox.Text = leftPart & rightPart
 			If keyenter = 1 Then scanBoxpartfind()
-			Eboxtext.Select()
-			Eboxtext.SelectionStart = kcur
+			editBox.Select()
+			editBox.SelectionStart = kcur
 		End If
 	End Sub
 	Private Sub LeftKey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftKey.MouseDown
 		Dim kcur As Integer
 		' With a selection the caret first goes to the start of the text, so the step left below
 		' then stops there.
-		If Eboxtext.SelectedText.Length > 0 Then
-			Eboxtext.Select(0, 0)
+		If editBox.SelectedText.Length > 0 Then
+			editBox.Select(0, 0)
 		End If
 		LeftKey.BackColor = System.Drawing.Color.LightGoldenrodYellow
-		kcur = Eboxtext.SelectionStart
+		kcur = editBox.SelectionStart
 		If kcur < 1 Then Exit Sub
 		kcur = kcur - 1
-		Eboxtext.Select()
-		Eboxtext.SelectionStart = kcur
+		editBox.Select()
+		editBox.SelectionStart = kcur
 	End Sub
 	Private Sub RightKey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RightKey.MouseDown
 		Dim kcur As Integer
 		' With a selection the caret first goes to the end of the text.
-		If Eboxtext.SelectedText.Length > 0 Then
-			Eboxtext.Select(Eboxtext.Text.Length, 0)
+		If editBox.SelectedText.Length > 0 Then
+			editBox.Select(editBox.Text.Length, 0)
 		End If
 		RightKey.BackColor = System.Drawing.Color.LightGoldenrodYellow
-		kcur = Eboxtext.SelectionStart
-		If kcur > Eboxtext.Text.Length Then Exit Sub
+		kcur = editBox.SelectionStart
+		If kcur > editBox.Text.Length Then Exit Sub
 		' At the end of the text the TextBox keeps a caret set past the last character within the
 		' text.
 		kcur = kcur + 1
-		Eboxtext.Select()
-		Eboxtext.SelectionStart = kcur
+		editBox.Select()
+		editBox.SelectionStart = kcur
 	End Sub
 	Private Sub ClearKey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ClearKey.MouseDown
 		ClearKey.BackColor = System.Drawing.Color.LightGoldenrodYellow
-		Eboxtext.Text = ""
+		editBox.Text = ""
 		' Clearing runs the part search again with keyenter 1, so the result follows the empty
 		' box.
 		If keyenter = 1 Then
 			scanBoxpartfind()
 		End If
-		Eboxtext.Select()
+		editBox.Select()
 	End Sub
 	Private Sub SpaceKey_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Spacekey.MouseDown, Spacekey1.MouseDown
 		Dim k As Integer
         sender.BackColor = System.Drawing.Color.LightGoldenrodYellow
-		k = Eboxtext.SelectionStart
-		If Eboxtext.SelectedText.Length > 0 Then
-			Eboxtext.Text = Eboxtext.Text.Remove(Eboxtext.SelectionStart, Eboxtext.SelectedText.Length)
+		k = editBox.SelectionStart
+		If editBox.SelectedText.Length > 0 Then
+			editBox.Text = editBox.Text.Remove(editBox.SelectionStart, editBox.SelectedText.Length)
 		End If
 		' A space goes through the same insert path as a letter key.
-		Eboxtext.Text = edittext(Eboxtext.Text, " ", k, Eboxtext.Text.Length)
+		editBox.Text = edittext(editBox.Text, " ", k, editBox.Text.Length)
 		If keyenter = 1 Then scanBoxpartfind()
-		Eboxtext.Select()
-		Eboxtext.SelectionStart = k
+		editBox.Select()
+		editBox.SelectionStart = k
 	End Sub
 #End Region
 End Class

@@ -197,7 +197,7 @@ Partial Public Class pointForm
                 Exit Sub
             End If
         End If
-        Eboxtext = sender
+        editBox = sender
         ' keyenter marks which kind of box has focus: 0 customer details, 2 description, 3
         ' price, 4 tax, 5 quantity.
         keyenter = 2
@@ -233,7 +233,7 @@ Partial Public Class pointForm
                 Exit Sub
             End If
         End If
-        Eboxtext = sender
+        editBox = sender
         keyenter = 3
         keyPanel.Visible = True
         HotKeyPanel.Visible = False
@@ -267,7 +267,7 @@ Partial Public Class pointForm
                 Exit Sub
             End If
         End If
-        Eboxtext = sender
+        editBox = sender
         keyenter = 4
         keyPanel.Visible = True
         HotKeyPanel.Visible = False
@@ -298,7 +298,7 @@ Partial Public Class pointForm
                 Exit Sub
             End If
         End If
-        Eboxtext = sender
+        editBox = sender
         keyenter = 5
         keyPanel.Visible = True
         HotKeyPanel.Visible = False
@@ -384,7 +384,7 @@ Partial Public Class pointForm
     End Sub
 
     Private Sub nameBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles phBox.Enter, CityBox.Enter, addBox.Enter, nameBox.Enter, PostBox.Enter
-        Eboxtext = sender
+        editBox = sender
         keyenter = 0
         keyPanel.Visible = True
     End Sub

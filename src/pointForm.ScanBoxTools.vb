@@ -3,13 +3,13 @@ Partial Public Class pointForm
 
 
     ''' <summary>
-    ''' Acts on the value of keyenter: 0 moves to the control after the one stored in Eboxtext, 1
+    ''' Acts on the value of keyenter: 0 moves to the control after the one stored in editBox, 1
     ''' confirms the scan, 2 to 4 jump to the sell, tax or quantity box of the current row, 5 adds a
     ''' row, and 6 runs or starts a find.
     ''' </summary>
     Private Sub enter_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles enterKey.MouseDown
 
-        If keyenter = 0 Then Me.SelectNextControl(Eboxtext, True, True, True, True)
+        If keyenter = 0 Then Me.SelectNextControl(editBox, True, True, True, True)
         If keyenter = 1 Then ScanOkSame()
         If keyenter = 2 Then
             sellbox(row).Select()
@@ -366,7 +366,7 @@ Partial Public Class pointForm
 
     Private Sub bookBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles bookBox.Enter
         ' Remembers this box so the on-screen enter key (keyenter 0) can move on from it.
-        Eboxtext = sender
+        editBox = sender
     End Sub
 
     Private Sub bookBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles bookBox.KeyDown
@@ -383,7 +383,7 @@ Partial Public Class pointForm
     Private Sub scanBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles scanBox.Enter, scanBox.Click
         ' The on-screen keys type into the scan box (keyenter 1): each key runs the live lookup and
         ' their enter key confirms the scan.
-        Eboxtext = scanBox
+        editBox = scanBox
         keyenter = 1
         keyPanel.Visible = True
     End Sub

@@ -169,7 +169,7 @@ Partial Public Class pointForm
     End Sub
 
     Private Sub findbox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles findbox.Enter
-        Eboxtext = CType(sender, TextBox)
+        editBox = CType(sender, TextBox)
         keyenter = 6
         keyPanel.Visible = True
     End Sub
