@@ -739,7 +739,7 @@ Public Module PosGlobals
     ' Screens
     Public Rub As String = ""
     Public payChoice As Integer
-    Public password As Integer
+    Public pinAsked As Integer
     Public cashoutTag As Integer
     Public SkipPayWizzTag As Integer
     Public editBox As Object

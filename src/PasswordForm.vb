@@ -1,5 +1,5 @@
 ''' <summary>
-''' Asks for a PIN. password names the PIN asked (9 POS, 14 POS change, 17 archives, 18 POS
+''' Asks for a PIN. pinAsked names the PIN asked (9 POS, 14 POS change, 17 archives, 18 POS
 ''' setup); it stays as it is when the typed PIN matches and is set to 0 otherwise, also when the
 ''' dialog is closed any other way than by its OK button.
 ''' </summary>
@@ -29,11 +29,11 @@ Public Class PasswordForm
 
     Private Sub okBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles okBut.Click
         Dim pin As String = ""
-        If password = 9 Then pin = pinSetup0.pinPoint0
-        If password = 14 Then pin = pinSetup0.pinChangePos0
-        If password = 17 Then pin = pinSetup0.pinArchive0
-        If password = 18 Then pin = pinSetup0.pinPosSetup0
-        If Trim(pinBox.Text) = "" Or Trim(pinBox.Text) <> Trim(pin) Then password = 0
+        If pinAsked = 9 Then pin = pinSetup0.pinPoint0
+        If pinAsked = 14 Then pin = pinSetup0.pinChangePos0
+        If pinAsked = 17 Then pin = pinSetup0.pinArchive0
+        If pinAsked = 18 Then pin = pinSetup0.pinPosSetup0
+        If Trim(pinBox.Text) = "" Or Trim(pinBox.Text) <> Trim(pin) Then pinAsked = 0
         DialogResult = DialogResult.OK
     End Sub
 
@@ -41,9 +41,9 @@ Public Class PasswordForm
         DialogResult = DialogResult.Cancel
     End Sub
 
-    ' Cancel, Escape, the title bar's close box and Alt+F4 all refuse: only OK keeps password.
+    ' Cancel, Escape, the title bar's close box and Alt+F4 all refuse: only OK keeps pinAsked.
     Private Sub PasswordForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If DialogResult <> DialogResult.OK Then password = 0
+        If DialogResult <> DialogResult.OK Then pinAsked = 0
         pinBox.Text = ""
         ActiveControl = pinBox
     End Sub

@@ -209,15 +209,15 @@ Partial Public Class pointForm
         End If
     End Sub
     Private Sub ratePanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ratePanel.Click
-        ' The PIN is asked only when a change PIN is set and the price lock is on. A password
+        ' The PIN is asked only when a change PIN is set and the price lock is on. A pinAsked
         ' still 0 after the dialog leaves the rate buttons as they were.
         If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.pricePinLock0 = "1" Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 nameBox.Select()
                 Exit Sub
@@ -323,11 +323,11 @@ Partial Public Class pointForm
     Private Sub LockStaffCk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LockStaffCk.Click
         If Not Val(pinSetup0.pinChangePos0) = 0 Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 ' A refused PIN puts the box back to the saved setting, undoing the click.
                 If Val(posCompSetup0.StaffLocked0) > 0 Then LockStaffCk.Checked = True Else LockStaffCk.Checked = False
                 Exit Sub

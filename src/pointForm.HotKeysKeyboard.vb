@@ -15,13 +15,13 @@ Partial Public Class pointForm
 		If e.Button = System.Windows.Forms.MouseButtons.Right Then
 			If Val(Trim(pinSetup0.pinPosSetup0)) <> 0 And posCompSetup0.hotPinLock0 = "1" Then
 				PasswordForm.Label2.Text = "Setup Pos Change Pin"
-				password = 18
+				pinAsked = 18
 				PasswordForm.ShowDialog()
 				Activate()
 				Me.BringToFront()
-				' A password result of 0 after the dialog ends the edit: the popup is reset, both
+				' A pinAsked result of 0 after the dialog ends the edit: the popup is reset, both
 				' discount check boxes are cleared and the edit form is not opened.
-				If password = 0 Then
+				If pinAsked = 0 Then
 					popupBut()
 					DiscountNxCk.Checked = False
 					DisNCk.Checked = False

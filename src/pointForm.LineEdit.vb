@@ -182,16 +182,16 @@ Partial Public Class pointForm
     Private Sub textBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Enter, TextBox2.Enter, TextBox7.Enter, TextBox6.Enter, TextBox5.Enter, TextBox4.Enter, TextBox3.Enter
         ' The PIN is asked only when a nonzero PIN is set, the edit lock is "1" and the screen
         ' is not already in edit mode, so it is asked once per entry into edit mode. A
-        ' password of 0 after the dialog counts as refusal: focus goes back to scanBox and
+        ' pinAsked of 0 after the dialog counts as refusal: focus goes back to scanBox and
         ' nothing is edited.
         If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.editPinLock0 = "1" And posmode <> 4 Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             ' This brings the form back to the front after the modal dialog closes.
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 scanBox.Select()
                 Exit Sub
@@ -223,11 +223,11 @@ Partial Public Class pointForm
     Private Sub priceBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles priceBox1.Enter, priceBox2.Enter, priceBox7.Enter, priceBox6.Enter, priceBox5.Enter, priceBox4.Enter, priceBox3.Enter
         If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.editPinLock0 = "1" And posmode <> 4 Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 scanBox.Select()
                 Exit Sub
@@ -257,11 +257,11 @@ Partial Public Class pointForm
     Private Sub taxBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TaxBox1.Enter, TaxBox2.Enter, TaxBox7.Enter, TaxBox6.Enter, TaxBox5.Enter, TaxBox4.Enter, TaxBox3.Enter
         If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.editPinLock0 = "1" And posmode <> 4 Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 scanBox.Select()
                 Exit Sub
@@ -288,11 +288,11 @@ Partial Public Class pointForm
     Private Sub qutBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles QtyBox1.Enter, QtyBox2.Enter, QtyBox7.Enter, QtyBox6.Enter, QtyBox5.Enter, QtyBox4.Enter, QtyBox3.Enter
         If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.editPinLock0 = "1" And posmode <> 4 Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 scanBox.Select()
                 Exit Sub
@@ -319,11 +319,11 @@ Partial Public Class pointForm
     Private Sub editBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles editBut.Click
         If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.editPinLock0 = "1" And posmode <> 4 Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 scanBox.Select()
                 Exit Sub

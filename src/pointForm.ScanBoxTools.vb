@@ -172,13 +172,13 @@ Partial Public Class pointForm
 
     Private Sub ArchiveBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArchiveBut.Click
 
-        ' The pin is asked for only when an archive pin is set and ArchPinLock0 is "1". password
+        ' The pin is asked for only when an archive pin is set and ArchPinLock0 is "1". pinAsked
         ' is 0 after the dialog when the pin was refused.
         If Val(Trim(pinSetup0.pinArchive0)) <> 0 And posCompSetup0.ArchPinLock0 = "1" Then
 
-            PasswordForm.Label2.Text = "Archives Pin" : password = 17
+            PasswordForm.Label2.Text = "Archives Pin" : pinAsked = 17
             PasswordForm.ShowDialog() : Me.Activate() : Me.BringToFront()
-            If password = 0 Then popupBut() : Exit Sub
+            If pinAsked = 0 Then popupBut() : Exit Sub
         End If
 
 

@@ -546,12 +546,12 @@ ShowMatch:
         If Not Val(Trim(pinSetup0.pinChangePos0)) = 0 And posCompSetup0.pricePinLock0 = "1" Then
 
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate() : BringToFront()
-            ' If password is 0 after the dialog, the change is refused and both boxes are
+            ' If pinAsked is 0 after the dialog, the change is refused and both boxes are
             ' unchecked.
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 PriceNxCk.Checked = False
                 PriceNCk.Checked = False
@@ -584,10 +584,10 @@ ShowMatch:
         If Not Val(Trim(pinSetup0.pinChangePos0)) = 0 And posCompSetup0.dissPinLock0 = "1" Then
 
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate() : BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 DiscountNxCk.Checked = False
                 DisNCk.Checked = False

@@ -11,14 +11,14 @@ Partial Public Class pointForm
 		' price lock flag is "1". Clearing either one lets the toggle save with no prompt.
 		If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.pricePinLock0 = "1" Then
 			PasswordForm.Label2.Text = "Pos Change Pin"
-			password = 14
+			pinAsked = 14
 			PasswordForm.ShowDialog()
 			' Bring this form back to the front after the modal dialog so focus returns to it.
 			Activate()
 			BringToFront()
-			' A password of 0 after the dialog undoes the click. The checkbox goes back to the
+			' A pinAsked of 0 after the dialog undoes the click. The checkbox goes back to the
 			' stored setting and nothing is saved.
-			If password = 0 Then
+			If pinAsked = 0 Then
 				popupBut()
 				scanBox.Select()
 				If posCompSetup0.IAskPrice0 = "1" Then
@@ -52,11 +52,11 @@ Partial Public Class pointForm
 		' flag.
 		If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.dissPinLock0 = "1" Then
 			PasswordForm.Label2.Text = "Pos Change Pin"
-			password = 14
+			pinAsked = 14
 			PasswordForm.ShowDialog()
 			Activate()
 			BringToFront()
-			If password = 0 Then
+			If pinAsked = 0 Then
 				popupBut()
 				scanBox.Select()
 				If posCompSetup0.IAskDis0 = "1" Then

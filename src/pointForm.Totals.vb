@@ -12,14 +12,14 @@ Partial Public Class pointForm
 
 
         ' A PIN is asked only when one is set and the total lock flag is "1". A zero left in
-        ' password after the dialog aborts the adjustment.
+        ' pinAsked after the dialog aborts the adjustment.
         If Val(Trim(pinSetup0.pinChangePos0)) <> 0 And posCompSetup0.totPinLock0 = "1" Then
             PasswordForm.Label2.Text = "Pos Change Pin"
-            password = 14
+            pinAsked = 14
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut()
                 scanBox.Select()
                 Return

@@ -328,18 +328,18 @@ Partial Public Class pointForm
     End Sub
     ''' <summary>
     ''' Switches to the staff view (posmode 5). When staff is locked and a POS change PIN is set,
-    ''' the PIN dialog must succeed first. The dialog leaving password at 0 means it failed.
+    ''' the PIN dialog must succeed first. The dialog leaving pinAsked at 0 means it failed.
     ''' </summary>
     Private Sub staffBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles staffBut.Click
         Dim fromm, toM As Integer
         If LockStaffCk.Checked Then
             If Val(pinSetup0.pinChangePos0) <> 0 Then
                 PasswordForm.Label2.Text = "Pos Change Pin "
-                password = 14
+                pinAsked = 14
                 PasswordForm.ShowDialog()
                 BringToFront()
                 Activate()
-                If password = 0 Then Exit Sub
+                If pinAsked = 0 Then Exit Sub
             End If
         End If
 
@@ -446,11 +446,11 @@ Partial Public Class pointForm
         setupBut.BackgroundImage = My.Resources.butin1
         If Val(Trim(pinSetup0.pinPosSetup0)) <> 0 Then
             PasswordForm.Label2.Text = "Pos Setup Change Pin"
-            password = 18
+            pinAsked = 18
             PasswordForm.ShowDialog()
             Activate()
             BringToFront()
-            If password = 0 Then
+            If pinAsked = 0 Then
                 popupBut() : Exit Sub
             End If
         End If

@@ -414,11 +414,11 @@ Partial Public Class pointForm
 			loadtest = 1
 			If Val(Trim(pinSetup0.pinPoint0)) <> 0 Then
 				PasswordForm.Label2.Text = "Bizz Wizz P.O.S. Pin"
-				password = 9
+				pinAsked = 9
 				PasswordForm.ShowDialog()
-				' password is set to 9 before the dialog. If it comes back as 0, End stops the
+				' pinAsked is set to 9 before the dialog. If it comes back as 0, End stops the
 				' whole program at once.
-				If password = 0 Then End
+				If pinAsked = 0 Then End
 			End If
 
 			Application.DoEvents()

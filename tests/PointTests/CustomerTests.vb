@@ -225,7 +225,7 @@ Public Class CustomerTests
         End Try
     End Sub
 
-    ' The PIN rule: password keeps the PIN's code only when the PIN it names is typed; a wrong
+    ' The PIN rule: pinAsked keeps the PIN's code only when the PIN it names is typed; a wrong
     ' or blank PIN, Cancel or closing the dialog sets it to 0.
     <Fact>
     Public Sub PinDialogKeepsPasswordOnlyForTheRightPin()
@@ -233,7 +233,7 @@ Public Class CustomerTests
         Dim cases = {(9, "1234", 9), (14, "5678", 14), (17, "2468", 17), (18, "1357", 18), (18, "1234", 0), (9, "", 0), (14, "cancel", 0), (17, "close", 0)}
         Dim p As New PasswordForm()
         For Each c In cases
-            password = c.Item1
+            pinAsked = c.Item1
             Till.WhenDialog(Sub(d)
                                 p.pinBox.Text = c.Item2
                                 If c.Item2 = "cancel" Then
@@ -245,7 +245,7 @@ Public Class CustomerTests
                                 End If
                             End Sub)
             p.ShowDialog()
-            Assert.Equal(c.Item3, password)
+            Assert.Equal(c.Item3, pinAsked)
             Assert.Equal("", p.pinBox.Text)
         Next
         p.Dispose()
