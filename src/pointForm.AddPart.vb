@@ -361,10 +361,10 @@ Look_For_Same:
               Val(posBot0.posItem0(J).Sell0) = sell And
                 Val(posBot0.posItem0(J).Qty0) > 0 And qty > 0 Then
 
-            ' A merged item gets no discount note, and note = 1 stops the part's "*" note from
-            ' being added again.
+            ' A merged item gets no discount note, and partNoteAdded = 1 stops the part's "*" note
+            ' from being added again.
             addDiscountNote = 0
-            note = 1
+            partNoteAdded = 1
 
             If posCompSetup0.Isoundoff0 <> "1" Then
                 On Error Resume Next
@@ -530,13 +530,13 @@ NEXT_BOT_LINE:
             addDiscountNote = 0
 
         Else
-            If Mid(partrec0.partnote0, 1, 1) = "*" And note = 0 Then
+            If Mid(partrec0.partnote0, 1, 1) = "*" And partNoteAdded = 0 Then
 
                 cleanposbot(posBot0.posItem0(botrecnum))
 
                 posBot0.posItem0(botrecnum).partname0 = Trim(Mid(partrec0.partnote0, 2))
 
-                note = 1
+                partNoteAdded = 1
             Else
                 GoTo FILL_RESET
             End If
@@ -547,8 +547,8 @@ NEXT_BOT_LINE:
 
 FILL_RESET:
 
-        ' Resets note so the next item's part note can be shown.
-        note = 0
+        ' Resets partNoteAdded so the next item's part note can be shown.
+        partNoteAdded = 0
         fillboxs()
         If hotkeyShowoff = 0 Then
 

@@ -319,7 +319,7 @@ Partial Public Class pointForm
 
     Public colorbut(8) As Color
     Private hotkeyShowoff As Integer
-    Private note As Integer
+    Private partNoteAdded As Integer
     Private tpaid() As Decimal
 
     'hot key lines
@@ -341,8 +341,7 @@ Partial Public Class pointForm
     Private partrecnum As Integer
     Private plistindex As Integer
     Private repeat As Integer
-    Private typedIn As String
-    Private rf As Integer
+    Private listNeedsRefresh As Integer
     Private finddata As String
     Private newInv As Integer
 End Class

@@ -323,7 +323,6 @@ RetryKey:
         ' A control or non-ASCII key clears the type-ahead buffer.
         If Asc(e.KeyChar) < 32 Or Asc(e.KeyChar) > 126 Then
             keysfind = ""
-            typedIn = ""
             Exit Sub
         End If
 
@@ -346,7 +345,6 @@ RetryKey:
                     keysfind = ""
                     Beep()
                     repeat = 0
-                    typedIn = typedIn & e.KeyChar
                     ' Chr(0) swallows the key so the ListView's own search does not move the
                     ' selection.
                     e.KeyChar = Chr(0)
@@ -362,7 +360,6 @@ RetryKey:
 
 ShowMatch:
 
-        typedIn = typedIn & e.KeyChar
         e.KeyChar = Chr(0)
 
         plistindex = plistnum - 1
@@ -392,16 +389,16 @@ ShowMatch:
     Private Sub PartsList_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartsList.MouseEnter
         ' The list is refreshed only once after the mouse comes back, and only when the windowsXP0
         ' flag is "1".
-        If rf = 1 And Utilfile0.windowsXP0 = "1" Then
+        If listNeedsRefresh = 1 And Utilfile0.windowsXP0 = "1" Then
             PartsList.Refresh()
-            rf = 0
+            listNeedsRefresh = 0
         End If
 
         helpbox.Text = sender.tag
     End Sub
 
     Private Sub PartsList_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PartsList.MouseLeave
-        rf = 1
+        listNeedsRefresh = 1
     End Sub
 
     Private Sub findbox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles findbox.KeyDown
